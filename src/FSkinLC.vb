@@ -1,0 +1,47 @@
+''' <summary>
+''' Closing without choosing leaves FMain.Skin unchanged.
+''' </summary>
+Public Class FSkinLC
+#Region "Events"
+    Private Sub B_lc_Runen_Button_Click(ByVal sender As Object, _
+                                        ByVal e As System.EventArgs) _
+                                        Handles B_lc_Runen.Click
+        FMain.Skin = "Runen"
+        Close()
+    End Sub
+
+    Private Sub B_lc_Elfenbein_Button_Click(ByVal sender As Object, _
+                                            ByVal e As System.EventArgs) _
+                                            Handles B_lc_Elfenbein.Click
+        FMain.Skin = "Elfenbein"
+        Close()
+    End Sub
+
+    Private Sub B_lc_Klotz_Button_Click(ByVal sender As Object, _
+                                        ByVal e As System.EventArgs) _
+                                        Handles B_lc_Klotz.Click
+        FMain.Skin = "Klotz"
+        Close()
+    End Sub
+
+    ''' <summary>
+    ''' Timer1 starts enabled with the default 100 ms interval, so keys are polled about ten times a
+    ''' second while open.
+    ''' </summary>
+    Private Sub Timer1_Tick(ByVal sender As System.Object, _
+                            ByVal e As System.EventArgs) _
+                            Handles Timer1.Tick
+        ' If several keys are held, R or 1 wins over E or 2, which win over K or 3.
+        If CType(FMain.GetPressedKey(Keys.R), Integer) Or CType(FMain.GetPressedKey(Keys.D1), Integer) = True Then
+            FMain.Skin = "Runen"
+            Me.Close()
+        ElseIf CType(FMain.GetPressedKey(Keys.E), Integer) Or CType(FMain.GetPressedKey(Keys.D2), Integer) Then
+            FMain.Skin = "Elfenbein"
+            Me.Close()
+        ElseIf CType(FMain.GetPressedKey(Keys.K), Integer) Or CType(FMain.GetPressedKey(Keys.D3), Integer) Then
+            FMain.Skin = "Klotz"
+            Me.Close()
+        End If
+    End Sub
+#End Region
+End Class
