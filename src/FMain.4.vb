@@ -4,8 +4,6 @@ Imports WeifenLuo.WinFormsUI.Docking
 Partial Public Class FMain
     Inherits System.Windows.Forms.Form
 
-    'Suche nach gedrückte Tasten
-    Private Declare Function GetAsyncKeyState Lib "user32.dll" (ByVal nVirtKey As Integer) As Short
     Public Sub LoadMuliItems()
         DGVMuli_Items.Rows.Clear()
         ' Columns are created only on the first load. Later reloads just clear and refill the

@@ -364,7 +364,7 @@ Public Class FShop_Script
                             myMli &= "[B]"
                             myMli &= "--- Unique oder Set wurde nicht gefunden, um Variable Stats zu ermitteln ---"
                             myMli &= "[/B][/COLOR]"
-                            myMli &= myItem(False, " ")
+                            myMli &= myItem.StatsAsString(False, " ")
                     End Select
 
                 Else
@@ -408,7 +408,7 @@ Public Class FShop_Script
                         myMli &= "[B]"
                         myMli &= "--- Runenwort wurde nicht gefunden, um Variable Stats zu ermitteln ---"
                         myMli &= "[/B][/COLOR]"
-                        myMli &= myItem(False, " ")
+                        myMli &= myItem.StatsAsString(False, " ")
                     Else
 
                         Dim Stats As List(Of String) = clsRWItem.GetVariableStats(myItem, myRWItem, myShop.Layout.NoVarStats)
@@ -440,9 +440,9 @@ Public Class FShop_Script
                     ' Other colours have no variable-stats lookup and use the item's own text,
                     ' with the first argument chosen by the alignment.
                     If _ShopStatsAlignment = clsShop.clsShop_Layout.clsShop_Layout_ColorSpezific.enuShop_Layout_ColorSpezific_StatsAlignment.uebereinander Then
-                        myMli = myItem(True, myType)
+                        myMli = myItem.StatsAsString(True, myType)
                     Else
-                        myMli = myItem(False, myType)
+                        myMli = myItem.StatsAsString(False, myType)
                     End If
 
                 End If

@@ -95,12 +95,12 @@ Partial Public Class FShop_Shop_Edit
         Me.Text = myShop.Name
         Me.TabText = MyBase.Text
         ' Refreshes the shop list window only if it is open, so a new or renamed shop shows there.
-        Dim myForm As FShop_Shops = CType(frmShop.GetForm(GetType(FShop_Shops)), FShop_Shops)
+        Dim myForm As FShop_Shops = CType(FShop.frmShop.GetForm(GetType(FShop_Shops)), FShop_Shops)
         If myForm Is Nothing = False Then
             myForm.LoadShops()
         End If
-        frmShop.TSBSave.Enabled = False
-        frmShop.SpeichernToolStripMenuItem.Enabled = False
+        FShop.frmShop.TSBSave.Enabled = False
+        FShop.frmShop.SpeichernToolStripMenuItem.Enabled = False
     End Sub
 
     ''' <summary>
@@ -112,8 +112,8 @@ Partial Public Class FShop_Shop_Edit
         If Not Me.TabText Is Nothing Then
             If Me.TabText.EndsWith("*") = False Then
                 Me.TabText &= "*"
-                frmShop.TSBSave.Enabled = True
-                frmShop.SpeichernToolStripMenuItem.Enabled = True
+                FShop.frmShop.TSBSave.Enabled = True
+                FShop.frmShop.SpeichernToolStripMenuItem.Enabled = True
             End If
             ' Dependency chain: color grouping gates LLPvP and set names, and set names gates
             ' SetNoGroupType. Unchecking here raises CheckedChanged again and re-enters this
@@ -148,11 +148,11 @@ Partial Public Class FShop_Shop_Edit
     ''' </summary>
     Private Sub FShop_Shop_Edit_Activated(sender As Object, e As System.EventArgs) Handles Me.Activated
         If Me.TabText.EndsWith("*") Then
-            frmShop.TSBSave.Enabled = True
-            frmShop.SpeichernToolStripMenuItem.Enabled = True
+            FShop.frmShop.TSBSave.Enabled = True
+            FShop.frmShop.SpeichernToolStripMenuItem.Enabled = True
         Else
-            frmShop.TSBSave.Enabled = False
-            frmShop.SpeichernToolStripMenuItem.Enabled = False
+            FShop.frmShop.TSBSave.Enabled = False
+            FShop.frmShop.SpeichernToolStripMenuItem.Enabled = False
         End If
         If CBGroup_Colors.Checked = True Then
             CBLLPvP.Enabled = True
@@ -182,7 +182,7 @@ Partial Public Class FShop_Shop_Edit
         If Me.TabText.EndsWith("*") Then
             If MsgBox("Möchten Sie die Änderungen an diesem Shop speichern?", MsgBoxStyle.YesNo, "Achtung!") = MsgBoxResult.Yes Then
                 Save()
-                frmShop.SaveShopsToXML()
+                FShop.frmShop.SaveShopsToXML()
             End If
         End If
     End Sub
@@ -192,8 +192,8 @@ Partial Public Class FShop_Shop_Edit
     ''' one's enabled state. Activated enables them again if needed.
     ''' </summary>
     Private Sub FShop_Shop_Edit_Leave(sender As Object, e As System.EventArgs) Handles Me.Leave
-        frmShop.TSBSave.Enabled = False
-        frmShop.SpeichernToolStripMenuItem.Enabled = False
+        FShop.frmShop.TSBSave.Enabled = False
+        FShop.frmShop.SpeichernToolStripMenuItem.Enabled = False
     End Sub
 
     Private Sub FShop_Shop_Edit_Load(sender As System.Object, e As System.EventArgs) Handles MyBase.Load
@@ -393,8 +393,8 @@ Partial Public Class FShop_Shop_Edit
 
         If Me.TabText.EndsWith("*") = False Then
             Me.TabText &= "*"
-            frmShop.TSBSave.Enabled = True
-            frmShop.SpeichernToolStripMenuItem.Enabled = True
+            FShop.frmShop.TSBSave.Enabled = True
+            FShop.frmShop.SpeichernToolStripMenuItem.Enabled = True
         End If
     End Sub
 

@@ -119,9 +119,9 @@ Public Class FSuche
                     End If
                 Next _Shop
                 If myShop Is Nothing Then
-                    DGVSucheItems.Rows.Add(Item.ID, Nothing, "Item", Item.Name, Item(False, " "), Item.Muli, Nothing)
+                    DGVSucheItems.Rows.Add(Item.ID, Nothing, "Item", Item.Name, Item.StatsAsString(False, " "), Item.Muli, Nothing)
                 Else
-                    DGVSucheItems.Rows.Add(Item.ID, myShop.ID, "Item", Item.Name, Item(False, " "), Item.Muli, myShop.Name)
+                    DGVSucheItems.Rows.Add(Item.ID, myShop.ID, "Item", Item.Name, Item.StatsAsString(False, " "), Item.Muli, myShop.Name)
                 End If
             End If
         Next Item
