@@ -27,6 +27,8 @@ Public Class FShop
         InitializeComponent()
 
         ' Fügen Sie Initialisierungen nach dem InitializeComponent()-Aufruf hinzu.
+        Me.DPMain.Theme = New EinfachesDockThema() ' vor dem ersten Anzeigen; ohne Thema zeigt das DockPanel nichts
+        Me.DPMain.DocumentStyle = DocumentStyle.DockingWindow ' Mono stellt DockingMdi-Dokumente nicht dar
         Me.myfrmMain = frmMain
         ' Every constructor call sets frmShop, so it refers to the most recently built shop
         ' window.
@@ -98,6 +100,7 @@ Public Class FShop
     ''' window placement, in that order.
     ''' </summary>
     Private Sub FShop_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Load
+        Me.DPMain.BringToFront() ' Mono: sonst liegt der MDI-Client über dem DockPanel
         NeuFunktion = My.Settings.NeuFunktion
         TSMI_NeuFunktion.Checked = NeuFunktion
         ' The DateTimePicker is usable only while NeuFunktion is on. The click handler below keeps

@@ -3,7 +3,8 @@
 ' die Fabriken, die ThemeBase.ApplyTo verlangt, und zeichnet Reiter, Titelleisten und die Leisten
 ' automatisch ausgeblendeter Bereiche als Text in einfachen Rechtecken, ohne Bilder. Wo die
 ' Bibliothek eigene Klassen hat, werden diese benutzt (DockPane.SplitterControlBase, DockIndicator,
-' DragForm, DockPanelSkin für die Farben).
+' DragForm, DockPanelSkin für die Farben). Ziehen zum Andocken (Zielfelder, Umriss) gibt es nur unter
+' Windows; unter Mono lässt DockPanelSuite es nicht zu.
 Imports System.Drawing.Drawing2D
 Imports WeifenLuo.WinFormsUI.Docking
 
