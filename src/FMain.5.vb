@@ -292,8 +292,8 @@ Partial Public Class FMain
         Dim Typfarben As sTypFarben
 
         Typfarben = Nothing
-        Dim dic As Dictionary(Of String, Short) = New Dictionary(Of String, Short)
-        Dim max As Short = 0
+        Dim dic As Dictionary(Of String, Integer) = New Dictionary(Of String, Integer)
+        Dim max As Integer = 0
         Dim maxstr As String = ""
         dic.Add("Gold", 0)
         dic.Add("Grün", 0)

@@ -21,14 +21,14 @@ Partial Public Class FMain
         Dim Text As String
     End Structure
     Private Structure sTypFarben
-        Dim gelb As Short
-        Dim weiss As Short
-        Dim orange As Short
-        Dim rot As Short
-        Dim grau As Short
-        Dim gold As Short
-        Dim gruen As Short
-        Dim blau As Short
+        Dim gelb As Integer
+        Dim weiss As Integer
+        Dim orange As Integer
+        Dim rot As Integer
+        Dim grau As Integer
+        Dim gold As Integer
+        Dim gruen As Integer
+        Dim blau As Integer
     End Structure
     Private Structure sBuchstabe
         Dim Zeichen As Char
