@@ -44,4 +44,12 @@ Public Class FSkinLC
         End If
     End Sub
 #End Region
+
+    ''' <summary>
+    ''' Der Dialog bleibt nach dem Schließen als Standardinstanz bestehen: sein Timer fragt die Tasten
+    ''' nur, solange er sichtbar ist, sonst setzte eine Taste danach den Skin des nächsten Items.
+    ''' </summary>
+    Private Sub FSkinLC_VisibleChanged(sender As Object, e As EventArgs) Handles Me.VisibleChanged
+        Timer1.Enabled = Visible
+    End Sub
 End Class

@@ -32,4 +32,12 @@ Public Class FSkinSC
             Me.Close()
         End If
     End Sub
+
+    ''' <summary>
+    ''' Der Dialog bleibt nach dem Schließen als Standardinstanz bestehen: sein Timer fragt die Tasten
+    ''' nur, solange er sichtbar ist, sonst setzte eine Taste danach den Skin des nächsten Items.
+    ''' </summary>
+    Private Sub FSkinSC_VisibleChanged(sender As Object, e As EventArgs) Handles Me.VisibleChanged
+        Timer1.Enabled = Visible
+    End Sub
 End Class
