@@ -71,7 +71,7 @@ Public Class FEditItem
                 DT.Rows.Add(DR)
             End If
         End If
-        DGWStats.DataSource = DT
+        FMain.ZeigeStats(DGWStats, DT)
         ' Any quantity function saves at once through the Ok handler and closes the dialog without
         ' user input.
         If Funktion <> "" Then BOk_Click(sender, e)

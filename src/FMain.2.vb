@@ -77,7 +77,7 @@ Partial Public Class FMain
                     DR("Value") = Stat
                     DT.Rows.Add(DR)
                 Next
-                Me.DGWStats.DataSource = DT
+                ZeigeStats(Me.DGWStats, DT)
 
                 TSSLStatus.Text = "Neues Item gefunden!"
                 Refresh()
@@ -96,7 +96,7 @@ Partial Public Class FMain
                 TBType.Clear()
                 Dim DT As New DataTable
                 DT.Columns.Add("Value", GetType(String))
-                Me.DGWStats.DataSource = DT
+                ZeigeStats(Me.DGWStats, DT)
 
                 TSSLStatus.Text = "Kein neues Item gefunden."
                 Refresh()
@@ -142,7 +142,7 @@ Partial Public Class FMain
         TBType.Clear()
         Dim DT As New DataTable
         DT.Columns.Add("Value", GetType(String))
-        Me.DGWStats.DataSource = DT
+        ZeigeStats(Me.DGWStats, DT)
         FShowPic.Close()
     End Sub
 

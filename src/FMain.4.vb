@@ -34,6 +34,18 @@ Partial Public Class FMain
         ' "2" is the Farbe column (ID is 0 and Name is 1).
         DGVMuli_Items.AutoResizeColumn("2")
     End Sub
+    ''' <summary>
+    ''' Zeigt die Spalte "Value" einer Tabelle Zeile für Zeile im Statsraster. Das Raster bleibt
+    ''' ungebunden: Mono legt in einem an eine Tabelle gebundenen Raster jede eingetippte Zeile doppelt
+    ''' an und bricht beim nächsten Klick ab.
+    ''' </summary>
+    Public Shared Sub ZeigeStats(DGV As DataGridView, DT As DataTable)
+        If DGV.Columns.Count = 0 Then DGV.Columns.Add("Value", "Value")
+        DGV.Rows.Clear()
+        For Each Zeile As DataRow In DT.Rows
+            DGV.Rows.Add(Zeile("Value"))
+        Next
+    End Sub
     Private Sub DeleteSelectedItems()
         If MsgBox("Möchten Sie die ausgewählten Items wirklich löschen?", MsgBoxStyle.YesNo, "Löschen bestätigen") = MsgBoxResult.Yes Then
             For Each Selectedrow As DataGridViewRow In DGVMuli_Items.SelectedRows
@@ -106,7 +118,7 @@ Partial Public Class FMain
         ' name read above.
         Dim DT As New DataTable
         DT.Columns.Add("Value", GetType(String))
-        DGWStats.DataSource = DT
+        ZeigeStats(DGWStats, DT)
         TSSLStatus.Text = "Saved."
         LoadMuliItems()
         ' After reloading, scrolls the grid to the row of the item that was just saved.

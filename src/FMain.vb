@@ -124,7 +124,7 @@ Partial Public Class FMain
         ' One string column named "Value" gives the stats grid a header before anything is
         ' scanned.
         dt.Columns.Add("Value", GetType(String))
-        DGWStats.DataSource = dt
+        ZeigeStats(DGWStats, dt)
 
         LoadRareMagicSubGroups()
 
