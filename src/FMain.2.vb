@@ -200,14 +200,10 @@ Partial Public Class FMain
     End Sub
 
     ''' <summary>
-    ''' Selecting any cell selects its whole row, so the enable rules below can count SelectedRows
+    ''' The grid selects whole rows (FullRowSelect), so the enable rules below can count SelectedRows
     ''' alone.
     ''' </summary>
     Private Sub DGVMuli_Items_SelectionChanged(sender As Object, e As EventArgs) Handles DGVMuli_Items.SelectionChanged
-        For Each eCell As DataGridViewCell In DGVMuli_Items.SelectedCells
-            DGVMuli_Items.Rows(eCell.RowIndex).Selected = True
-        Next
-
         ' Show and edit need exactly one row. Delete and move accept any non-empty selection.
         If DGVMuli_Items.SelectedRows.Count = 1 Then
             TSBShow.Enabled = True

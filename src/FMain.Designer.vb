@@ -200,6 +200,7 @@ Partial Class FMain
         Me.DGVMuli_Items.Location = New System.Drawing.Point(0, 25)
         Me.DGVMuli_Items.Name = "DGVMuli_Items"
         Me.DGVMuli_Items.ReadOnly = True
+        Me.DGVMuli_Items.SelectionMode = System.Windows.Forms.DataGridViewSelectionMode.FullRowSelect
         DataGridViewCellStyle3.Alignment = System.Windows.Forms.DataGridViewContentAlignment.MiddleLeft
         DataGridViewCellStyle3.BackColor = System.Drawing.SystemColors.Control
         DataGridViewCellStyle3.Font = New System.Drawing.Font("Microsoft Sans Serif", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
