@@ -159,6 +159,8 @@ Partial Public Class FMain
                 If DGVMuli_Items.Rows(e.RowIndex).Cells("ID").Value = Item.ID Then
                     frmItemStats.Item = Item
                     frmItemStats.Show()
+                    ' The popup must not keep the keyboard: under Mono the Del key went to it.
+                    DGVMuli_Items.Focus()
                     Exit For
                 End If
             Next
