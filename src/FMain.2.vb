@@ -293,11 +293,23 @@ Partial Public Class FMain
     End Sub
 
     Private Sub TSMIHilfe_Click(sender As Object, e As EventArgs) Handles TSMIHilfe.Click
-        Process.Start("https://forum.example/threads/itemreader-hilfe/")
+        OeffneUrl("https://forum.example/threads/itemreader-hilfe/")
     End Sub
 
     Private Sub TSMIBugReport_Click(sender As Object, e As EventArgs) Handles TSMIBugReport.Click
-        Process.Start("https://forum.example/threads/itemreader-support/")
+        OeffneUrl("https://forum.example/threads/itemreader-support/")
+    End Sub
+
+    ''' <summary>
+    ''' Gibt eine Adresse an den Browser des Systems. Mono startet für eine Adresse allein kein
+    ''' Programm (Process.Start wirft dort), daher unter Linux ausdrücklich xdg-open.
+    ''' </summary>
+    Private Sub OeffneUrl(Url As String)
+        If Environment.OSVersion.Platform = PlatformID.Unix Then
+            Process.Start("xdg-open", Url)
+        Else
+            Process.Start(Url)
+        End If
     End Sub
 
     Private Sub TSBEdit_Click(sender As Object, e As EventArgs) Handles TSBEdit.Click
