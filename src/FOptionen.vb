@@ -54,6 +54,8 @@ Public Class FOptionen
         FMain.FehlerFinden = CBDebugMode.Checked
 
         My.Settings.Save()
+        clsItem.Items.Clear()
+        myfrmMain.XMlFileName = TBMuliDatei.Text
         myfrmMain.LoadItemsFromXML()
         myfrmMain.LoadMulisToComboBox()
         Me.Close()
