@@ -77,7 +77,7 @@ Partial Public Class FMain
                     DR("Value") = Stat
                     DT.Rows.Add(DR)
                 Next
-                Me.DGWStats.DataSource = DT
+                ZeigeStats(Me.DGWStats, DT)
 
                 TSSLStatus.Text = "Neues Item gefunden!"
                 Refresh()
@@ -96,7 +96,7 @@ Partial Public Class FMain
                 TBType.Clear()
                 Dim DT As New DataTable
                 DT.Columns.Add("Value", GetType(String))
-                Me.DGWStats.DataSource = DT
+                ZeigeStats(Me.DGWStats, DT)
 
                 TSSLStatus.Text = "Kein neues Item gefunden."
                 Refresh()
@@ -142,7 +142,7 @@ Partial Public Class FMain
         TBType.Clear()
         Dim DT As New DataTable
         DT.Columns.Add("Value", GetType(String))
-        Me.DGWStats.DataSource = DT
+        ZeigeStats(Me.DGWStats, DT)
         FShowPic.Close()
     End Sub
 
@@ -159,6 +159,8 @@ Partial Public Class FMain
                 If DGVMuli_Items.Rows(e.RowIndex).Cells("ID").Value = Item.ID Then
                     frmItemStats.Item = Item
                     frmItemStats.Show()
+                    ' The popup must not keep the keyboard: under Mono the Del key went to it.
+                    DGVMuli_Items.Focus()
                     Exit For
                 End If
             Next
@@ -200,14 +202,10 @@ Partial Public Class FMain
     End Sub
 
     ''' <summary>
-    ''' Selecting any cell selects its whole row, so the enable rules below can count SelectedRows
+    ''' The grid selects whole rows (FullRowSelect), so the enable rules below can count SelectedRows
     ''' alone.
     ''' </summary>
     Private Sub DGVMuli_Items_SelectionChanged(sender As Object, e As EventArgs) Handles DGVMuli_Items.SelectionChanged
-        For Each eCell As DataGridViewCell In DGVMuli_Items.SelectedCells
-            DGVMuli_Items.Rows(eCell.RowIndex).Selected = True
-        Next
-
         ' Show and edit need exactly one row. Delete and move accept any non-empty selection.
         If DGVMuli_Items.SelectedRows.Count = 1 Then
             TSBShow.Enabled = True
@@ -295,11 +293,23 @@ Partial Public Class FMain
     End Sub
 
     Private Sub TSMIHilfe_Click(sender As Object, e As EventArgs) Handles TSMIHilfe.Click
-        Process.Start("https://forum.example/threads/itemreader-hilfe/")
+        OeffneUrl("https://forum.example/threads/itemreader-hilfe/")
     End Sub
 
     Private Sub TSMIBugReport_Click(sender As Object, e As EventArgs) Handles TSMIBugReport.Click
-        Process.Start("https://forum.example/threads/itemreader-support/")
+        OeffneUrl("https://forum.example/threads/itemreader-support/")
+    End Sub
+
+    ''' <summary>
+    ''' Gibt eine Adresse an den Browser des Systems. Mono startet für eine Adresse allein kein
+    ''' Programm (Process.Start wirft dort), daher unter Linux ausdrücklich xdg-open.
+    ''' </summary>
+    Private Sub OeffneUrl(Url As String)
+        If Environment.OSVersion.Platform = PlatformID.Unix Then
+            Process.Start("xdg-open", Url)
+        Else
+            Process.Start(Url)
+        End If
     End Sub
 
     Private Sub TSBEdit_Click(sender As Object, e As EventArgs) Handles TSBEdit.Click
