@@ -28,7 +28,7 @@ Public Class FShop
 
         ' Fügen Sie Initialisierungen nach dem InitializeComponent()-Aufruf hinzu.
         Me.DPMain.Theme = New EinfachesDockThema() ' vor dem ersten Anzeigen; ohne Thema zeigt das DockPanel nichts
-        Me.DPMain.DocumentStyle = DocumentStyle.DockingWindow ' Mono stellt DockingMdi-Dokumente nicht dar
+        Me.DPMain.DocumentStyle = DocumentStyle.DockingMdi ' Dokumente als MDI-Kindfenster (ActiveMdiChild, MdiChildren); 3.x gibt DockingWindow vor
         Me.myfrmMain = frmMain
         ' Every constructor call sets frmShop, so it refers to the most recently built shop
         ' window.

@@ -4,14 +4,15 @@
 ' automatisch ausgeblendeter Bereiche als Text in einfachen Rechtecken, ohne Bilder. Wo die
 ' Bibliothek eigene Klassen hat, werden diese benutzt (DockPane.SplitterControlBase, DockIndicator,
 ' DragForm, DockPanelSkin für die Farben). Ziehen zum Andocken (Zielfelder, Umriss) gibt es nur unter
-' Windows; unter Mono lässt DockPanelSuite es nicht zu.
+' Windows; unter Mono lässt DockPanelSuite es nicht zu. Bei DocumentStyle.DockingMdi legen die Bereiche
+' (Klasse Bereich) den MDI-Client über den Inhaltsbereich der Dokumente.
 Imports System.Drawing.Drawing2D
 Imports WeifenLuo.WinFormsUI.Docking
 
 ''' <summary>Schlichtes Thema für ein DockPanel; vor dem ersten Anzeigen eines Inhalts zuweisen.</summary>
 Public Class EinfachesDockThema
     Inherits ThemeBase
-    Implements DockPanelExtender.IDockPaneStripFactory, DockPanelExtender.IDockPaneCaptionFactory,
+    Implements DockPanelExtender.IDockPaneFactory, DockPanelExtender.IDockPaneStripFactory, DockPanelExtender.IDockPaneCaptionFactory,
         DockPanelExtender.IAutoHideStripFactory, DockPanelExtender.IAutoHideWindowFactory,
         DockPanelExtender.IDockWindowFactory, DockPanelExtender.IDockPaneSplitterControlFactory,
         DockPanelExtender.IWindowSplitterControlFactory, DockPanelExtender.IDockOutlineFactory,
@@ -31,6 +32,7 @@ Public Class EinfachesDockThema
         End With
         Skin.AutoHideStripSkin.TabGradient.StartColor = SystemColors.Window
 
+        Extender.DockPaneFactory = Me
         Extender.DockPaneStripFactory = Me
         Extender.DockPaneCaptionFactory = Me
         Extender.AutoHideStripFactory = Me
@@ -45,6 +47,22 @@ Public Class EinfachesDockThema
     End Sub
 
 #Region "Fabriken"
+
+    Private Function NeuerBereich(ByVal inhalt As IDockContent, ByVal zustand As DockState, ByVal zeigen As Boolean) As DockPane Implements DockPanelExtender.IDockPaneFactory.CreateDockPane
+        Return New Bereich(inhalt, zustand, zeigen)
+    End Function
+
+    Private Function NeuerBereich(ByVal inhalt As IDockContent, ByVal fenster As FloatWindow, ByVal zeigen As Boolean) As DockPane Implements DockPanelExtender.IDockPaneFactory.CreateDockPane
+        Return New Bereich(inhalt, fenster, zeigen)
+    End Function
+
+    Private Function NeuerBereich(ByVal inhalt As IDockContent, ByVal vorher As DockPane, ByVal ausrichtung As DockAlignment, ByVal anteil As Double, ByVal zeigen As Boolean) As DockPane Implements DockPanelExtender.IDockPaneFactory.CreateDockPane
+        Return New Bereich(inhalt, vorher, ausrichtung, anteil, zeigen)
+    End Function
+
+    Private Function NeuerBereich(ByVal inhalt As IDockContent, ByVal fensterRahmen As Rectangle, ByVal zeigen As Boolean) As DockPane Implements DockPanelExtender.IDockPaneFactory.CreateDockPane
+        Return New Bereich(inhalt, fensterRahmen, zeigen)
+    End Function
 
     Private Function Reiter(ByVal pane As DockPane) As DockPaneStripBase Implements DockPanelExtender.IDockPaneStripFactory.CreateDockPaneStrip
         Return New Reiterleiste(pane)
@@ -106,6 +124,125 @@ Public Class EinfachesDockThema
             g.DrawLine(stift, innen.Left, innen.Bottom, innen.Right, innen.Top)
         End Using
     End Sub
+
+    ''' <summary>
+    ''' Bereich der Bibliothek. Bei DocumentStyle.DockingMdi sind die Dokumente MDI-Kindfenster im
+    ''' MDI-Client des Formulars; die Bibliothek legt ihn hinter das DockPanel und schneidet mit Region ein
+    ''' Loch in dessen Fläche. Mono (X11) schneidet Kindfenster nicht nach Region zu, der MDI-Client bliebe
+    ''' verdeckt. Darum legt ein Dokumentbereich ihn vor das DockPanel, genau über seinen Inhaltsbereich;
+    ''' ohne Dokumente bleibt er dort als leere MDI-Fläche.
+    ''' </summary>
+    Private Class Bereich
+        Inherits DockPane
+
+        Private myMdiClient As MdiClient
+
+        Public Sub New(ByVal inhalt As IDockContent, ByVal zustand As DockState, ByVal zeigen As Boolean)
+            MyBase.New(inhalt, zustand, zeigen)
+        End Sub
+
+        Public Sub New(ByVal inhalt As IDockContent, ByVal fenster As FloatWindow, ByVal zeigen As Boolean)
+            MyBase.New(inhalt, fenster, zeigen)
+        End Sub
+
+        Public Sub New(ByVal inhalt As IDockContent, ByVal vorher As DockPane, ByVal ausrichtung As DockAlignment, ByVal anteil As Double, ByVal zeigen As Boolean)
+            MyBase.New(inhalt, vorher, ausrichtung, anteil, zeigen)
+        End Sub
+
+        Public Sub New(ByVal inhalt As IDockContent, ByVal fensterRahmen As Rectangle, ByVal zeigen As Boolean)
+            MyBase.New(inhalt, fensterRahmen, zeigen)
+        End Sub
+
+        ''' <summary>Der MDI-Client, wenn dies ein Dokumentbereich bei DockingMdi ist, sonst Nothing.</summary>
+        Private Function MdiClientDavor() As MdiClient
+            If DockState <> DockState.Document OrElse DockPanel.DocumentStyle <> DocumentStyle.DockingMdi OrElse DockPanel.Parent Is Nothing Then Return Nothing
+            Return DockPanel.Parent.Controls.OfType(Of MdiClient)().FirstOrDefault()
+        End Function
+
+        ''' <summary>
+        ''' Die Bibliothek setzt das aktive Dokument auf diese Fläche, umgerechnet in den MDI-Client: ohne
+        ''' dessen Rand, damit es genau seine Innenfläche füllt (sonst zeigt Monos MDI-Client Rollbalken).
+        ''' </summary>
+        Protected Overrides ReadOnly Property ContentRectangle As Rectangle
+            Get
+                Dim mdi = MdiClientDavor()
+                If mdi Is Nothing Then Return MyBase.ContentRectangle
+                Return Rectangle.Inflate(MyBase.ContentRectangle, (mdi.ClientSize.Width - mdi.Width) \ 2, (mdi.ClientSize.Height - mdi.Height) \ 2)
+            End Get
+        End Property
+
+        Protected Overrides Sub OnLayout(ByVal e As LayoutEventArgs)
+            MyBase.OnLayout(e)
+            Dim mdi = MdiClientDavor()
+            If mdi Is Nothing OrElse DisplayingContents.Count = 0 Then Exit Sub
+            If myMdiClient Is Nothing Then
+                myMdiClient = mdi
+                AddHandler mdi.DockChanged, AddressOf MdiClientGefuellt
+            End If
+            Dim formular = DockPanel.Parent
+            Dim ziel = formular.RectangleToClient(RectangleToScreen(MyBase.ContentRectangle))
+            If mdi.Dock <> DockStyle.None Then
+                mdi.Dock = DockStyle.None
+                ' Mono übernimmt dabei nur die zuletzt gesetzten Maße, ohne das Fenster zu verschieben; über Empty
+                ' kommt es an seinen Platz. Beim Layout des MDI-Clients setzt die Bibliothek das aktive Dokument neu.
+                mdi.Bounds = Rectangle.Empty
+                mdi.Bounds = ziel
+                mdi.PerformLayout()
+            End If
+            mdi.Bounds = ziel
+            If formular.Controls.GetChildIndex(mdi) > formular.Controls.GetChildIndex(DockPanel) Then
+                formular.Controls.SetChildIndex(mdi, formular.Controls.GetChildIndex(DockPanel))
+            End If
+            For i = 0 To DisplayingContents.Count - 1
+                Dim dokument = DisplayingContents(i).DockHandler.Form
+                RemoveHandler dokument.FormClosing, AddressOf DokumentSchliesst
+                AddHandler dokument.FormClosing, AddressOf DokumentSchliesst
+            Next
+            NurAktivesZeigen()
+        End Sub
+
+        ''' <summary>Sichtbar geworden, stellt die Bibliothek den MDI-Client wieder auf DockStyle.Fill.</summary>
+        Private Sub MdiClientGefuellt(ByVal sender As Object, ByVal e As EventArgs)
+            If myMdiClient.Dock <> DockStyle.None Then PerformLayout()
+        End Sub
+
+        Protected Overrides Sub Dispose(ByVal disposing As Boolean)
+            If disposing AndAlso myMdiClient IsNot Nothing Then RemoveHandler myMdiClient.DockChanged, AddressOf MdiClientGefuellt
+            MyBase.Dispose(disposing)
+        End Sub
+
+        ''' <summary>
+        ''' Schließt sich ein MDI-Kindfenster, gibt Monos MDI-Client es frei und liest danach dessen MdiParent,
+        ''' den die Bibliothek beim Freigeben schon gelöscht hat (NullReferenceException, danach endet das
+        ''' Programm). Aus dem MDI-Client genommen, bevor es sich schließt, läuft dieser Weg nicht.
+        ''' </summary>
+        Private Sub DokumentSchliesst(ByVal sender As Object, ByVal e As FormClosingEventArgs)
+            Dim dokument = CType(sender, Form)
+            If Not e.Cancel AndAlso dokument.Parent IsNot Nothing Then dokument.Parent.Controls.Remove(dokument)
+        End Sub
+
+        ''' <summary>
+        ''' Die Bibliothek schiebt die übrigen Dokumente links aus dem MDI-Client hinaus, wofür Monos MDI-Client
+        ''' Rollbalken zeigt; sie sind darum unsichtbar. Das aktive zuerst sichtbar, damit Mono beim Verbergen der
+        ''' anderen kein drittes aktiviert; Monos ActiveMdiChild ist das vorderste sichtbare. (DisplayingContents
+        ''' zählt nur über den Index.)
+        ''' </summary>
+        Public Sub NurAktivesZeigen()
+            If MdiClientDavor() Is Nothing OrElse ActiveContent Is Nothing Then Exit Sub
+            Dim aktiv = ActiveContent.DockHandler.Form
+            If Not aktiv.Visible Then
+                ' Mono meldet Deactivate und Activated nur, wenn beim Aktivieren das bisherige Dokument vorn
+                ' liegt; die Bibliothek hat aber schon das neue nach vorn geholt.
+                For i = 0 To DisplayingContents.Count - 1
+                    If DisplayingContents(i).DockHandler.Form.Visible Then DisplayingContents(i).DockHandler.Form.BringToFront()
+                Next
+                aktiv.Visible = True
+            End If
+            For i = 0 To DisplayingContents.Count - 1
+                If DisplayingContents(i) IsNot ActiveContent Then DisplayingContents(i).DockHandler.Form.Visible = False
+            Next
+        End Sub
+    End Class
 
     ''' <summary>Reiterleiste eines Bereichs: oben bei Dokumenten (mit Schließen-Knopf rechts), unten bei Werkzeugfenstern.</summary>
     Private Class Reiterleiste
@@ -185,6 +322,9 @@ Public Class EinfachesDockThema
         End Function
 
         Protected Overrides Sub OnRefreshChanges()
+            ' Ein anderes aktives Dokument meldet die Pane bei DockingMdi nur hierher, ohne Layout.
+            Dim bereich = TryCast(DockPane, Bereich)
+            If bereich IsNot Nothing Then bereich.NurAktivesZeigen()
             Invalidate()
         End Sub
 
