@@ -160,7 +160,7 @@ Public Class FShop_Script
                     Case "RW"
                         TBScript.Text &= GetColorTagBeginFromColor(myShop.Colors.Uniques.Name)
                         fColorLast = GetColorTagBeginFromColor(myShop.Colors.Uniques.Name)
-                        _ShopStatsAlignment = myShop.Layout.LayoutUniques.StatsAlignment
+                        _ShopStatsAlignment = myShop.Layout.LayoutRWs.StatsAlignment
                     Case "Grün"
                         TBScript.Text &= GetColorTagBeginFromColor(myShop.Colors.Sets.Name)
                         fColorLast = GetColorTagBeginFromColor(myShop.Colors.Sets.Name)
@@ -471,7 +471,7 @@ Public Class FShop_Script
 
                 Case "Grün"
                     myMli = GetColorTagBeginFromColor(myShop.Colors.Sets.Stats) & myMli & "[/COLOR]"
-                    If myShop.Layout.LinkUniqueItems Then
+                    If myShop.Layout.LinkSetItems Then
                         myName = "[SET]" & myItem.Name & "[/SET]"
                     Else
                         myName = GetColorTagBeginFromColor(myShop.Colors.Sets.Name) & myItem.Name & "[/COLOR]"
