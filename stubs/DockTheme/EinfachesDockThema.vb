@@ -183,9 +183,9 @@ Public Class EinfachesDockThema
             Dim ziel = formular.RectangleToClient(RectangleToScreen(MyBase.ContentRectangle))
             If mdi.Dock <> DockStyle.None Then
                 mdi.Dock = DockStyle.None
-                ' Mono übernimmt dabei nur die zuletzt gesetzten Maße, ohne das Fenster zu verschieben; über Empty
+                ' Mono übernimmt dabei nur die zuletzt gesetzten Maße, ohne das Fenster zu verschieben; über andere
                 ' kommt es an seinen Platz. Beim Layout des MDI-Clients setzt die Bibliothek das aktive Dokument neu.
-                mdi.Bounds = Rectangle.Empty
+                mdi.Bounds = New Rectangle(ziel.X, ziel.Y, ziel.Width + 1, ziel.Height)
                 mdi.Bounds = ziel
                 mdi.PerformLayout()
             End If
