@@ -142,7 +142,7 @@ Public Class FShop_Items
 
     Private Sub DGVShopItems_SelectionChanged(sender As Object, e As EventArgs) Handles DGVShopItems.SelectionChanged
         Dim tmp As DataGridViewRow
-        ' Any selected cell selects its whole row, so SelectedRows in MouseDown covers every row
+        ' Any selected cell selects its whole row, so SelectedRows in MouseMove covers every row
         ' the user touched.
         For Each cell As DataGridViewCell In DGVShopItems.SelectedCells
             tmp = DGVShopItems.Rows(cell.RowIndex)
@@ -152,7 +152,9 @@ Public Class FShop_Items
 
     End Sub
 
-    Private Sub DGVShopItems_MouseDown(sender As Object, e As MouseEventArgs) Handles DGVShopItems.MouseDown
+    ' Das Ziehen beginnt erst beim Bewegen mit gedrückter Taste: Unter Mono endet ein DoDragDrop schon beim
+    ' bloßen Klick mit einem Drop, zuweilen mit den Items des vorigen Ziehens.
+    Private Sub DGVShopItems_MouseMove(sender As Object, e As MouseEventArgs) Handles DGVShopItems.MouseMove
 
         Dim DGVRow As DataGridViewRow
         ' Source type Shop and this shop's ID let the drop target find and remove the items here.

@@ -31,7 +31,8 @@ Public Class FShop_VerfuegbareItems
         Next
     End Sub
 
-    Private Sub DGVVerfuegbareItems_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles DGVVerfuegbareItems.MouseDown
+    ' Das Ziehen beginnt erst beim Bewegen mit gedrückter Taste (siehe FShop_Items).
+    Private Sub DGVVerfuegbareItems_MouseMove(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles DGVVerfuegbareItems.MouseMove
         ' FromID stays 0 because the source is this list, not a shop.
         Dim dragdropitem As New clsDragDropItem(clsDragDropItem.enuFromType.VerfuegbareItems, 0)
         If e.Button = Windows.Forms.MouseButtons.Left Then
