@@ -16,6 +16,9 @@ Public Class FShop_Items
 
         Dim myItem As clsItem
         Dim tmpRow As DataGridViewRow
+        ' Mono: Rows.Clear mit noch gewählten Zeilen lässt diese (über SelectionChanged wieder gewählt) in der
+        ' Auswahl, und das nächste Clear scheitert an ihnen.
+        DGVShopItems.ClearSelection()
         DGVShopItems.Rows.Clear()
         ' Columns are created on the first load only; later calls reuse them.
         If DGVShopItems.Columns.Count = 0 Then

@@ -105,6 +105,8 @@ Public Class FShop_VerfuegbareItems
         Dim Verfügbar, statusok As Boolean
         statusok = True
 
+        ' Mono: siehe FShop_Items.LoadItems.
+        DGVVerfuegbareItems.ClearSelection()
         DGVVerfuegbareItems.Rows.Clear()
         ' Columns are created on the first load only; later loads just replace the rows.
         If DGVVerfuegbareItems.Columns.Count = 0 Then
