@@ -11,6 +11,7 @@ Public Class FShop_Script
         InitializeComponent()
 
         ' Fügen Sie Initialisierungen nach dem InitializeComponent()-Aufruf hinzu.
+        TBScript.ContextMenu = Nothing ' Mono gibt jeder TextBox ein eigenes Menü, das sonst vor CMSScript kommt
         myShop = Shop
         myfrmMain = frmMain
 
@@ -97,16 +98,18 @@ Public Class FShop_Script
             End If
         End If
 
-        TBScript.Clear()
+        ' Gesammelt und erst am Ende in TBScript gesetzt: Mono legt bei jeder Zuweisung an Text die ganze
+        ' TextBox neu an, Stück für Stück angehängt dauert schon ein kleiner Shop eine Minute.
+        Dim myScript As String = ""
 
-        TBScript.Text &= GetColorTagBeginFromColor(myShop.Colors.Allgemein.Standard)
-        TBScript.Text &= myShop.Einleitung
-        TBScript.Text &= "[/COLOR]"
+        myScript &= GetColorTagBeginFromColor(myShop.Colors.Allgemein.Standard)
+        myScript &= myShop.Einleitung
+        myScript &= "[/COLOR]"
 
-        TBScript.Text &= NewLine
+        myScript &= NewLine
         ' This size tag stays open over all items and is closed after the last one.
-        TBScript.Text &= "[size=4]"
-        TBScript.Text &= NewLine
+        myScript &= "[size=4]"
+        myScript &= NewLine
 
         For Each myItem As clsItem In myShop.Items
 
@@ -152,49 +155,49 @@ Public Class FShop_Script
 
                 Select Case myItem.Color
                     Case "Gold"
-                        TBScript.Text &= GetColorTagBeginFromColor(myShop.Colors.Uniques.Name)
+                        myScript &= GetColorTagBeginFromColor(myShop.Colors.Uniques.Name)
                         fColorLast = GetColorTagBeginFromColor(myShop.Colors.Uniques.Name)
                         ' The stats alignment chosen here carries on for all following items until
                         ' the next colour heading.
                         _ShopStatsAlignment = myShop.Layout.LayoutUniques.StatsAlignment
                     Case "RW"
-                        TBScript.Text &= GetColorTagBeginFromColor(myShop.Colors.Uniques.Name)
+                        myScript &= GetColorTagBeginFromColor(myShop.Colors.Uniques.Name)
                         fColorLast = GetColorTagBeginFromColor(myShop.Colors.Uniques.Name)
                         _ShopStatsAlignment = myShop.Layout.LayoutRWs.StatsAlignment
                     Case "Grün"
-                        TBScript.Text &= GetColorTagBeginFromColor(myShop.Colors.Sets.Name)
+                        myScript &= GetColorTagBeginFromColor(myShop.Colors.Sets.Name)
                         fColorLast = GetColorTagBeginFromColor(myShop.Colors.Sets.Name)
                         _ShopStatsAlignment = myShop.Layout.LayoutSets.StatsAlignment
                     Case "Gelb"
-                        TBScript.Text &= GetColorTagBeginFromColor(myShop.Colors.Rares.Name)
+                        myScript &= GetColorTagBeginFromColor(myShop.Colors.Rares.Name)
                         fColorLast = GetColorTagBeginFromColor(myShop.Colors.Rares.Name)
                         _ShopStatsAlignment = myShop.Layout.LayoutRares.StatsAlignment
                     Case "Blau"
-                        TBScript.Text &= GetColorTagBeginFromColor(myShop.Colors.Magics.Name)
+                        myScript &= GetColorTagBeginFromColor(myShop.Colors.Magics.Name)
                         fColorLast = GetColorTagBeginFromColor(myShop.Colors.Magics.Name)
                         _ShopStatsAlignment = myShop.Layout.LayoutMagics.StatsAlignment
                     Case "Grau"
-                        TBScript.Text &= GetColorTagBeginFromColor(myShop.Colors.Graue.Name)
+                        myScript &= GetColorTagBeginFromColor(myShop.Colors.Graue.Name)
                         fColorLast = GetColorTagBeginFromColor(myShop.Colors.Graue.Name)
                         _ShopStatsAlignment = myShop.Layout.LayoutGraue.StatsAlignment
                     Case "Weiss"
-                        TBScript.Text &= GetColorTagBeginFromColor(myShop.Colors.Weisse.Name)
+                        myScript &= GetColorTagBeginFromColor(myShop.Colors.Weisse.Name)
                         fColorLast = GetColorTagBeginFromColor(myShop.Colors.Weisse.Name)
                         _ShopStatsAlignment = myShop.Layout.LayoutWeisse.StatsAlignment
                     Case "Orange"
-                        TBScript.Text &= GetColorTagBeginFromColor(myShop.Colors.Crafted.Name)
+                        myScript &= GetColorTagBeginFromColor(myShop.Colors.Crafted.Name)
                         fColorLast = GetColorTagBeginFromColor(myShop.Colors.Crafted.Name)
                         _ShopStatsAlignment = myShop.Layout.LayoutCrafted.StatsAlignment
                 End Select
 
                 If myShop.Layout.SortItemsColor Then
-                    TBScript.Text &= NewLine
+                    myScript &= NewLine
                     ' The anchor name is the colour word, which the [sprung=...] entries in both
                     ' indexes must match.
-                    TBScript.Text &= "[anker=" & myItem.Color & "]" & NewLine & "[/anker]"
-                    TBScript.Text &= myShop.InhaltE1.Replace("[InhE1]", "----- " & myItem.Color & " -----")
-                    TBScript.Text &= "[/COLOR]"
-                    TBScript.Text &= NewLine
+                    myScript &= "[anker=" & myItem.Color & "]" & NewLine & "[/anker]"
+                    myScript &= myShop.InhaltE1.Replace("[InhE1]", "----- " & myItem.Color & " -----")
+                    myScript &= "[/COLOR]"
+                    myScript &= NewLine
                     ' The short index lists colours only. The long index also gets set and type
                     ' entries below.
                     sinhaltShort = sinhaltShort & "[sprung=" & myItem.Color & "]" & fColorLast & myShop.InhaltE1.Replace("[InhE1]", "----- " & myItem.Color & " -----") & "[/color][/sprung]"
@@ -203,7 +206,7 @@ Public Class FShop_Script
                     sinhaltLong = sinhaltLong & "[sprung=" & myItem.Color & "]" & fColorLast & myShop.InhaltE1.Replace("[InhE1]", "----- " & myItem.Color & " -----") & "[/color][/sprung]"
                     sinhaltLong = sinhaltLong & NewLine
                 Else
-                    TBScript.Text &= "[/COLOR]"
+                    myScript &= "[/COLOR]"
                 End If
 
             End If
@@ -237,12 +240,12 @@ Public Class FShop_Script
 
                         If MinLevel < LLPvPBreakpoint + 1 And LLPvPBreakpoint > curMinLevel Then
 
-                            TBScript.Text &= NewLine
-                            TBScript.Text &= NewLine
-                            TBScript.Text &= GetColorTagBeginFromColor(myShop.Colors.Allgemein.Standard)
-                            TBScript.Text &= "[size=4][B]----- max. Stufe: " & CStr(LLPvPBreakpoint) & " -----[/B][/SIZE]"
-                            TBScript.Text &= "[/COLOR]"
-                            TBScript.Text &= NewLine
+                            myScript &= NewLine
+                            myScript &= NewLine
+                            myScript &= GetColorTagBeginFromColor(myShop.Colors.Allgemein.Standard)
+                            myScript &= "[size=4][B]----- max. Stufe: " & CStr(LLPvPBreakpoint) & " -----[/B][/SIZE]"
+                            myScript &= "[/COLOR]"
+                            myScript &= NewLine
 
                             curMinLevel = LLPvPBreakpoint
                             Exit For
@@ -250,12 +253,12 @@ Public Class FShop_Script
                             ' Items above the last breakpoint get one "größer Stufe" heading. The
                             ' breakpoint list must not be empty here.
                             If MinLevel > FMain.LLPvPBreakpoints(FMain.LLPvPBreakpoints.Count - 1) Then
-                                TBScript.Text &= NewLine
-                                TBScript.Text &= NewLine
-                                TBScript.Text &= GetColorTagBeginFromColor(myShop.Colors.Allgemein.Standard)
-                                TBScript.Text &= "[size=4][B]----- größer Stufe: " & CStr(FMain.LLPvPBreakpoints(FMain.LLPvPBreakpoints.Count - 1)) & " -----[/B][/SIZE]"
-                                TBScript.Text &= "[/COLOR]"
-                                TBScript.Text &= NewLine
+                                myScript &= NewLine
+                                myScript &= NewLine
+                                myScript &= GetColorTagBeginFromColor(myShop.Colors.Allgemein.Standard)
+                                myScript &= "[size=4][B]----- größer Stufe: " & CStr(FMain.LLPvPBreakpoints(FMain.LLPvPBreakpoints.Count - 1)) & " -----[/B][/SIZE]"
+                                myScript &= "[/COLOR]"
+                                myScript &= NewLine
 
                                 ' 99 keeps further items of this colour from opening another level
                                 ' heading.
@@ -277,10 +280,10 @@ Public Class FShop_Script
 
                         mySetname = mySetAndUniqueItem.Setname
 
-                        TBScript.Text &= "[anker=" & mySetname & "]" & NewLine & "[/anker]"
-                        TBScript.Text &= GetColorTagBeginFromColor(myShop.Colors.Sets.Name)
-                        TBScript.Text &= myShop.InhaltE2.Replace("[InhE2]", mySetname & "[/COLOR]")
-                        TBScript.Text &= NewLine
+                        myScript &= "[anker=" & mySetname & "]" & NewLine & "[/anker]"
+                        myScript &= GetColorTagBeginFromColor(myShop.Colors.Sets.Name)
+                        myScript &= myShop.InhaltE2.Replace("[InhE2]", mySetname & "[/COLOR]")
+                        myScript &= NewLine
 
                         sinhaltLong = sinhaltLong & "[sprung=" & mySetname & "]" & fColorLast & myShop.InhaltE2.Replace("[InhE2]", mySetname) & "[/color][/sprung]"
                         sinhaltLong = sinhaltLong & NewLine
@@ -301,42 +304,42 @@ Public Class FShop_Script
 
                         Select Case myItem.Color
                             Case "Gold"
-                                TBScript.Text &= GetColorTagBeginFromColor(myShop.Colors.Uniques.Name)
+                                myScript &= GetColorTagBeginFromColor(myShop.Colors.Uniques.Name)
                             Case "RW"
-                                TBScript.Text &= GetColorTagBeginFromColor(myShop.Colors.Uniques.Name)
+                                myScript &= GetColorTagBeginFromColor(myShop.Colors.Uniques.Name)
                             Case "Grün"
-                                TBScript.Text &= GetColorTagBeginFromColor(myShop.Colors.Sets.Name)
+                                myScript &= GetColorTagBeginFromColor(myShop.Colors.Sets.Name)
                             Case "Gelb"
-                                TBScript.Text &= GetColorTagBeginFromColor(myShop.Colors.Rares.Name)
+                                myScript &= GetColorTagBeginFromColor(myShop.Colors.Rares.Name)
                             Case "Blau"
-                                TBScript.Text &= GetColorTagBeginFromColor(myShop.Colors.Magics.Name)
+                                myScript &= GetColorTagBeginFromColor(myShop.Colors.Magics.Name)
                             Case "Grau"
-                                TBScript.Text &= GetColorTagBeginFromColor(myShop.Colors.Graue.Name)
+                                myScript &= GetColorTagBeginFromColor(myShop.Colors.Graue.Name)
                             Case "Weiss"
-                                TBScript.Text &= GetColorTagBeginFromColor(myShop.Colors.Weisse.Name)
+                                myScript &= GetColorTagBeginFromColor(myShop.Colors.Weisse.Name)
                             Case "Orange"
-                                TBScript.Text &= GetColorTagBeginFromColor(myShop.Colors.Crafted.Name)
+                                myScript &= GetColorTagBeginFromColor(myShop.Colors.Crafted.Name)
                         End Select
 
                     Else
-                        TBScript.Text &= GetColorTagBeginFromColor(myShop.Colors.Allgemein.Standard)
+                        myScript &= GetColorTagBeginFromColor(myShop.Colors.Allgemein.Standard)
                     End If
 
                     ' The anchor uses "- eth" for ethereal types. The long index gets the same
                     ' shortening only in the Long2Short branch.
-                    TBScript.Text &= "[anker=" & myItem.Color & myType.Replace("- Ätherisch", "- eth") & "]" & NewLine & "[/anker]"
+                    myScript &= "[anker=" & myItem.Color & myType.Replace("- Ätherisch", "- eth") & "]" & NewLine & "[/anker]"
 
                     ' For VB strings, = Nothing is also true for "". Such items get the heading
                     ' "Unbekannt" but no long-index entry.
                     If myType = Nothing Then
-                        TBScript.Text &= myShop.InhaltE2.Replace("[InhE2]", "Unbekannt")
+                        myScript &= myShop.InhaltE2.Replace("[InhE2]", "Unbekannt")
                     Else
-                        TBScript.Text &= myShop.InhaltE2.Replace("[InhE2]", myType)
+                        myScript &= myShop.InhaltE2.Replace("[InhE2]", myType)
                         sinhaltLong = sinhaltLong & "[sprung=" & myItem.Color & myType & "]" & fColorLast & myShop.InhaltE2.Replace("[InhE2]", myType) & "[/color][/sprung]"
                         sinhaltLong = sinhaltLong & NewLine
                     End If
-                    TBScript.Text &= "[/COLOR]"
-                    TBScript.Text &= NewLine
+                    myScript &= "[/COLOR]"
+                    myScript &= NewLine
 
                 End If
 
@@ -536,20 +539,20 @@ Public Class FShop_Script
 
             ' ":new:" marks items newer than the date picked in the shop window.
             If FShop.NeuFunktion And FShop.frmShop.DateTimePicker.Value < myItem.Timestamp Then
-                TBScript.Text &= ":new:"
+                myScript &= ":new:"
             End If
-            TBScript.Text &= myLayout
+            myScript &= myLayout
             ' A tab after each item marks a safe place to split the post. All tabs are removed
             ' again once any splits are inserted.
-            TBScript.Text &= vbTab
-            TBScript.Text &= NewLine
+            myScript &= vbTab
+            myScript &= NewLine
         Next
 
-        TBScript.Text &= "[/SIZE]"
-        TBScript.Text &= NewLine
-        TBScript.Text &= GetColorTagBeginFromColor(myShop.Colors.Allgemein.Standard)
-        TBScript.Text &= myShop.Anhang
-        TBScript.Text &= "[/COLOR]"
+        myScript &= "[/SIZE]"
+        myScript &= NewLine
+        myScript &= GetColorTagBeginFromColor(myShop.Colors.Allgemein.Standard)
+        myScript &= myShop.Anhang
+        myScript &= "[/COLOR]"
       
         Dim myTextArray As String() 'Auffangarray für Ersetzungsliste
 
@@ -561,13 +564,13 @@ Public Class FShop_Script
 
             'Long2Short Datei gefunden
 
-            TBScript.Text = TBScript.Text.Replace(" bis ", "-")
+            myScript = myScript.Replace(" bis ", "-")
             ' Now is turned into text with the current culture's date format.
-            TBScript.Text = TBScript.Text.Replace("[Timestamp]", Now)
-            TBScript.Text = TBScript.Text.Replace("[InhaltShort]", sinhaltShort)
+            myScript = myScript.Replace("[Timestamp]", Now)
+            myScript = myScript.Replace("[InhaltShort]", sinhaltShort)
             ' Shortening "- Ätherisch" makes the long index's jump targets match the anchors built
             ' with "- eth".
-            TBScript.Text = TBScript.Text.Replace("[InhaltLong]", sinhaltLong.Replace("- Ätherisch", "- eth"))
+            myScript = myScript.Replace("[InhaltLong]", sinhaltLong.Replace("- Ätherisch", "- eth"))
 
             'Read Long2Short
             Dim myReader As New System.Xml.XmlTextReader(Application.StartupPath & Path.DirectorySeparatorChar & "Long2ShortTxt.xml")
@@ -598,7 +601,7 @@ Public Class FShop_Script
                     ' Each line is "pattern=replacement". The left side is a case-insensitive
                     ' regular expression, so special characters need escaping. Text after a second
                     ' "=" is dropped, and a non-empty line without "=" throws.
-                    TBScript.Text = Regex.Replace(TBScript.Text, myTextArray(0).Trim, myTextArray(1).Trim, RegexOptions.IgnoreCase)
+                    myScript = Regex.Replace(myScript, myTextArray(0).Trim, myTextArray(1).Trim, RegexOptions.IgnoreCase)
 
                 End If
 
@@ -609,10 +612,10 @@ Public Class FShop_Script
             If System.IO.File.Exists(Application.StartupPath & Path.DirectorySeparatorChar & "LongTxt.xml") And Not myShop.Layout.Long2Short Then
                 'Long Datei gefunden
 
-                TBScript.Text = TBScript.Text.Replace(" bis ", "-")
-                TBScript.Text = TBScript.Text.Replace("[Timestamp]", Now)
-                TBScript.Text = TBScript.Text.Replace("[InhaltShort]", sinhaltShort)
-                TBScript.Text = TBScript.Text.Replace("[InhaltLong]", sinhaltLong)
+                myScript = myScript.Replace(" bis ", "-")
+                myScript = myScript.Replace("[Timestamp]", Now)
+                myScript = myScript.Replace("[InhaltShort]", sinhaltShort)
+                myScript = myScript.Replace("[InhaltLong]", sinhaltLong)
 
                 'Read Long
                 Dim myReader As New System.Xml.XmlTextReader(Application.StartupPath & Path.DirectorySeparatorChar & "LongTxt.xml")
@@ -633,7 +636,7 @@ Public Class FShop_Script
                         'splitte Suchen=Ersetzen
                         myTextArray = myReplace.Split(New Char() {"="})
                         ' Same "pattern=replacement" rules as in the Long2Short branch.
-                        TBScript.Text = Regex.Replace(TBScript.Text, myTextArray(0).Trim, myTextArray(1).Trim, RegexOptions.IgnoreCase)
+                        myScript = Regex.Replace(myScript, myTextArray(0).Trim, myTextArray(1).Trim, RegexOptions.IgnoreCase)
 
                     End If
 
@@ -644,7 +647,7 @@ Public Class FShop_Script
         ' Length limit per post, in characters.
         Dim fMax As Integer = 70000
 
-        If TBScript.Text.Length > fMax Then
+        If myScript.Length > fMax Then
             Dim posStart As Integer = 0
             Dim pos As Integer = 0
             Dim posLast As Integer = 0
@@ -653,14 +656,14 @@ Public Class FShop_Script
             Dim NewLevel As New ArrayList
             ' Number of breaks to insert is the length divided by the limit, rounded down. For
             ' example, 150000 / 70000 gives 2 breaks and so 3 parts.
-            factor = CInt(Int(TBScript.Text.Length / fMax))
+            factor = CInt(Int(myScript.Length / fMax))
             For i As Integer = 1 To factor
                 ' Walks on tab by tab until a tab lies more than fMax past the previous break. The
                 ' break then goes just after the tab before it, so each part ends at an item
                 ' boundary and stays within the limit.
                 Do
                     posStart = pos + 1
-                    pos = TBScript.Text.IndexOf(vbTab, posStart)
+                    pos = myScript.IndexOf(vbTab, posStart)
                 Loop Until pos > posLast + fMax OrElse pos = -1
                 ' No tab lies far enough on, so the rest fits and no further break is needed.
                 If pos = -1 Then Exit For
@@ -674,14 +677,14 @@ Public Class FShop_Script
             For Each pos In NewLevel
                 ' The open [size=4] is closed before each break and reopened after it, so every
                 ' part can be posted on its own.
-                TBScript.Text = TBScript.Text.Insert(pos, vbNewLine & "[/SIZE]" & vbNewLine & "--------------------- Ab hier bitte neues Posting beginnen! ---------------------" & vbNewLine & "[size=4]" & vbNewLine)
+                myScript = myScript.Insert(pos, vbNewLine & "[/SIZE]" & vbNewLine & "--------------------- Ab hier bitte neues Posting beginnen! ---------------------" & vbNewLine & "[size=4]" & vbNewLine)
             Next
 
             MsgBox("Die eingestellte Grenze von " & fMax & " Zeichen wurde überschritten." & vbNewLine & "Das Skript wurde in " & factor + 1 & " Teile unterteilt.")
         End If
 
         'Alle temp. Tabs entfernen
-        TBScript.Text = TBScript.Text.Replace(vbTab, "")
+        TBScript.Text = myScript.Replace(vbTab, "")
 
     End Sub
 
