@@ -223,24 +223,25 @@ Public Class EinfachesDockThema
 
         ''' <summary>
         ''' Die Bibliothek schiebt die übrigen Dokumente links aus dem MDI-Client hinaus, wofür Monos MDI-Client
-        ''' Rollbalken zeigt; sie sind darum unsichtbar. Das aktive zuerst sichtbar, damit Mono beim Verbergen der
-        ''' anderen kein drittes aktiviert; Monos ActiveMdiChild ist das vorderste sichtbare. (DisplayingContents
-        ''' zählt nur über den Index.)
+        ''' Rollbalken zeigt; sie sind darum unsichtbar, und Monos ActiveMdiChild ist das vorderste sichtbare.
+        ''' Deactivate des bisherigen und Activated des neuen meldet Mono nur, wenn beim Aktivieren das bisherige
+        ''' vorn liegt und das aktive Steuerelement des Formulars ist; die Bibliothek hat aber schon das neue nach
+        ''' vorn geholt, und ein Klick auf den Reiter lässt den Fokus im DockPanel. (DisplayingContents zählt nur
+        ''' über den Index.)
         ''' </summary>
         Public Sub NurAktivesZeigen()
             If MdiClientDavor() Is Nothing OrElse ActiveContent Is Nothing Then Exit Sub
             Dim aktiv = ActiveContent.DockHandler.Form
-            If Not aktiv.Visible Then
-                ' Mono meldet Deactivate und Activated nur, wenn beim Aktivieren das bisherige Dokument vorn
-                ' liegt; die Bibliothek hat aber schon das neue nach vorn geholt.
-                For i = 0 To DisplayingContents.Count - 1
-                    If DisplayingContents(i).DockHandler.Form.Visible Then DisplayingContents(i).DockHandler.Form.BringToFront()
-                Next
-                aktiv.Visible = True
-            End If
             For i = 0 To DisplayingContents.Count - 1
-                If DisplayingContents(i) IsNot ActiveContent Then DisplayingContents(i).DockHandler.Form.Visible = False
+                Dim bisher = DisplayingContents(i).DockHandler.Form
+                If bisher IsNot aktiv AndAlso bisher.Visible Then
+                    bisher.BringToFront()
+                    CType(DockPanel.Parent, Form).ActiveControl = bisher
+                    If aktiv.Visible Then aktiv.Activate() Else aktiv.Visible = True
+                    bisher.Visible = False
+                End If
             Next
+            aktiv.Visible = True
         End Sub
     End Class
 
