@@ -17,6 +17,8 @@ Public Class FSuche
     Private Sub TSSuche_Resize(sender As Object, e As System.EventArgs) Handles TSSuche.Resize
         If Me Is Nothing = False Then
             TSTBSearch.Width = TSSuche.ClientSize.Width - TSBSearch.Width - 20
+            ' Mono legt die Leiste nach der bevorzugten Größe des Textfelds an (der seines Texts), trotz AutoSize = False.
+            TSTBSearch.TextBox.MinimumSize = TSTBSearch.Size
         End If
     End Sub
 
