@@ -42,12 +42,13 @@ Public Class clsRWItem
                         Exit For
                     End If
 
-                    ' The range runs from the first "[" to the last "]", brackets included. Lines
-                    ' mentioning "Repariert Haltbarkeit" never count as variable.
+                    ' The range runs from the first "[" to the last "]", without the brackets (they
+                    ' are added below, as for the unbracketed ranges). Lines mentioning "Repariert
+                    ' Haltbarkeit" never count as variable.
                     If myVariableStat.Contains("[") And myVariableStat.Contains("]") And Not myVariableStat.Contains("Repariert Haltbarkeit") Then
                         myIstVariabel = True
 
-                        myGefundenerStat = myVariableStat.Substring(myVariableStat.IndexOf("["), myVariableStat.LastIndexOf("]") - myVariableStat.IndexOf("[") + 1)
+                        myGefundenerStat = myVariableStat.Substring(myVariableStat.IndexOf("[") + 1, myVariableStat.LastIndexOf("]") - myVariableStat.IndexOf("[") - 1)
                     ElseIf myVariableStat.Contains("pro Level") Or myVariableStat.Contains("Tritt Schaden") Then
 
                     Else

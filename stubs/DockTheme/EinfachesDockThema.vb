@@ -167,7 +167,9 @@ Public Class EinfachesDockThema
             Get
                 Dim mdi = MdiClientDavor()
                 If mdi Is Nothing Then Return MyBase.ContentRectangle
-                Return Rectangle.Inflate(MyBase.ContentRectangle, (mdi.ClientSize.Width - mdi.Width) \ 2, (mdi.ClientSize.Height - mdi.Height) \ 2)
+                Dim r = Rectangle.Inflate(MyBase.ContentRectangle, (mdi.ClientSize.Width - mdi.Width) \ 2, (mdi.ClientSize.Height - mdi.Height) \ 2)
+                ' Nie kleiner als leer: ein Formular mit negativer Größe lässt Monos GDI+ beim Zeichnen scheitern.
+                Return New Rectangle(r.Location, New Size(Math.Max(0, r.Width), Math.Max(0, r.Height)))
             End Get
         End Property
 
@@ -181,6 +183,7 @@ Public Class EinfachesDockThema
             End If
             Dim formular = DockPanel.Parent
             Dim ziel = formular.RectangleToClient(RectangleToScreen(MyBase.ContentRectangle))
+            ziel.Size = New Size(Math.Max(0, ziel.Width), Math.Max(0, ziel.Height))
             If mdi.Dock <> DockStyle.None Then
                 mdi.Dock = DockStyle.None
                 ' Mono übernimmt dabei nur die zuletzt gesetzten Maße, ohne das Fenster zu verschieben; über andere
@@ -218,7 +221,9 @@ Public Class EinfachesDockThema
         ''' </summary>
         Private Sub DokumentSchliesst(ByVal sender As Object, ByVal e As FormClosingEventArgs)
             Dim dokument = CType(sender, Form)
-            If Not e.Cancel AndAlso dokument.Parent IsNot Nothing Then dokument.Parent.Controls.Remove(dokument)
+            If e.Cancel OrElse dokument.Parent Is Nothing Then Exit Sub
+            dokument.Visible = False
+            dokument.Parent.Controls.Remove(dokument)
         End Sub
 
         ''' <summary>
