@@ -231,22 +231,32 @@ Public Class EinfachesDockThema
         ''' Rollbalken zeigt; sie sind darum unsichtbar, und Monos ActiveMdiChild ist das vorderste sichtbare.
         ''' Deactivate des bisherigen und Activated des neuen meldet Mono nur, wenn beim Aktivieren das bisherige
         ''' vorn liegt und das aktive Steuerelement des Formulars ist; die Bibliothek hat aber schon das neue nach
-        ''' vorn geholt, und ein Klick auf den Reiter lässt den Fokus im DockPanel. (DisplayingContents zählt nur
-        ''' über den Index.)
+        ''' vorn geholt, und ein Klick auf den Reiter lässt den Fokus im DockPanel. Sichtbar werden und Verbergen
+        ''' aktivieren bei Mono, ohne MdiChildActivate auszulösen (das die Bibliothek hierher zurückführte).
+        ''' (DisplayingContents zählt nur über den Index.) Senkrechte ToolStrips ordnet Mono nicht an, solange
+        ''' sie verborgen sind, und danach erst, wenn sich ihre Größe ändert: sie werden beim Zeigen angeordnet.
         ''' </summary>
         Public Sub NurAktivesZeigen()
             If MdiClientDavor() Is Nothing OrElse ActiveContent Is Nothing Then Exit Sub
             Dim aktiv = ActiveContent.DockHandler.Form
+            Dim warVerborgen = Not aktiv.Visible
             For i = 0 To DisplayingContents.Count - 1
                 Dim bisher = DisplayingContents(i).DockHandler.Form
                 If bisher IsNot aktiv AndAlso bisher.Visible Then
                     bisher.BringToFront()
                     CType(DockPanel.Parent, Form).ActiveControl = bisher
-                    If aktiv.Visible Then aktiv.Activate() Else aktiv.Visible = True
+                    aktiv.Visible = True
                     bisher.Visible = False
                 End If
             Next
             aktiv.Visible = True
+            If warVerborgen Then LeistenAnordnen(aktiv)
+        End Sub
+
+        Private Shared Sub LeistenAnordnen(ByVal steuerelement As Control)
+            For Each kind As Control In steuerelement.Controls
+                If TypeOf kind Is ToolStrip Then kind.PerformLayout() Else LeistenAnordnen(kind)
+            Next
         End Sub
     End Class
 
