@@ -55,7 +55,7 @@ Module ShopUmgebung
         Aufrufen(Ziel, Handler, Nothing, New DragEventArgs(New DataObject(Daten), 0, 0, 0, DragDropEffects.Move, DragDropEffects.Move))
     End Sub
 
-    Public Function Zeilen(DGV As DataGridView, Spalte As String) As List(Of String)
+    Public Function SichtbareWerte(DGV As DataGridView, Spalte As String) As List(Of String)
         Return DGV.Rows.Cast(Of DataGridViewRow).Where(Function(R) R.Visible).Select(Function(R) CStr(R.Cells(Spalte).Value)).ToList()
     End Function
 
@@ -152,14 +152,14 @@ Public Class ShopTest
 
         Fallenlassen(IA, "DGVShopItems_DragDrop", clsDragDropItem.enuFromType.VerfuegbareItems, 0, Ring)
         Assert.Equal({Ring}, A.Items)
-        Assert.DoesNotContain("Nagelring", Zeilen(V.DGVVerfuegbareItems, "Name"))
+        Assert.DoesNotContain("Nagelring", SichtbareWerte(V.DGVVerfuegbareItems, "Name"))
         Fallenlassen(IB, "DGVShopItems_DragDrop", clsDragDropItem.enuFromType.Shop, A.ID, Ring)
         Assert.Equal({Ring}, B.Items)
         Assert.Empty(A.Items)
-        Assert.Equal({"Nagelring"}, Zeilen(IB.DGVShopItems, "Name"))
+        Assert.Equal({"Nagelring"}, SichtbareWerte(IB.DGVShopItems, "Name"))
         Fallenlassen(IA, "DGVShopItems_DragDrop", clsDragDropItem.enuFromType.Shop, B.ID, Ring)
-        Assert.Equal({"Nagelring"}, Zeilen(IA.DGVShopItems, "Name"))
-        Assert.Empty(Zeilen(IB.DGVShopItems, "Name"))
+        Assert.Equal({"Nagelring"}, SichtbareWerte(IA.DGVShopItems, "Name"))
+        Assert.Empty(SichtbareWerte(IB.DGVShopItems, "Name"))
 
         IA.DGVShopItems.Item("Comment", 0).Value = "geprüft"
         Aufrufen(IA, "DGVShopItems_CellEndEdit", IA.DGVShopItems, New DataGridViewCellEventArgs(4, 0))
@@ -170,7 +170,7 @@ Public Class ShopTest
 
         Fallenlassen(V, "DGVVerfuegbareItems_DragDrop", clsDragDropItem.enuFromType.Shop, A.ID, Ring)
         Assert.Empty(A.Items)
-        Assert.Contains("Nagelring", Zeilen(V.DGVVerfuegbareItems, "Name"))
+        Assert.Contains("Nagelring", SichtbareWerte(V.DGVVerfuegbareItems, "Name"))
     End Sub
 
     <Fact>
@@ -225,11 +225,11 @@ Public Class ShopTest
 
         Suche.TSTBSearch.Text = "ring ""zu angriffswert"""
         Aufrufen(Suche, "TSBSearch_Click", Nothing, EventArgs.Empty)
-        Assert.Equal({"Nagelring"}, Zeilen(Suche.DGVSucheItems, "Name"))
-        Assert.Equal({"Alpha Laden"}, Zeilen(Suche.DGVSucheItems, "Shop"))
+        Assert.Equal({"Nagelring"}, SichtbareWerte(Suche.DGVSucheItems, "Name"))
+        Assert.Equal({"Alpha Laden"}, SichtbareWerte(Suche.DGVSucheItems, "Shop"))
         Suche.TSTBSearch.Text = """alpha laden"""
         Aufrufen(Suche, "TSBSearch_Click", Nothing, EventArgs.Empty)
-        Assert.Equal({"Shop"}, Zeilen(Suche.DGVSucheItems, "Object-Type"))
+        Assert.Equal({"Shop"}, SichtbareWerte(Suche.DGVSucheItems, "Object-Type"))
     End Sub
 
     <Fact>
@@ -240,8 +240,8 @@ Public Class ShopTest
         Pumpen()
         Aufrufen(S, "FilterToolStripMenuItem_Click", Nothing, EventArgs.Empty)
         My.Forms.FShop_Filter.TBFilter.Text = "weiss"
-        Assert.Equal({"El-Rune"}, Zeilen(V.DGVVerfuegbareItems, "Name"))
+        Assert.Equal({"El-Rune"}, SichtbareWerte(V.DGVVerfuegbareItems, "Name"))
         My.Forms.FShop_Filter.Close()
-        Assert.Equal({"Nagelring", "El-Rune"}, Zeilen(V.DGVVerfuegbareItems, "Name"))
+        Assert.Equal({"Nagelring", "El-Rune"}, SichtbareWerte(V.DGVVerfuegbareItems, "Name"))
     End Sub
 End Class
