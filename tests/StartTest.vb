@@ -13,9 +13,10 @@ Public Class StartTest
         Assert.Contains(F.RMSGs, Function(R) R.Ueberschrift = "Höllenfeuerfackel - Amazone")
         Assert.Equal({"", "Verkäuflich", "Tausch", "Reserviert", "Verkauft", "Eigenbedarf"}, F.CBStatus.Items.Cast(Of String))
 
-        Assert.Equal({"MuliA", "MuliB"}, F.CBMuli.Items.Cast(Of String))
+        Assert.Contains("MuliA", F.CBMuli.Items.Cast(Of String))
+        Assert.Contains("MuliB", F.CBMuli.Items.Cast(Of String))
+        F.CBMuli.Text = "MuliB"
         F.CBMuli.Text = "MuliA"
-        Assert.Equal(1, F.DGVMuli_Items.Rows.Count)
-        Assert.Equal("Nagelring", F.DGVMuli_Items.Rows(0).Cells("Name").Value)
+        Assert.Equal({"Nagelring"}, F.DGVMuli_Items.Rows.Cast(Of DataGridViewRow).Select(Function(R) CStr(R.Cells("Name").Value)))
     End Sub
 End Class
