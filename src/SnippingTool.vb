@@ -63,16 +63,21 @@ Public Class SnippingTool
         myZiehen = True
     End Sub
 
+    ''' <summary>Das Rechteck vom Startpunkt bis Ende, in welche Richtung auch gezogen wurde.</summary>
+    Private Function AuswahlBis(ByVal Ende As Point) As Rectangle
+        Return Rectangle.FromLTRB(Math.Min(myStart.X, Ende.X), Math.Min(myStart.Y, Ende.Y), Math.Max(myStart.X, Ende.X), Math.Max(myStart.Y, Ende.Y))
+    End Function
+
     Private Sub SnippingTool_MouseMove(sender As Object, e As MouseEventArgs) Handles Me.MouseMove
         If Not myZiehen Then Exit Sub
-        myAuswahl = Rectangle.FromLTRB(Math.Min(myStart.X, e.X), Math.Min(myStart.Y, e.Y), Math.Max(myStart.X, e.X), Math.Max(myStart.Y, e.Y))
+        myAuswahl = AuswahlBis(e.Location)
         Invalidate()
     End Sub
 
     Private Sub SnippingTool_MouseUp(sender As Object, e As MouseEventArgs) Handles Me.MouseUp
         If Not myZiehen Then Exit Sub
         myZiehen = False
-        myAuswahl = Rectangle.FromLTRB(Math.Min(myStart.X, e.X), Math.Min(myStart.Y, e.Y), Math.Max(myStart.X, e.X), Math.Max(myStart.Y, e.Y))
+        myAuswahl = AuswahlBis(e.Location)
         myAuswahl.Intersect(New Rectangle(0, 0, myBild.Width, myBild.Height))
         If myAuswahl.Width > 0 AndAlso myAuswahl.Height > 0 Then
             myErgebnis = New Bitmap(myAuswahl.Width, myAuswahl.Height, PixelFormat.Format32bppArgb)
