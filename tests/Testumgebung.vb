@@ -28,6 +28,9 @@ Module Testumgebung
                 "<Item ID=""1"" Muli=""MuliA"" Color=""Gold"" Name=""Nagelring"" Type=""Ring"" Comment="""" Status="""" Timestamp=""2026-01-01T10:00:00""><Stats><Stat Value=""+60 zu Angriffswert"" /></Stats></Item>" &
                 "<Item ID=""2"" Muli=""MuliB"" Color=""Weiss"" Name=""El-Rune"" Type=""El-Rune"" Comment="""" Status="""" Timestamp=""2026-01-01T10:00:00""><Stats><Stat Value=""Anzahl=3"" /></Stats></Item>" &
                 "</Items>")
+            ' Wie bei einem Benutzer, der das Programm schon gestartet hat: Upgrade liefe sonst beim
+            ' ersten Laden und nähme die Itemdatei wieder zurück.
+            My.MySettings.Default.Upgraded = True
             My.MySettings.Default.MuliXMLDatei = Itemdatei
             My.Forms.FMain.Show()
         End If
