@@ -58,6 +58,7 @@ Public Class FOptionen
         myfrmMain.XMlFileName = TBMuliDatei.Text
         myfrmMain.LoadItemsFromXML()
         myfrmMain.LoadMulisToComboBox()
+        myfrmMain.LoadMuliItems()
         Me.Close()
     End Sub
 

@@ -162,6 +162,7 @@ Public Class HauptfensterTest
         Dim Andere As String = IO.Path.ChangeExtension(Itemdatei, ".andere.xml")
         IO.File.WriteAllText(Andere, "<Items><Item ID=""1"" Muli=""MuliX"" Color=""Weiss"" Name=""Tal-Rune"" Type=""Rune"" Comment="""" Status="""" Timestamp=""2026-01-01T10:00:00""><Stats /></Item></Items>")
         Try
+            F.CBMuli.Text = "MuliA"
             MitDialog(Sub() F.TSMIOptionen.PerformClick(),
                       Sub(D)
                           Dim Optionen As FOptionen = D
@@ -178,6 +179,7 @@ Public Class HauptfensterTest
             Assert.Equal(Andere, F.XMlFileName)
             Assert.Equal({"Tal-Rune"}, clsItem.Items.Select(Function(I) I.Name))
             Assert.Equal({"MuliX"}, F.CBMuli.Items.Cast(Of String))
+            Assert.Empty(Zeilen(F.DGVMuli_Items))
             Assert.True(F.FehlerFinden)
             S.Reload()
             Assert.Equal(New Object() {Andere, CShort(Keys.F5), False, False, True}, {S.MuliXMLDatei, S.ShortCut, S.OptimiseScanUSR, S.OptimiseScanAffixes, S.FehlerFinden})
@@ -194,6 +196,7 @@ Public Class HauptfensterTest
             F.LoadItemsFromXML()
             F.LoadMulisToComboBox()
             F.CBMuli.Text = "MuliA"
+            F.LoadMuliItems()
             IO.File.Delete(Andere)
         End Try
     End Sub

@@ -5,12 +5,14 @@
  * libuser32.so from beside the program. This library gives the one user32
  * function the program calls at runtime, GetAsyncKeyState (the hotkey poll in
  * FMain.Timer1 and the key poll of the FSkin* dialogs), and answers it from the
- * X server's real keyboard state.
+ * X server's real keyboard state; the X Input extension's raw key presses tell
+ * it of a press that began and ended between two calls.
  *
- * Build: cc -shared -fPIC -O2 -o libuser32.so user32.c -lX11
+ * Build: cc -shared -fPIC -O2 -o libuser32.so user32.c -lX11 -lXi
  */
 #include <X11/Xlib.h>
 #include <X11/keysym.h>
+#include <X11/extensions/XInput2.h>
 #include <stddef.h>
 
 /* Windows virtual-key code -> up to two X keysyms (e.g. left and right Shift). */
@@ -52,6 +54,39 @@ static const struct vk_map vk_table[] = {
 
 static Display *display;
 static int display_tried;
+static int xi_opcode = -1;
+static char pressed_since[256];   /* keycodes pressed since they were last asked for */
+
+/* Asks for every raw key press on the display, whichever window has the focus. */
+static void watch_key_presses(void)
+{
+    unsigned char mask_bits[XIMaskLen(XI_LASTEVENT)] = {0};
+    XIEventMask mask = {XIAllMasterDevices, sizeof mask_bits, mask_bits};
+    int event, error;
+
+    if (!XQueryExtension(display, "XInputExtension", &xi_opcode, &event, &error)) {
+        xi_opcode = -1;
+        return;
+    }
+    XISetMask(mask_bits, XI_RawKeyPress);
+    XISelectEvents(display, DefaultRootWindow(display), &mask, 1);
+}
+
+/* Notes the keys pressed since the previous call. */
+static void read_key_presses(void)
+{
+    XEvent ev;
+
+    while (XPending(display)) {
+        XNextEvent(display, &ev);
+        if (ev.xcookie.type == GenericEvent && ev.xcookie.extension == xi_opcode
+            && XGetEventData(display, &ev.xcookie)) {
+            if (ev.xcookie.evtype == XI_RawKeyPress)
+                pressed_since[((XIRawEvent *)ev.xcookie.data)->detail & 0xFF] = 1;
+            XFreeEventData(display, &ev.xcookie);
+        }
+    }
+}
 
 /* Looks up the keysyms for a virtual-key code; returns the number found (0-2). */
 static int vk_to_keysyms(int vk, KeySym syms[2])
@@ -86,19 +121,23 @@ static int vk_to_keysyms(int vk, KeySym syms[2])
 }
 
 /*
- * Returns 0x8000 (as a short: -32768) while the key with the Windows
- * virtual-key code vKey is held down, otherwise 0. Without an X display
- * (or for a code with no X key) it returns 0.
+ * As on Windows: 0x8000 (as a short: -32768) while the key with the Windows
+ * virtual-key code vKey is held down, and 1 if it was pressed since the
+ * previous call for that key, otherwise 0. Without an X display (or for a
+ * code with no X key) it returns 0.
  */
 short GetAsyncKeyState(int vKey)
 {
     KeySym syms[2];
     char keys[32];
     int n, i;
+    short state = 0;
 
     if (!display_tried) {
         display_tried = 1;
         display = XOpenDisplay(NULL);
+        if (display != NULL)
+            watch_key_presses();
     }
     if (display == NULL)
         return 0;
@@ -107,11 +146,18 @@ short GetAsyncKeyState(int vKey)
     if (n == 0)
         return 0;
 
+    read_key_presses();
     XQueryKeymap(display, keys);
     for (i = 0; i < n; i++) {
         KeyCode code = XKeysymToKeycode(display, syms[i]);
-        if (code != 0 && (keys[code / 8] & (1 << (code % 8))))
-            return (short)0x8000;
+        if (code == 0)
+            continue;
+        if (keys[code / 8] & (1 << (code % 8)))
+            state |= (short)0x8000;
+        if (pressed_since[code]) {
+            pressed_since[code] = 0;
+            state |= 1;
+        }
     }
-    return 0;
+    return state;
 }
