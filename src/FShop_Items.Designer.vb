@@ -56,6 +56,7 @@ Partial Class FShop_Items
         Me.DGVShopItems.Dock = System.Windows.Forms.DockStyle.Fill
         Me.DGVShopItems.Location = New System.Drawing.Point(0, 0)
         Me.DGVShopItems.Name = "DGVShopItems"
+        Me.DGVShopItems.SelectionMode = System.Windows.Forms.DataGridViewSelectionMode.FullRowSelect
         DataGridViewCellStyle3.Alignment = System.Windows.Forms.DataGridViewContentAlignment.MiddleLeft
         DataGridViewCellStyle3.BackColor = System.Drawing.SystemColors.Control
         DataGridViewCellStyle3.Font = New System.Drawing.Font("Microsoft Sans Serif", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))

@@ -16,9 +16,6 @@ Public Class FShop_Items
 
         Dim myItem As clsItem
         Dim tmpRow As DataGridViewRow
-        ' Mono: Rows.Clear mit noch gewählten Zeilen lässt diese (über SelectionChanged wieder gewählt) in der
-        ' Auswahl, und das nächste Clear scheitert an ihnen.
-        DGVShopItems.ClearSelection()
         DGVShopItems.Rows.Clear()
         ' Columns are created on the first load only; later calls reuse them.
         If DGVShopItems.Columns.Count = 0 Then
@@ -141,18 +138,6 @@ Public Class FShop_Items
             DGVShopItems.AutoResizeColumn("4")
 
         End If
-    End Sub
-
-    Private Sub DGVShopItems_SelectionChanged(sender As Object, e As EventArgs) Handles DGVShopItems.SelectionChanged
-        Dim tmp As DataGridViewRow
-        ' Any selected cell selects its whole row, so SelectedRows in MouseMove covers every row
-        ' the user touched.
-        For Each cell As DataGridViewCell In DGVShopItems.SelectedCells
-            tmp = DGVShopItems.Rows(cell.RowIndex)
-            tmp.Selected = True
-
-        Next cell
-
     End Sub
 
     ' Das Ziehen beginnt erst beim Bewegen mit gedrückter Taste: Unter Mono endet ein DoDragDrop schon beim

@@ -77,6 +77,7 @@ Partial Class FShop_Shops
         Me.DGVShops.MultiSelect = False
         Me.DGVShops.Name = "DGVShops"
         Me.DGVShops.ReadOnly = True
+        Me.DGVShops.SelectionMode = System.Windows.Forms.DataGridViewSelectionMode.FullRowSelect
         DataGridViewCellStyle3.Alignment = System.Windows.Forms.DataGridViewContentAlignment.MiddleLeft
         DataGridViewCellStyle3.BackColor = System.Drawing.SystemColors.Control
         DataGridViewCellStyle3.Font = New System.Drawing.Font("Microsoft Sans Serif", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))

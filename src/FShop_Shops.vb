@@ -43,16 +43,6 @@ Public Class FShop_Shops
     End Sub
 
     ''' <summary>
-    ''' Extends any selected cell to its whole row, so the toolbar handlers, which read
-    ''' SelectedRows, also work after a single cell was clicked.
-    ''' </summary>
-    Private Sub DGVShops_SelectionChanged(sender As Object, e As EventArgs) Handles DGVShops.SelectionChanged
-        For Each cell As DataGridViewCell In DGVShops.SelectedCells
-            DGVShops.Rows(cell.RowIndex).Selected = True
-        Next
-    End Sub
-
-    ''' <summary>
     ''' On right-click, the row under the pointer is selected first, so the context menu acts on
     ''' that row. Header clicks (RowIndex -1) are ignored, and an already selected row leaves the
     ''' selection unchanged.

@@ -57,6 +57,7 @@ Partial Class FShop_VerfuegbareItems
         Me.DGVVerfuegbareItems.Location = New System.Drawing.Point(0, 0)
         Me.DGVVerfuegbareItems.Name = "DGVVerfuegbareItems"
         Me.DGVVerfuegbareItems.ReadOnly = True
+        Me.DGVVerfuegbareItems.SelectionMode = System.Windows.Forms.DataGridViewSelectionMode.FullRowSelect
         DataGridViewCellStyle7.Alignment = System.Windows.Forms.DataGridViewContentAlignment.MiddleLeft
         DataGridViewCellStyle7.BackColor = System.Drawing.SystemColors.Control
         DataGridViewCellStyle7.Font = New System.Drawing.Font("Microsoft Sans Serif", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))

@@ -22,15 +22,6 @@ Public Class FShop_VerfuegbareItems
         LoadVerfuegbareItems()
     End Sub
 
-    ''' <summary>
-    ''' Selecting any cell selects its whole row, which the drag code reads through SelectedRows.
-    ''' </summary>
-    Private Sub DGVVerfuegbareItems_SelectionChanged(ByVal sender As Object, ByVal e As EventArgs) Handles DGVVerfuegbareItems.SelectionChanged
-        For Each Cell As DataGridViewCell In DGVVerfuegbareItems.SelectedCells
-            DGVVerfuegbareItems.Rows(Cell.RowIndex).Selected = True
-        Next
-    End Sub
-
     ' Das Ziehen beginnt erst beim Bewegen mit gedrückter Taste (siehe FShop_Items).
     Private Sub DGVVerfuegbareItems_MouseMove(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles DGVVerfuegbareItems.MouseMove
         ' FromID stays 0 because the source is this list, not a shop.
@@ -105,8 +96,6 @@ Public Class FShop_VerfuegbareItems
         Dim Verfügbar, statusok As Boolean
         statusok = True
 
-        ' Mono: siehe FShop_Items.LoadItems.
-        DGVVerfuegbareItems.ClearSelection()
         DGVVerfuegbareItems.Rows.Clear()
         ' Columns are created on the first load only; later loads just replace the rows.
         If DGVVerfuegbareItems.Columns.Count = 0 Then

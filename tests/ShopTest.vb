@@ -149,6 +149,16 @@ Public Class ShopTest
         Dim IB = CType(S.GetForm(GetType(FShop_Items), B.ID), FShop_Items)
         Dim V = CType(S.GetForm(GetType(FShop_VerfuegbareItems)), FShop_VerfuegbareItems)
         Dim Ring = clsItem.Items.First(Function(I) I.Name = "Nagelring")
+        Liste.LoadShops()
+        For Each Zeile In {1, 0}
+            Dim Zelle = Liste.DGVShops.GetCellDisplayRectangle(1, Zeile, False)
+            Dim Maus As New MouseEventArgs(MouseButtons.Left, 1, Zelle.X + 5, Zelle.Y + 5, 0)
+            Aufrufen(Liste.DGVShops, "OnMouseDown", Maus)
+            Aufrufen(Liste.DGVShops, "OnMouseUp", Maus)
+        Next
+        Liste.TSBGenerateShop.PerformClick()
+        Assert.NotNull(S.GetForm(GetType(FShop_Script), A.ID))
+        Assert.Null(S.GetForm(GetType(FShop_Script), B.ID))
 
         Fallenlassen(IA, "DGVShopItems_DragDrop", clsDragDropItem.enuFromType.VerfuegbareItems, 0, Ring)
         Assert.Equal({Ring}, A.Items)
