@@ -385,11 +385,10 @@ Partial Public Class FShop_Shop_Edit
         ' Color boxes are not wired to Changed, so this handler marks the shop dirty itself. It
         ' does not apply the grouping rules, because color changes do not affect them.
         Dim myPB As PictureBox = sender
-        ' Presetting the dialog with the current color means Cancel leaves the box unchanged. The
-        ' dialog result is not checked, and CDFarben.Color still holds the preset.
+        ' The box takes the color only on OK: Mono's dialog changes Color as soon as a swatch is
+        ' clicked, so after Cancel it no longer holds the preset.
         CDFarben.Color = myPB.BackColor
-        CDFarben.ShowDialog()
-        myPB.BackColor = CDFarben.Color
+        If CDFarben.ShowDialog() = DialogResult.OK Then myPB.BackColor = CDFarben.Color
 
         If Me.TabText.EndsWith("*") = False Then
             Me.TabText &= "*"

@@ -115,6 +115,11 @@ Public Class ShopTest
         E.TSBFarben.PerformClick()
         Assert.True(E.TLPFarben.Visible)
         E.PBUnique_Name.BackColor = Color.Red
+        MitDialog(Sub() Aufrufen(E, "PB_Click", E.PBUnique_Name, EventArgs.Empty), Sub(D)
+                                                                                      E.CDFarben.Color = Color.Blue
+                                                                                      Klicke(D, "Cancel")
+                                                                                  End Sub)
+        Assert.Equal(Color.Red, E.PBUnique_Name.BackColor)
         E.TSBLayout.PerformClick()
         Assert.True(E.TLPLayout.Visible And Not E.TLPFarben.Visible)
         E.TBLayout_Uniques.SelectionStart = 0
