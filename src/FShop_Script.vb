@@ -325,8 +325,7 @@ Public Class FShop_Script
                         myScript &= GetColorTagBeginFromColor(myShop.Colors.Allgemein.Standard)
                     End If
 
-                    ' The anchor uses "- eth" for ethereal types. The long index gets the same
-                    ' shortening only in the Long2Short branch.
+                    ' The anchor and the long index's jump target use "- eth" for ethereal types.
                     myScript &= "[anker=" & myItem.Color & myType.Replace("- Ätherisch", "- eth") & "]" & NewLine & "[/anker]"
 
                     ' For VB strings, = Nothing is also true for "". Such items get the heading
@@ -335,7 +334,7 @@ Public Class FShop_Script
                         myScript &= myShop.InhaltE2.Replace("[InhE2]", "Unbekannt")
                     Else
                         myScript &= myShop.InhaltE2.Replace("[InhE2]", myType)
-                        sinhaltLong = sinhaltLong & "[sprung=" & myItem.Color & myType & "]" & fColorLast & myShop.InhaltE2.Replace("[InhE2]", myType) & "[/color][/sprung]"
+                        sinhaltLong = sinhaltLong & "[sprung=" & myItem.Color & myType.Replace("- Ätherisch", "- eth") & "]" & fColorLast & myShop.InhaltE2.Replace("[InhE2]", myType) & "[/color][/sprung]"
                         sinhaltLong = sinhaltLong & NewLine
                     End If
                     myScript &= "[/COLOR]"
@@ -568,8 +567,7 @@ Public Class FShop_Script
             ' Now is turned into text with the current culture's date format.
             myScript = myScript.Replace("[Timestamp]", Now)
             myScript = myScript.Replace("[InhaltShort]", sinhaltShort)
-            ' Shortening "- Ätherisch" makes the long index's jump targets match the anchors built
-            ' with "- eth".
+            ' With short stats the long index's entries also read "- eth" for ethereal types.
             myScript = myScript.Replace("[InhaltLong]", sinhaltLong.Replace("- Ätherisch", "- eth"))
 
             'Read Long2Short

@@ -62,8 +62,13 @@ Public Class ShopRegelTest
 
     <Fact>
     Public Sub ErsetzungslistenLangUndKurz()
-        Dim Shop = TestShop("Listen", Item("Gelb", "Wut Windung", "Ring", "Magieschaden um 3 reduziert", "+2 zu allen Fertigkeiten", "Fügt 1 bis 4 Kälteschaden zu"))
+        Dim Shop = TestShop("Listen", Item("Gelb", "Wut Windung", "Ring", "Magieschaden um 3 reduziert", "+2 zu allen Fertigkeiten", "Fügt 1 bis 4 Kälteschaden zu"),
+                            Item("Grau", "Kriegsschwert", "Kriegsschwert", "Ätherisch (Reparatur nicht möglich.)", "Gesockelt (5)"))
+        Shop.Einleitung = "[InhaltLong]"
+        Shop.Layout.SortItemsType = True
         Dim Lang = Post(Shop)
+        Assert.Contains("[sprung=GrauEinhandschwert - eth - Sockel: 5]", Lang)
+        Assert.Contains("[anker=GrauEinhandschwert - eth - Sockel: 5]", Lang)
         Assert.Contains("Magieschaden reduziert um 3", Lang)
         Assert.Contains("+2 zu allen Fertigkeiten", Lang)
         Shop.Layout.Long2Short = True
