@@ -18,7 +18,7 @@ Public Class FShop_Filter
     ''' Blendet die Zeilen aus, deren Name, Farbe und Muli den Text nicht enthalten (ohne Groß-/
     ''' Kleinschreibung); ein leerer Text zeigt alle Zeilen.
     ''' </summary>
-    Private Sub Filtern(ByVal Filtertext As String)
+    Friend Sub Filtern(ByVal Filtertext As String)
         If FShop.frmShop Is Nothing OrElse FShop.frmShop.IsDisposed Then Exit Sub
         Dim frmItems As FShop_VerfuegbareItems = CType(FShop.frmShop.GetForm(GetType(FShop_VerfuegbareItems)), FShop_VerfuegbareItems)
         If frmItems Is Nothing Then Exit Sub

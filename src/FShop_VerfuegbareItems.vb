@@ -155,6 +155,9 @@ Public Class FShop_VerfuegbareItems
                 DGVVerfuegbareItems.Sort(DGVVerfuegbareItems.Columns(DGVVerfuegbareItems.SortedColumn.Name), System.ComponentModel.ListSortDirection.Descending)
             End If
         End If
+
+        ' While the Filter window is open, its text also hides the reloaded rows.
+        If Application.OpenForms.OfType(Of FShop_Filter).Any Then FShop_Filter.Filtern(FShop_Filter.TBFilter.Text)
     End Sub
 
     Private Sub DGVVerfuegbareItems_CellMouseEnter(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs) Handles DGVVerfuegbareItems.CellMouseEnter
