@@ -115,6 +115,11 @@ Public Class ShopTest
         E.TSBFarben.PerformClick()
         Assert.True(E.TLPFarben.Visible)
         E.PBUnique_Name.BackColor = Color.Red
+        MitDialog(Sub() Aufrufen(E, "PB_Click", E.PBUnique_Name, EventArgs.Empty), Sub(D)
+                                                                                      E.CDFarben.Color = Color.Blue
+                                                                                      Klicke(D, "Cancel")
+                                                                                  End Sub)
+        Assert.Equal(Color.Red, E.PBUnique_Name.BackColor)
         E.TSBLayout.PerformClick()
         Assert.True(E.TLPLayout.Visible And Not E.TLPFarben.Visible)
         E.TBLayout_Uniques.SelectionStart = 0
@@ -149,6 +154,16 @@ Public Class ShopTest
         Dim IB = CType(S.GetForm(GetType(FShop_Items), B.ID), FShop_Items)
         Dim V = CType(S.GetForm(GetType(FShop_VerfuegbareItems)), FShop_VerfuegbareItems)
         Dim Ring = clsItem.Items.First(Function(I) I.Name = "Nagelring")
+        Liste.LoadShops()
+        For Each Zeile In {1, 0}
+            Dim Zelle = Liste.DGVShops.GetCellDisplayRectangle(1, Zeile, False)
+            Dim Maus As New MouseEventArgs(MouseButtons.Left, 1, Zelle.X + 5, Zelle.Y + 5, 0)
+            Aufrufen(Liste.DGVShops, "OnMouseDown", Maus)
+            Aufrufen(Liste.DGVShops, "OnMouseUp", Maus)
+        Next
+        Liste.TSBGenerateShop.PerformClick()
+        Assert.NotNull(S.GetForm(GetType(FShop_Script), A.ID))
+        Assert.Null(S.GetForm(GetType(FShop_Script), B.ID))
 
         Fallenlassen(IA, "DGVShopItems_DragDrop", clsDragDropItem.enuFromType.VerfuegbareItems, 0, Ring)
         Assert.Equal({Ring}, A.Items)
@@ -236,10 +251,14 @@ Public Class ShopTest
     Public Sub VerfuegbareItemsFiltern()
         Dim S = ShopFenster()
         Dim V = CType(S.GetForm(GetType(FShop_VerfuegbareItems)), FShop_VerfuegbareItems)
+        Dim A = TestShop("A", clsItem.Items.First(Function(I) I.Name = "Nagelring"))
+        Aufrufen(S.GetForm(GetType(FShop_Shops)), "ShowShopItems", A)
         V.Activate()
         Pumpen()
         Aufrufen(S, "FilterToolStripMenuItem_Click", Nothing, EventArgs.Empty)
         My.Forms.FShop_Filter.TBFilter.Text = "weiss"
+        Assert.Equal({"El-Rune"}, SichtbareWerte(V.DGVVerfuegbareItems, "Name"))
+        Fallenlassen(V, "DGVVerfuegbareItems_DragDrop", clsDragDropItem.enuFromType.Shop, A.ID, A.Items(0))
         Assert.Equal({"El-Rune"}, SichtbareWerte(V.DGVVerfuegbareItems, "Name"))
         My.Forms.FShop_Filter.Close()
         Assert.Equal({"Nagelring", "El-Rune"}, SichtbareWerte(V.DGVVerfuegbareItems, "Name"))
