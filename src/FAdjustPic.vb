@@ -1,15 +1,18 @@
 Public Class FAdjustPic
+    Private myGammaVorher As Double
 
     Private Sub OK_Button_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles OK_Button.Click
         Close()
     End Sub
 
     Private Sub Cancel_Button_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Cancel_Button.Click
+        FMain.Gamma = myGammaVorher
         Close()
     End Sub
 
     Private Sub FAdjustPic_Load(sender As Object, e As EventArgs) Handles MyBase.Load
         Me.SetDesktopLocation(FMain.Location.X - Me.Size.Width + 6, FMain.Location.Y)
+        myGammaVorher = FMain.Gamma
         ' A Gamma outside 0.75 to 1.25 gives a value outside the slider range, and setting it then
         ' throws.
         TBRot.Value = Convert.ToInt16(FMain.Gamma * 100)

@@ -14,6 +14,7 @@ Public Class FEditItem
         ' keeps the dialog open for manual editing.
         Funktion = Funktionswert
         oform.ShowDialog()
+        oform.Dispose()
         ' This runs after the dialog closes, also after Abbrechen.
         frmMain.WriteItemsToXML()
         frmMain.LoadMuliItems()
@@ -49,9 +50,10 @@ Public Class FEditItem
             ElseIf Funktion = "Enter" And Stats.StartsWith("Anzahl=") Then
                 Dim Hilfstring As String = InputBox("Anzahl eingeben", "Anzahl")
                 Anzahl = True
-                ' An empty answer, as from Cancel, keeps the stored quantity.
-                If Hilfstring <> "" Then
-                    Stats = "Anzahl=" & Hilfstring
+                ' An answer that is no whole number, as the empty one from Cancel, keeps the stored
+                ' quantity.
+                If Integer.TryParse(Hilfstring, Hilfswert) Then
+                    Stats = "Anzahl=" & Hilfswert.ToString
                 End If
             End If
             DR("Value") = Stats
@@ -65,9 +67,9 @@ Public Class FEditItem
             DT.Rows.Add(DR)
         ElseIf Funktion = "Enter" And Anzahl = False Then
             Dim Hilfstring As String = InputBox("Anzahl eingeben", "Anzahl")
-            If Hilfstring <> "" Then
+            If Integer.TryParse(Hilfstring, Hilfswert) Then
                 DR = DT.NewRow
-                DR("Value") = "Anzahl=" & Hilfstring
+                DR("Value") = "Anzahl=" & Hilfswert.ToString
                 DT.Rows.Add(DR)
             End If
         End If

@@ -36,8 +36,10 @@ Public Class FItemStats
             History += 18
             'Item-Typ
             If myItem.Stats.Count > 0 AndAlso myItem.Stats(0).StartsWith("'") AndAlso myItem.Stats(0).EndsWith("'") Then
+                myBrush.Dispose()
                 myBrush = New SolidBrush(clsItem.StringColorToDrawingColor("Grau"))
             ElseIf myItem.Type.StartsWith("Im Inventar") Or myItem.Type.StartsWith("Anbringung möglich") Then
+                myBrush.Dispose()
                 myBrush = New SolidBrush(clsItem.StringColorToDrawingColor("Weiss"))
             End If
             ' Same test as the measuring pass, so the drawn lines match the height. Without a
@@ -48,6 +50,7 @@ Public Class FItemStats
             End If
             'Item-Stats in Abhängigkeit von Kontext einfärben
             For Each Stat As String In myItem.Stats
+                myBrush.Dispose()
                 If Stat.StartsWith("'") AndAlso Stat.EndsWith("'") Then 'item is an unique or named item
                     myBrush = New SolidBrush(clsItem.StringColorToDrawingColor("Gold"))
                 ElseIf Stat.StartsWith("Verteidigung: ") Or Stat.StartsWith("Einhand") Or Stat.StartsWith("Zweihand") Or Stat.StartsWith("Benötigt") Or Stat.StartsWith("Im Inventar") Or Stat.StartsWith("Anbringung möglich") _
@@ -61,7 +64,9 @@ Public Class FItemStats
                 .DrawString(Stat, myFont, myBrush, (myFrmSize.Width - .MeasureString(Stat, myFont, 1024).Width) / 2, History)
                 History += 18
             Next
+            myBrush.Dispose()
         End With
+        myFont.Dispose()
 
         ' The width is the widest line and the height is 18 pixels per drawn line, e.g. name, type
         ' and three stats give 90.

@@ -19,67 +19,69 @@ Partial Public Class FMain
             Exit Sub
         End If
         reader = New XmlTextReader(XMlFileName)
-        While reader.Read()
-            Select Case reader.NodeType
-                Case XmlNodeType.Element
-                    tag = reader.Name
+        Try
+            While reader.Read()
+                Select Case reader.NodeType
+                    Case XmlNodeType.Element
+                        tag = reader.Name
 
-                    If reader.AttributeCount > 0 Then 'Safty if wrong or no XML
-                        While reader.MoveToNextAttribute
-                            Select Case tag
-                                Case "Item"
-                                    Select Case reader.Name
-                                        Case "ID"
-                                            ' A lower ID than the previous one empties the shared
-                                            ' list, so with IDs 1, 2, 3, 1 only the second 1 and
-                                            ' what follows remain. Otherwise a repeated call
-                                            ' appends to the entries already in clsItem.Items.
-                                            If CDbl(reader.Value) < lastID Then
-                                                clsItem.Items.Clear()
-                                                lastID = CInt(reader.Value)
-                                            Else
-                                                lastID = CInt(reader.Value)
-                                            End If
+                        If reader.AttributeCount > 0 Then 'Safty if wrong or no XML
+                            While reader.MoveToNextAttribute
+                                Select Case tag
+                                    Case "Item"
+                                        Select Case reader.Name
+                                            Case "ID"
+                                                ' A lower ID than the previous one empties the shared
+                                                ' list, so with IDs 1, 2, 3, 1 only the second 1 and
+                                                ' what follows remain. Otherwise a repeated call
+                                                ' appends to the entries already in clsItem.Items.
+                                                If CDbl(reader.Value) < lastID Then
+                                                    clsItem.Items.Clear()
+                                                    lastID = CInt(reader.Value)
+                                                Else
+                                                    lastID = CInt(reader.Value)
+                                                End If
 
-                                            it = New clsItem(CInt(reader.Value))
-                                            clsItem.Items.Add(it)
-                                        ' Muli and the other fields below write into the item that
-                                        ' the most recent ID attribute created, so ID must precede
-                                        ' them within an Item element.
-                                        Case "Muli"
-                                            it.Muli = reader.Value
-                                        Case "Color"
-                                            it.Color = reader.Value
-                                        Case "Name"
-                                            it.Name = reader.Value
-                                        Case "Type"
-                                            it.Type = reader.Value
-                                        Case "Comment"
-                                            it.Comment = reader.Value
-                                        Case "Status"
-                                            it.Status = reader.Value
-                                        Case "Timestamp"
-                                            ' CDate parses with the current culture, so the
-                                            ' timestamp text must match that format.
-                                            it.Timestamp = CDate(reader.Value)
-                                        Case "Value"
-                                            it.Stats.Add(reader.Value)
-                                    End Select
-                                ' A Value on a Stat element goes to the last Item read, so Stat
-                                ' elements belong to the Item before them.
-                                Case "Stat"
-                                    Select Case reader.Name
-                                        Case "Value"
-                                            it.Stats.Add(reader.Value)
-                                    End Select
-                            End Select
-                        End While
-                    End If
+                                                it = New clsItem(CInt(reader.Value))
+                                                clsItem.Items.Add(it)
+                                            ' Muli and the other fields below write into the item that
+                                            ' the most recent ID attribute created, so ID must precede
+                                            ' them within an Item element.
+                                            Case "Muli"
+                                                it.Muli = reader.Value
+                                            Case "Color"
+                                                it.Color = reader.Value
+                                            Case "Name"
+                                                it.Name = reader.Value
+                                            Case "Type"
+                                                it.Type = reader.Value
+                                            Case "Comment"
+                                                it.Comment = reader.Value
+                                            Case "Status"
+                                                it.Status = reader.Value
+                                            Case "Timestamp"
+                                                ' CDate parses with the current culture, so the
+                                                ' timestamp text must match that format.
+                                                it.Timestamp = CDate(reader.Value)
+                                            Case "Value"
+                                                it.Stats.Add(reader.Value)
+                                        End Select
+                                    ' A Value on a Stat element goes to the last Item read, so Stat
+                                    ' elements belong to the Item before them.
+                                    Case "Stat"
+                                        Select Case reader.Name
+                                            Case "Value"
+                                                it.Stats.Add(reader.Value)
+                                        End Select
+                                End Select
+                            End While
+                        End If
 
-            End Select
-        End While
-
-        reader.Close()
+                End Select
+            End While
+        Finally
+            reader.Close()
+        End Try
     End Sub
     ''' <summary>
     ''' Reads the base items from the embedded resource named by db into BaseItems. Each BaseItems

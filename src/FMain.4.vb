@@ -263,6 +263,9 @@ Partial Public Class FMain
                                     ' Switching the colour to "RW" changes which stat rules apply
                                     ' to later rows, including the ZahlMin > 4 raw-row rule below.
                                     Ergebnisitem.Color = "RW"
+                                    ' A record of its own, so the shared set/unique record and an
+                                    ' earlier runeword candidate's stats stay untouched.
+                                    SUIValues = New clsSetAndUniqueItem
                                     SUIValues.Name = RWI.Name
                                     SUIValues.Color = RWI.Color
                                     For Each Stat In RWI.Stats
@@ -518,11 +521,13 @@ Partial Public Class FMain
                         Else
                             If Me.Vergleichsliste.Count > 2 Then
                                 ''Benutzer soll abstimmen
-                                If (New Statauswahl).ShowDialog = Windows.Forms.DialogResult.OK Then
+                                Dim Auswahl As New Statauswahl
+                                If Auswahl.ShowDialog = Windows.Forms.DialogResult.OK Then
                                     Ergebnisitem.Stats.Add(Me.Vergleichselement)
                                 Else
                                     Ergebnisitem.Stats.Add(Row)
                                 End If
+                                Auswahl.Dispose()
                             Else
                                 Ergebnisitem.Stats.Add(Name.Trim)
                             End If

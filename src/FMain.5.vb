@@ -458,7 +458,9 @@ Partial Public Class FMain
 
 
     Private Sub TestscanAusDateiToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles TestscanAusDateiToolStripMenuItem.Click
-        GetSchriftBWfast(Nothing)
+        Dim Org As Image = Image.FromFile(".\Screenshot003.png")
+        GetSchriftBWfast(Org).Dispose()
+        Org.Dispose()
 
     End Sub
 
@@ -469,14 +471,14 @@ Partial Public Class FMain
         ' The snip goes to the clipboard before conversion. DirectCast throws if the snip is not a
         ' Bitmap.
         Clipboard.SetDataObject(sn)
-        GetSchriftBWfast(DirectCast(sn, Bitmap))
+        GetSchriftBWfast(DirectCast(sn, Bitmap)).Dispose()
 
     End Sub
 
     Private Sub TpyauswahlToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles TpyauswahlToolStripMenuItem.Click
         Dim ty As New Typauswahl
 
-        If ty.ShowDialog Then
+        If ty.ShowDialog = DialogResult.OK Then
             MsgBox(ty.Textspeicher.Text)
         End If
 
@@ -485,6 +487,7 @@ Partial Public Class FMain
     Private Sub FastpixTestToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles FastpixTestToolStripMenuItem.Click
         Dim Org As Image = Image.FromFile(".\Screenshot003.png")
         Dim Anwendung As New Bitmap(Org)
+        Org.Dispose()
 
 
         Using FP As New FastPix(Anwendung, False)
@@ -499,7 +502,8 @@ Partial Public Class FMain
             Next
         End Using
         MsgBox("Ende Fastpix")
-        GetSchriftBWfast(Anwendung)
+        GetSchriftBWfast(Anwendung).Dispose()
+        Anwendung.Dispose()
         MsgBox("Ende Getpix")
 
     End Sub

@@ -168,13 +168,13 @@ Partial Public Class FMain
 
 
     ''' <summary>
-    ''' Returns True only when the primary screen already runs at 32 bits per pixel. Declining and
+    ''' Returns True only when the primary screen already runs at 16 bits per pixel. Declining and
     ''' switching both return False, so the caller does not scan in the same call. It has no
     ''' declared type, so the Boolean comes back as Object.
     ''' </summary>
     Private Function CheckColorDepth()
 
-        If Screen.PrimaryScreen.BitsPerPixel <> 32 Then
+        If Screen.PrimaryScreen.BitsPerPixel <> 16 Then
             Me.Focus()
             If MsgBox("Die Farbtiefe ist zur Zeit nicht auf 16bit sondern " & Screen.PrimaryScreen.BitsPerPixel & "bit eingestellt. Wollen sie die Auflösung ändern, um Items einscannen zu können?", MsgBoxStyle.YesNo, "Achtung!") = MsgBoxResult.Yes Then
                 ' The depth before the switch is kept so closing the form can put the screen back

@@ -47,8 +47,9 @@ Public Class FOptionen
         My.Settings.OptimiseScanUSR = CBOptimiseScanUSR.Checked
         My.Settings.OptimiseScanAffixes = CBOptimiseScanAffixes.Checked
         ' The KeyPress filter allows only digits and Backspace, so the scaling is a whole
-        ' percentage.
-        My.Settings.ScreenRes = Convert.ToSingle(TB_ScreenRes.Text)
+        ' percentage. An empty box or pasted text that is no number keeps the stored scaling.
+        Dim Skalierung As Single
+        If Single.TryParse(TB_ScreenRes.Text, Skalierung) Then My.Settings.ScreenRes = Skalierung
 
         My.Settings.FehlerFinden = CBDebugMode.Checked
         FMain.FehlerFinden = CBDebugMode.Checked

@@ -145,9 +145,10 @@ Public Class FShop
         TSBSuche.Checked = SucheToolStripMenuItem.Checked
 
         ' A saved location of 0,0 counts as nothing stored. The window then opens beside the main
-        ' window, level with its top.
+        ' window, level with its top: on its right where the working area has room for it, else
+        ' on its left.
         If My.Settings.ShopLocation.X = 0 And My.Settings.ShopLocation.Y = 0 Then
-            If My.Computer.Screen.WorkingArea.Width - myfrmMain.Left + myfrmMain.Width > (My.Computer.Screen.WorkingArea.Width - myfrmMain.Left) Then
+            If My.Computer.Screen.WorkingArea.Width - (myfrmMain.Left + myfrmMain.Width) >= Me.Width Then
                 Me.Left = myfrmMain.Left + myfrmMain.Width
             Else
                 Me.Left = myfrmMain.Left - Me.Width
@@ -796,582 +797,585 @@ Public Class FShop
             ' With no resolver, DTD and external entity references are not fetched.
             xmlrd.XmlResolver = Nothing
         End If
-        Do While xmlrd.Read
-            Select Case xmlrd.NodeType
-                Case XmlNodeType.Element 'If node is an element check which one
-                    Select Case xmlrd.Name
-                        Case "Shop"
-                            ' Entering a Shop clears KnotenTextRS, so the Shop's own attributes
-                            ' fall into the Case Nothing branch below.
-                            KnotenName = xmlrd.Name
-                            KnotenTextRS = Nothing
-                        Case "Colors"
-                            ' Same guard as for Layout: a repeated Colors element keeps the
-                            ' current colour group.
-                            If KnotenTextRS = xmlrd.Name Then
-                            Else
-                                KnotenTextRS = xmlrd.Name
-                                KnotenTextGZ = Nothing
-                            End If
+        Try
+            Do While xmlrd.Read
+                Select Case xmlrd.NodeType
+                    Case XmlNodeType.Element 'If node is an element check which one
+                        Select Case xmlrd.Name
+                            Case "Shop"
+                                ' Entering a Shop clears KnotenTextRS, so the Shop's own attributes
+                                ' fall into the Case Nothing branch below.
+                                KnotenName = xmlrd.Name
+                                KnotenTextRS = Nothing
+                            Case "Colors"
+                                ' Same guard as for Layout: a repeated Colors element keeps the
+                                ' current colour group.
+                                If KnotenTextRS = xmlrd.Name Then
+                                Else
+                                    KnotenTextRS = xmlrd.Name
+                                    KnotenTextGZ = Nothing
+                                End If
 
-                        Case "Layout"
-                            ' Inside Layout, each category holds a child element that is also
-                            ' named Layout. When that inner element is reached, KnotenTextGZ must
-                            ' keep its value, or the text that follows would lose its category.
-                            ' This equality check keeps it. Renaming either element breaks how
-                            ' layout text is assigned.
-                            If KnotenTextRS = xmlrd.Name Then
-                            Else
-                                KnotenTextRS = xmlrd.Name
-                                KnotenTextGZ = Nothing
-                            End If
-                        Case "Items"
-                            If KnotenTextRS = xmlrd.Name Then
-                            Else
-                                KnotenTextRS = xmlrd.Name
-                                KnotenTextGZ = Nothing
-                            End If
-                        Case "Uniques"
-                            KnotenTextGZ = xmlrd.Name
-                            KnotenTextAttribute = Nothing
-                        Case "Sets"
-                            KnotenTextGZ = xmlrd.Name
-                            KnotenTextAttribute = Nothing
-                        Case "Rares"
-                            KnotenTextGZ = xmlrd.Name
-                            KnotenTextAttribute = Nothing
-                        Case "Magics"
-                            KnotenTextGZ = xmlrd.Name
-                            KnotenTextAttribute = Nothing
-                        Case "Graue"
-                            KnotenTextGZ = xmlrd.Name
-                            KnotenTextAttribute = Nothing
-                        Case "Weisse"
-                            KnotenTextGZ = xmlrd.Name
-                            KnotenTextAttribute = Nothing
-                        Case "Crafted"
-                            KnotenTextGZ = xmlrd.Name
-                            KnotenTextAttribute = Nothing
-                        Case "Allgemein"
-                            KnotenTextGZ = xmlrd.Name
-                            KnotenTextAttribute = Nothing
-                        Case "RWs"
-                            KnotenTextGZ = xmlrd.Name
-                            KnotenTextAttribute = Nothing
-                        ' Every other element takes this branch: Name, Type, Stats, Muli,
-                        ' Standard, Separatoren, Comment, Item and the root Shops. Its name
-                        ' selects the colour that the following R, G and B attributes belong to.
-                        Case Else
-                            KnotenTextAttribute = xmlrd.Name
-                    End Select
-                    If xmlrd.AttributeCount > 0 Then
-                        Do While xmlrd.MoveToNextAttribute() 'Read the attributes.
-                            ' Attributes are read only once a Shop element has been seen.
-                            ' KnotenName is never reset after that.
-                            Select Case KnotenName
-                                Case "Shop"
-                                    Select Case KnotenTextRS
-                                        ' VB compares a string with Nothing as if Nothing were
-                                        ' empty. So this branch matches while no Colors, Layout or
-                                        ' Items element has yet been entered in the current Shop.
-                                        Case Nothing
-                                            Select Case xmlrd.Name
-                                                Case "ID"
-                                                    ' The ID attribute creates the shop and adds it to
-                                                    ' clsShop.Shops, so it must be the first attribute
-                                                    ' of every Shop element. SaveShopsToXML writes it
-                                                    ' first. Any attribute read before it goes to the
-                                                    ' previous shop, or fails while s is still Nothing.
-                                                    s = New clsShop(xmlrd.Value)
-                                                    clsShop.Shops.Add(s)
-                                                Case "Bezeichnung"
-                                                    s.Bezeichnung = xmlrd.Value
-                                                Case "Anhang"
-                                                    s.Anhang = xmlrd.Value
-                                                Case "Name"
-                                                    s.Name = xmlrd.Value
-                                                Case "Einleitung"
-                                                    s.Einleitung = xmlrd.Value
-                                                Case "Timestamp"
-                                                    s.Timestamp = xmlrd.Value
-                                                Case "InhaltE1"
-                                                    s.InhaltE1 = xmlrd.Value
-                                                Case "InhaltE2"
-                                                    s.InhaltE2 = xmlrd.Value
-                                                Case "Kategorie"
-                                                    s.Kategorie = xmlrd.Value
-                                            End Select
-                                        Case "Colors"
-                                            ' KnotenTextGZ names the colour group and
-                                            ' KnotenTextAttribute names the colour within it. Both
-                                            ' come from the enclosing elements.
-                                            Select Case KnotenTextGZ
-                                                Case "Uniques"
-                                                    Select Case xmlrd.Name
-                                                        Case "R"
-                                                            Select Case KnotenTextAttribute
-                                                                Case "Name"
-                                                                    ' Each channel attribute replaces one channel and
-                                                                    ' keeps the other two from the current colour, so R,
-                                                                    ' G and B may arrive in any order. Example: Name is
-                                                                    ' (10, 20, 30) and G="200" is read, giving (10, 200,
-                                                                    ' 30). FromArgb sets alpha to 255. A value outside 0
-                                                                    ' to 255 throws ArgumentException, and a non-number
-                                                                    ' makes CInt throw. The same pattern repeats for
-                                                                    ' every colour group below.
-                                                                    s.Colors.Uniques.Name = Drawing.Color.FromArgb(CInt(xmlrd.Value), s.Colors.Uniques.Name.G, s.Colors.Uniques.Name.B)
-                                                                Case "Type"
-                                                                    s.Colors.Uniques.Type = Drawing.Color.FromArgb(CInt(xmlrd.Value), s.Colors.Uniques.Type.G, s.Colors.Uniques.Type.B)
-                                                                Case "Stats"
-                                                                    s.Colors.Uniques.Stats = Drawing.Color.FromArgb(CInt(xmlrd.Value), s.Colors.Uniques.Stats.G, s.Colors.Uniques.Stats.B)
-                                                                Case "Muli"
-                                                                    s.Colors.Uniques.Muli = Drawing.Color.FromArgb(CInt(xmlrd.Value), s.Colors.Uniques.Muli.G, s.Colors.Uniques.Muli.B)
-                                                            End Select
-                                                        Case "G"
-                                                            Select Case KnotenTextAttribute
-                                                                Case "Name"
-                                                                    s.Colors.Uniques.Name = Drawing.Color.FromArgb(s.Colors.Uniques.Name.R, CInt(xmlrd.Value), s.Colors.Uniques.Name.B)
-                                                                Case "Type"
-                                                                    s.Colors.Uniques.Type = Drawing.Color.FromArgb(s.Colors.Uniques.Type.R, CInt(xmlrd.Value), s.Colors.Uniques.Type.B)
-                                                                Case "Stats"
-                                                                    s.Colors.Uniques.Stats = Drawing.Color.FromArgb(s.Colors.Uniques.Stats.R, CInt(xmlrd.Value), s.Colors.Uniques.Stats.B)
-                                                                Case "Muli"
-                                                                    s.Colors.Uniques.Muli = Drawing.Color.FromArgb(s.Colors.Uniques.Muli.R, CInt(xmlrd.Value), s.Colors.Uniques.Muli.B)
-                                                            End Select
-                                                        Case "B"
-                                                            Select Case KnotenTextAttribute
-                                                                Case "Name"
-                                                                    s.Colors.Uniques.Name = Drawing.Color.FromArgb(s.Colors.Uniques.Name.R, s.Colors.Uniques.Name.G, CInt(xmlrd.Value))
-                                                                Case "Type"
-                                                                    s.Colors.Uniques.Type = Drawing.Color.FromArgb(s.Colors.Uniques.Type.R, s.Colors.Uniques.Type.G, CInt(xmlrd.Value))
-                                                                Case "Stats"
-                                                                    s.Colors.Uniques.Stats = Drawing.Color.FromArgb(s.Colors.Uniques.Stats.R, s.Colors.Uniques.Stats.G, CInt(xmlrd.Value))
-                                                                Case "Muli"
-                                                                    s.Colors.Uniques.Muli = Drawing.Color.FromArgb(s.Colors.Uniques.Muli.R, s.Colors.Uniques.Muli.G, CInt(xmlrd.Value))
-                                                            End Select
-                                                    End Select
-                                                Case "Sets"
-                                                    Select Case xmlrd.Name
-                                                        Case "R"
-                                                            Select Case KnotenTextAttribute
-                                                                Case "Name"
-                                                                    s.Colors.Sets.Name = Drawing.Color.FromArgb(CInt(xmlrd.Value), s.Colors.Sets.Name.G, s.Colors.Sets.Name.B)
-                                                                Case "Type"
-                                                                    s.Colors.Sets.Type = Drawing.Color.FromArgb(CInt(xmlrd.Value), s.Colors.Sets.Type.G, s.Colors.Sets.Type.B)
-                                                                Case "Stats"
-                                                                    s.Colors.Sets.Stats = Drawing.Color.FromArgb(CInt(xmlrd.Value), s.Colors.Sets.Stats.G, s.Colors.Sets.Stats.B)
-                                                                Case "Muli"
-                                                                    s.Colors.Sets.Muli = Drawing.Color.FromArgb(CInt(xmlrd.Value), s.Colors.Sets.Muli.G, s.Colors.Sets.Muli.B)
-                                                            End Select
-                                                        Case "G"
-                                                            Select Case KnotenTextAttribute
-                                                                Case "Name"
-                                                                    s.Colors.Sets.Name = Drawing.Color.FromArgb(s.Colors.Sets.Name.R, CInt(xmlrd.Value), s.Colors.Sets.Name.B)
-                                                                Case "Type"
-                                                                    s.Colors.Sets.Type = Drawing.Color.FromArgb(s.Colors.Sets.Type.R, CInt(xmlrd.Value), s.Colors.Sets.Type.B)
-                                                                Case "Stats"
-                                                                    s.Colors.Sets.Stats = Drawing.Color.FromArgb(s.Colors.Sets.Stats.R, CInt(xmlrd.Value), s.Colors.Sets.Stats.B)
-                                                                Case "Muli"
-                                                                    s.Colors.Sets.Muli = Drawing.Color.FromArgb(s.Colors.Sets.Muli.R, CInt(xmlrd.Value), s.Colors.Sets.Muli.B)
-                                                            End Select
-                                                        Case "B"
-                                                            Select Case KnotenTextAttribute
-                                                                Case "Name"
-                                                                    s.Colors.Sets.Name = Drawing.Color.FromArgb(s.Colors.Sets.Name.R, s.Colors.Sets.Name.G, CInt(xmlrd.Value))
-                                                                Case "Type"
-                                                                    s.Colors.Sets.Type = Drawing.Color.FromArgb(s.Colors.Sets.Type.R, s.Colors.Sets.Type.G, CInt(xmlrd.Value))
-                                                                Case "Stats"
-                                                                    s.Colors.Sets.Stats = Drawing.Color.FromArgb(s.Colors.Sets.Stats.R, s.Colors.Sets.Stats.G, CInt(xmlrd.Value))
-                                                                Case "Muli"
-                                                                    s.Colors.Sets.Muli = Drawing.Color.FromArgb(s.Colors.Sets.Muli.R, s.Colors.Sets.Muli.G, CInt(xmlrd.Value))
-                                                            End Select
-                                                    End Select
+                            Case "Layout"
+                                ' Inside Layout, each category holds a child element that is also
+                                ' named Layout. When that inner element is reached, KnotenTextGZ must
+                                ' keep its value, or the text that follows would lose its category.
+                                ' This equality check keeps it. Renaming either element breaks how
+                                ' layout text is assigned.
+                                If KnotenTextRS = xmlrd.Name Then
+                                Else
+                                    KnotenTextRS = xmlrd.Name
+                                    KnotenTextGZ = Nothing
+                                End If
+                            Case "Items"
+                                If KnotenTextRS = xmlrd.Name Then
+                                Else
+                                    KnotenTextRS = xmlrd.Name
+                                    KnotenTextGZ = Nothing
+                                End If
+                            Case "Uniques"
+                                KnotenTextGZ = xmlrd.Name
+                                KnotenTextAttribute = Nothing
+                            Case "Sets"
+                                KnotenTextGZ = xmlrd.Name
+                                KnotenTextAttribute = Nothing
+                            Case "Rares"
+                                KnotenTextGZ = xmlrd.Name
+                                KnotenTextAttribute = Nothing
+                            Case "Magics"
+                                KnotenTextGZ = xmlrd.Name
+                                KnotenTextAttribute = Nothing
+                            Case "Graue"
+                                KnotenTextGZ = xmlrd.Name
+                                KnotenTextAttribute = Nothing
+                            Case "Weisse"
+                                KnotenTextGZ = xmlrd.Name
+                                KnotenTextAttribute = Nothing
+                            Case "Crafted"
+                                KnotenTextGZ = xmlrd.Name
+                                KnotenTextAttribute = Nothing
+                            Case "Allgemein"
+                                KnotenTextGZ = xmlrd.Name
+                                KnotenTextAttribute = Nothing
+                            Case "RWs"
+                                KnotenTextGZ = xmlrd.Name
+                                KnotenTextAttribute = Nothing
+                            ' Every other element takes this branch: Name, Type, Stats, Muli,
+                            ' Standard, Separatoren, Comment, Item and the root Shops. Its name
+                            ' selects the colour that the following R, G and B attributes belong to.
+                            Case Else
+                                KnotenTextAttribute = xmlrd.Name
+                        End Select
+                        If xmlrd.AttributeCount > 0 Then
+                            Do While xmlrd.MoveToNextAttribute() 'Read the attributes.
+                                ' Attributes are read only once a Shop element has been seen.
+                                ' KnotenName is never reset after that.
+                                Select Case KnotenName
+                                    Case "Shop"
+                                        Select Case KnotenTextRS
+                                            ' VB compares a string with Nothing as if Nothing were
+                                            ' empty. So this branch matches while no Colors, Layout or
+                                            ' Items element has yet been entered in the current Shop.
+                                            Case Nothing
+                                                Select Case xmlrd.Name
+                                                    Case "ID"
+                                                        ' The ID attribute creates the shop and adds it to
+                                                        ' clsShop.Shops, so it must be the first attribute
+                                                        ' of every Shop element. SaveShopsToXML writes it
+                                                        ' first. Any attribute read before it goes to the
+                                                        ' previous shop, or fails while s is still Nothing.
+                                                        s = New clsShop(xmlrd.Value)
+                                                        clsShop.Shops.Add(s)
+                                                    Case "Bezeichnung"
+                                                        s.Bezeichnung = xmlrd.Value
+                                                    Case "Anhang"
+                                                        s.Anhang = xmlrd.Value
+                                                    Case "Name"
+                                                        s.Name = xmlrd.Value
+                                                    Case "Einleitung"
+                                                        s.Einleitung = xmlrd.Value
+                                                    Case "Timestamp"
+                                                        s.Timestamp = xmlrd.Value
+                                                    Case "InhaltE1"
+                                                        s.InhaltE1 = xmlrd.Value
+                                                    Case "InhaltE2"
+                                                        s.InhaltE2 = xmlrd.Value
+                                                    Case "Kategorie"
+                                                        s.Kategorie = xmlrd.Value
+                                                End Select
+                                            Case "Colors"
+                                                ' KnotenTextGZ names the colour group and
+                                                ' KnotenTextAttribute names the colour within it. Both
+                                                ' come from the enclosing elements.
+                                                Select Case KnotenTextGZ
+                                                    Case "Uniques"
+                                                        Select Case xmlrd.Name
+                                                            Case "R"
+                                                                Select Case KnotenTextAttribute
+                                                                    Case "Name"
+                                                                        ' Each channel attribute replaces one channel and
+                                                                        ' keeps the other two from the current colour, so R,
+                                                                        ' G and B may arrive in any order. Example: Name is
+                                                                        ' (10, 20, 30) and G="200" is read, giving (10, 200,
+                                                                        ' 30). FromArgb sets alpha to 255. A value outside 0
+                                                                        ' to 255 throws ArgumentException, and a non-number
+                                                                        ' makes CInt throw. The same pattern repeats for
+                                                                        ' every colour group below.
+                                                                        s.Colors.Uniques.Name = Drawing.Color.FromArgb(CInt(xmlrd.Value), s.Colors.Uniques.Name.G, s.Colors.Uniques.Name.B)
+                                                                    Case "Type"
+                                                                        s.Colors.Uniques.Type = Drawing.Color.FromArgb(CInt(xmlrd.Value), s.Colors.Uniques.Type.G, s.Colors.Uniques.Type.B)
+                                                                    Case "Stats"
+                                                                        s.Colors.Uniques.Stats = Drawing.Color.FromArgb(CInt(xmlrd.Value), s.Colors.Uniques.Stats.G, s.Colors.Uniques.Stats.B)
+                                                                    Case "Muli"
+                                                                        s.Colors.Uniques.Muli = Drawing.Color.FromArgb(CInt(xmlrd.Value), s.Colors.Uniques.Muli.G, s.Colors.Uniques.Muli.B)
+                                                                End Select
+                                                            Case "G"
+                                                                Select Case KnotenTextAttribute
+                                                                    Case "Name"
+                                                                        s.Colors.Uniques.Name = Drawing.Color.FromArgb(s.Colors.Uniques.Name.R, CInt(xmlrd.Value), s.Colors.Uniques.Name.B)
+                                                                    Case "Type"
+                                                                        s.Colors.Uniques.Type = Drawing.Color.FromArgb(s.Colors.Uniques.Type.R, CInt(xmlrd.Value), s.Colors.Uniques.Type.B)
+                                                                    Case "Stats"
+                                                                        s.Colors.Uniques.Stats = Drawing.Color.FromArgb(s.Colors.Uniques.Stats.R, CInt(xmlrd.Value), s.Colors.Uniques.Stats.B)
+                                                                    Case "Muli"
+                                                                        s.Colors.Uniques.Muli = Drawing.Color.FromArgb(s.Colors.Uniques.Muli.R, CInt(xmlrd.Value), s.Colors.Uniques.Muli.B)
+                                                                End Select
+                                                            Case "B"
+                                                                Select Case KnotenTextAttribute
+                                                                    Case "Name"
+                                                                        s.Colors.Uniques.Name = Drawing.Color.FromArgb(s.Colors.Uniques.Name.R, s.Colors.Uniques.Name.G, CInt(xmlrd.Value))
+                                                                    Case "Type"
+                                                                        s.Colors.Uniques.Type = Drawing.Color.FromArgb(s.Colors.Uniques.Type.R, s.Colors.Uniques.Type.G, CInt(xmlrd.Value))
+                                                                    Case "Stats"
+                                                                        s.Colors.Uniques.Stats = Drawing.Color.FromArgb(s.Colors.Uniques.Stats.R, s.Colors.Uniques.Stats.G, CInt(xmlrd.Value))
+                                                                    Case "Muli"
+                                                                        s.Colors.Uniques.Muli = Drawing.Color.FromArgb(s.Colors.Uniques.Muli.R, s.Colors.Uniques.Muli.G, CInt(xmlrd.Value))
+                                                                End Select
+                                                        End Select
+                                                    Case "Sets"
+                                                        Select Case xmlrd.Name
+                                                            Case "R"
+                                                                Select Case KnotenTextAttribute
+                                                                    Case "Name"
+                                                                        s.Colors.Sets.Name = Drawing.Color.FromArgb(CInt(xmlrd.Value), s.Colors.Sets.Name.G, s.Colors.Sets.Name.B)
+                                                                    Case "Type"
+                                                                        s.Colors.Sets.Type = Drawing.Color.FromArgb(CInt(xmlrd.Value), s.Colors.Sets.Type.G, s.Colors.Sets.Type.B)
+                                                                    Case "Stats"
+                                                                        s.Colors.Sets.Stats = Drawing.Color.FromArgb(CInt(xmlrd.Value), s.Colors.Sets.Stats.G, s.Colors.Sets.Stats.B)
+                                                                    Case "Muli"
+                                                                        s.Colors.Sets.Muli = Drawing.Color.FromArgb(CInt(xmlrd.Value), s.Colors.Sets.Muli.G, s.Colors.Sets.Muli.B)
+                                                                End Select
+                                                            Case "G"
+                                                                Select Case KnotenTextAttribute
+                                                                    Case "Name"
+                                                                        s.Colors.Sets.Name = Drawing.Color.FromArgb(s.Colors.Sets.Name.R, CInt(xmlrd.Value), s.Colors.Sets.Name.B)
+                                                                    Case "Type"
+                                                                        s.Colors.Sets.Type = Drawing.Color.FromArgb(s.Colors.Sets.Type.R, CInt(xmlrd.Value), s.Colors.Sets.Type.B)
+                                                                    Case "Stats"
+                                                                        s.Colors.Sets.Stats = Drawing.Color.FromArgb(s.Colors.Sets.Stats.R, CInt(xmlrd.Value), s.Colors.Sets.Stats.B)
+                                                                    Case "Muli"
+                                                                        s.Colors.Sets.Muli = Drawing.Color.FromArgb(s.Colors.Sets.Muli.R, CInt(xmlrd.Value), s.Colors.Sets.Muli.B)
+                                                                End Select
+                                                            Case "B"
+                                                                Select Case KnotenTextAttribute
+                                                                    Case "Name"
+                                                                        s.Colors.Sets.Name = Drawing.Color.FromArgb(s.Colors.Sets.Name.R, s.Colors.Sets.Name.G, CInt(xmlrd.Value))
+                                                                    Case "Type"
+                                                                        s.Colors.Sets.Type = Drawing.Color.FromArgb(s.Colors.Sets.Type.R, s.Colors.Sets.Type.G, CInt(xmlrd.Value))
+                                                                    Case "Stats"
+                                                                        s.Colors.Sets.Stats = Drawing.Color.FromArgb(s.Colors.Sets.Stats.R, s.Colors.Sets.Stats.G, CInt(xmlrd.Value))
+                                                                    Case "Muli"
+                                                                        s.Colors.Sets.Muli = Drawing.Color.FromArgb(s.Colors.Sets.Muli.R, s.Colors.Sets.Muli.G, CInt(xmlrd.Value))
+                                                                End Select
+                                                        End Select
 
 
-                                                Case "Rares"
-                                                    Select Case xmlrd.Name
-                                                        Case "R"
-                                                            Select Case KnotenTextAttribute
-                                                                Case "Name"
-                                                                    s.Colors.Rares.Name = Drawing.Color.FromArgb(CInt(xmlrd.Value), s.Colors.Rares.Name.G, s.Colors.Rares.Name.B)
-                                                                Case "Type"
-                                                                    s.Colors.Rares.Type = Drawing.Color.FromArgb(CInt(xmlrd.Value), s.Colors.Rares.Type.G, s.Colors.Rares.Type.B)
-                                                                Case "Stats"
-                                                                    s.Colors.Rares.Stats = Drawing.Color.FromArgb(CInt(xmlrd.Value), s.Colors.Rares.Stats.G, s.Colors.Rares.Stats.B)
-                                                                Case "Muli"
-                                                                    s.Colors.Rares.Muli = Drawing.Color.FromArgb(CInt(xmlrd.Value), s.Colors.Rares.Muli.G, s.Colors.Rares.Muli.B)
-                                                            End Select
-                                                        Case "G"
-                                                            Select Case KnotenTextAttribute
-                                                                Case "Name"
-                                                                    s.Colors.Rares.Name = Drawing.Color.FromArgb(s.Colors.Rares.Name.R, CInt(xmlrd.Value), s.Colors.Rares.Name.B)
-                                                                Case "Type"
-                                                                    s.Colors.Rares.Type = Drawing.Color.FromArgb(s.Colors.Rares.Type.R, CInt(xmlrd.Value), s.Colors.Rares.Type.B)
-                                                                Case "Stats"
-                                                                    s.Colors.Rares.Stats = Drawing.Color.FromArgb(s.Colors.Rares.Stats.R, CInt(xmlrd.Value), s.Colors.Rares.Stats.B)
-                                                                Case "Muli"
-                                                                    s.Colors.Rares.Muli = Drawing.Color.FromArgb(s.Colors.Rares.Muli.R, CInt(xmlrd.Value), s.Colors.Rares.Muli.B)
-                                                            End Select
-                                                        Case "B"
-                                                            Select Case KnotenTextAttribute
-                                                                Case "Name"
-                                                                    s.Colors.Rares.Name = Drawing.Color.FromArgb(s.Colors.Rares.Name.R, s.Colors.Rares.Name.G, CInt(xmlrd.Value))
-                                                                Case "Type"
-                                                                    s.Colors.Rares.Type = Drawing.Color.FromArgb(s.Colors.Rares.Type.R, s.Colors.Rares.Type.G, CInt(xmlrd.Value))
-                                                                Case "Stats"
-                                                                    s.Colors.Rares.Stats = Drawing.Color.FromArgb(s.Colors.Rares.Stats.R, s.Colors.Rares.Stats.G, CInt(xmlrd.Value))
-                                                                Case "Muli"
-                                                                    s.Colors.Rares.Muli = Drawing.Color.FromArgb(s.Colors.Rares.Muli.R, s.Colors.Rares.Muli.G, CInt(xmlrd.Value))
-                                                            End Select
-                                                    End Select
+                                                    Case "Rares"
+                                                        Select Case xmlrd.Name
+                                                            Case "R"
+                                                                Select Case KnotenTextAttribute
+                                                                    Case "Name"
+                                                                        s.Colors.Rares.Name = Drawing.Color.FromArgb(CInt(xmlrd.Value), s.Colors.Rares.Name.G, s.Colors.Rares.Name.B)
+                                                                    Case "Type"
+                                                                        s.Colors.Rares.Type = Drawing.Color.FromArgb(CInt(xmlrd.Value), s.Colors.Rares.Type.G, s.Colors.Rares.Type.B)
+                                                                    Case "Stats"
+                                                                        s.Colors.Rares.Stats = Drawing.Color.FromArgb(CInt(xmlrd.Value), s.Colors.Rares.Stats.G, s.Colors.Rares.Stats.B)
+                                                                    Case "Muli"
+                                                                        s.Colors.Rares.Muli = Drawing.Color.FromArgb(CInt(xmlrd.Value), s.Colors.Rares.Muli.G, s.Colors.Rares.Muli.B)
+                                                                End Select
+                                                            Case "G"
+                                                                Select Case KnotenTextAttribute
+                                                                    Case "Name"
+                                                                        s.Colors.Rares.Name = Drawing.Color.FromArgb(s.Colors.Rares.Name.R, CInt(xmlrd.Value), s.Colors.Rares.Name.B)
+                                                                    Case "Type"
+                                                                        s.Colors.Rares.Type = Drawing.Color.FromArgb(s.Colors.Rares.Type.R, CInt(xmlrd.Value), s.Colors.Rares.Type.B)
+                                                                    Case "Stats"
+                                                                        s.Colors.Rares.Stats = Drawing.Color.FromArgb(s.Colors.Rares.Stats.R, CInt(xmlrd.Value), s.Colors.Rares.Stats.B)
+                                                                    Case "Muli"
+                                                                        s.Colors.Rares.Muli = Drawing.Color.FromArgb(s.Colors.Rares.Muli.R, CInt(xmlrd.Value), s.Colors.Rares.Muli.B)
+                                                                End Select
+                                                            Case "B"
+                                                                Select Case KnotenTextAttribute
+                                                                    Case "Name"
+                                                                        s.Colors.Rares.Name = Drawing.Color.FromArgb(s.Colors.Rares.Name.R, s.Colors.Rares.Name.G, CInt(xmlrd.Value))
+                                                                    Case "Type"
+                                                                        s.Colors.Rares.Type = Drawing.Color.FromArgb(s.Colors.Rares.Type.R, s.Colors.Rares.Type.G, CInt(xmlrd.Value))
+                                                                    Case "Stats"
+                                                                        s.Colors.Rares.Stats = Drawing.Color.FromArgb(s.Colors.Rares.Stats.R, s.Colors.Rares.Stats.G, CInt(xmlrd.Value))
+                                                                    Case "Muli"
+                                                                        s.Colors.Rares.Muli = Drawing.Color.FromArgb(s.Colors.Rares.Muli.R, s.Colors.Rares.Muli.G, CInt(xmlrd.Value))
+                                                                End Select
+                                                        End Select
 
-                                                Case "Magics"
-                                                    Select Case xmlrd.Name
-                                                        Case "R"
-                                                            Select Case KnotenTextAttribute
-                                                                Case "Name"
-                                                                    s.Colors.Magics.Name = Drawing.Color.FromArgb(CInt(xmlrd.Value), s.Colors.Magics.Name.G, s.Colors.Magics.Name.B)
-                                                                Case "Type"
-                                                                    s.Colors.Magics.Type = Drawing.Color.FromArgb(CInt(xmlrd.Value), s.Colors.Magics.Type.G, s.Colors.Magics.Type.B)
-                                                                Case "Stats"
-                                                                    s.Colors.Magics.Stats = Drawing.Color.FromArgb(CInt(xmlrd.Value), s.Colors.Magics.Stats.G, s.Colors.Magics.Stats.B)
-                                                                Case "Muli"
-                                                                    s.Colors.Magics.Muli = Drawing.Color.FromArgb(CInt(xmlrd.Value), s.Colors.Magics.Muli.G, s.Colors.Magics.Muli.B)
-                                                            End Select
-                                                        Case "G"
-                                                            Select Case KnotenTextAttribute
-                                                                Case "Name"
-                                                                    s.Colors.Magics.Name = Drawing.Color.FromArgb(s.Colors.Magics.Name.R, CInt(xmlrd.Value), s.Colors.Magics.Name.B)
-                                                                Case "Type"
-                                                                    s.Colors.Magics.Type = Drawing.Color.FromArgb(s.Colors.Magics.Type.R, CInt(xmlrd.Value), s.Colors.Magics.Type.B)
-                                                                Case "Stats"
-                                                                    s.Colors.Magics.Stats = Drawing.Color.FromArgb(s.Colors.Magics.Stats.R, CInt(xmlrd.Value), s.Colors.Magics.Stats.B)
-                                                                Case "Muli"
-                                                                    s.Colors.Magics.Muli = Drawing.Color.FromArgb(s.Colors.Magics.Muli.R, CInt(xmlrd.Value), s.Colors.Magics.Muli.B)
-                                                            End Select
-                                                        Case "B"
-                                                            Select Case KnotenTextAttribute
-                                                                Case "Name"
-                                                                    s.Colors.Magics.Name = Drawing.Color.FromArgb(s.Colors.Magics.Name.R, s.Colors.Magics.Name.G, CInt(xmlrd.Value))
-                                                                Case "Type"
-                                                                    s.Colors.Magics.Type = Drawing.Color.FromArgb(s.Colors.Magics.Type.R, s.Colors.Magics.Type.G, CInt(xmlrd.Value))
-                                                                Case "Stats"
-                                                                    s.Colors.Magics.Stats = Drawing.Color.FromArgb(s.Colors.Magics.Stats.R, s.Colors.Magics.Stats.G, CInt(xmlrd.Value))
-                                                                Case "Muli"
-                                                                    s.Colors.Magics.Muli = Drawing.Color.FromArgb(s.Colors.Magics.Muli.R, s.Colors.Magics.Muli.G, CInt(xmlrd.Value))
-                                                            End Select
-                                                    End Select
+                                                    Case "Magics"
+                                                        Select Case xmlrd.Name
+                                                            Case "R"
+                                                                Select Case KnotenTextAttribute
+                                                                    Case "Name"
+                                                                        s.Colors.Magics.Name = Drawing.Color.FromArgb(CInt(xmlrd.Value), s.Colors.Magics.Name.G, s.Colors.Magics.Name.B)
+                                                                    Case "Type"
+                                                                        s.Colors.Magics.Type = Drawing.Color.FromArgb(CInt(xmlrd.Value), s.Colors.Magics.Type.G, s.Colors.Magics.Type.B)
+                                                                    Case "Stats"
+                                                                        s.Colors.Magics.Stats = Drawing.Color.FromArgb(CInt(xmlrd.Value), s.Colors.Magics.Stats.G, s.Colors.Magics.Stats.B)
+                                                                    Case "Muli"
+                                                                        s.Colors.Magics.Muli = Drawing.Color.FromArgb(CInt(xmlrd.Value), s.Colors.Magics.Muli.G, s.Colors.Magics.Muli.B)
+                                                                End Select
+                                                            Case "G"
+                                                                Select Case KnotenTextAttribute
+                                                                    Case "Name"
+                                                                        s.Colors.Magics.Name = Drawing.Color.FromArgb(s.Colors.Magics.Name.R, CInt(xmlrd.Value), s.Colors.Magics.Name.B)
+                                                                    Case "Type"
+                                                                        s.Colors.Magics.Type = Drawing.Color.FromArgb(s.Colors.Magics.Type.R, CInt(xmlrd.Value), s.Colors.Magics.Type.B)
+                                                                    Case "Stats"
+                                                                        s.Colors.Magics.Stats = Drawing.Color.FromArgb(s.Colors.Magics.Stats.R, CInt(xmlrd.Value), s.Colors.Magics.Stats.B)
+                                                                    Case "Muli"
+                                                                        s.Colors.Magics.Muli = Drawing.Color.FromArgb(s.Colors.Magics.Muli.R, CInt(xmlrd.Value), s.Colors.Magics.Muli.B)
+                                                                End Select
+                                                            Case "B"
+                                                                Select Case KnotenTextAttribute
+                                                                    Case "Name"
+                                                                        s.Colors.Magics.Name = Drawing.Color.FromArgb(s.Colors.Magics.Name.R, s.Colors.Magics.Name.G, CInt(xmlrd.Value))
+                                                                    Case "Type"
+                                                                        s.Colors.Magics.Type = Drawing.Color.FromArgb(s.Colors.Magics.Type.R, s.Colors.Magics.Type.G, CInt(xmlrd.Value))
+                                                                    Case "Stats"
+                                                                        s.Colors.Magics.Stats = Drawing.Color.FromArgb(s.Colors.Magics.Stats.R, s.Colors.Magics.Stats.G, CInt(xmlrd.Value))
+                                                                    Case "Muli"
+                                                                        s.Colors.Magics.Muli = Drawing.Color.FromArgb(s.Colors.Magics.Muli.R, s.Colors.Magics.Muli.G, CInt(xmlrd.Value))
+                                                                End Select
+                                                        End Select
 
-                                                Case "Graue"
-                                                    Select Case xmlrd.Name
-                                                        Case "R"
-                                                            Select Case KnotenTextAttribute
-                                                                Case "Name"
-                                                                    s.Colors.Graue.Name = Drawing.Color.FromArgb(CInt(xmlrd.Value), s.Colors.Graue.Name.G, s.Colors.Graue.Name.B)
-                                                                Case "Type"
-                                                                    s.Colors.Graue.Type = Drawing.Color.FromArgb(CInt(xmlrd.Value), s.Colors.Graue.Type.G, s.Colors.Graue.Type.B)
-                                                                Case "Stats"
-                                                                    s.Colors.Graue.Stats = Drawing.Color.FromArgb(CInt(xmlrd.Value), s.Colors.Graue.Stats.G, s.Colors.Graue.Stats.B)
-                                                                Case "Muli"
-                                                                    s.Colors.Graue.Muli = Drawing.Color.FromArgb(CInt(xmlrd.Value), s.Colors.Graue.Muli.G, s.Colors.Graue.Muli.B)
-                                                            End Select
-                                                        Case "G"
-                                                            Select Case KnotenTextAttribute
-                                                                Case "Name"
-                                                                    s.Colors.Graue.Name = Drawing.Color.FromArgb(s.Colors.Graue.Name.R, CInt(xmlrd.Value), s.Colors.Graue.Name.B)
-                                                                Case "Type"
-                                                                    s.Colors.Graue.Type = Drawing.Color.FromArgb(s.Colors.Graue.Type.R, CInt(xmlrd.Value), s.Colors.Graue.Type.B)
-                                                                Case "Stats"
-                                                                    s.Colors.Graue.Stats = Drawing.Color.FromArgb(s.Colors.Graue.Stats.R, CInt(xmlrd.Value), s.Colors.Graue.Stats.B)
-                                                                Case "Muli"
-                                                                    s.Colors.Graue.Muli = Drawing.Color.FromArgb(s.Colors.Graue.Muli.R, CInt(xmlrd.Value), s.Colors.Graue.Muli.B)
-                                                            End Select
-                                                        Case "B"
-                                                            Select Case KnotenTextAttribute
-                                                                Case "Name"
-                                                                    s.Colors.Graue.Name = Drawing.Color.FromArgb(s.Colors.Graue.Name.R, s.Colors.Graue.Name.G, CInt(xmlrd.Value))
-                                                                Case "Type"
-                                                                    s.Colors.Graue.Type = Drawing.Color.FromArgb(s.Colors.Graue.Type.R, s.Colors.Graue.Type.G, CInt(xmlrd.Value))
-                                                                Case "Stats"
-                                                                    s.Colors.Graue.Stats = Drawing.Color.FromArgb(s.Colors.Graue.Stats.R, s.Colors.Graue.Stats.G, CInt(xmlrd.Value))
-                                                                Case "Muli"
-                                                                    s.Colors.Graue.Muli = Drawing.Color.FromArgb(s.Colors.Graue.Muli.R, s.Colors.Graue.Muli.G, CInt(xmlrd.Value))
-                                                            End Select
-                                                    End Select
+                                                    Case "Graue"
+                                                        Select Case xmlrd.Name
+                                                            Case "R"
+                                                                Select Case KnotenTextAttribute
+                                                                    Case "Name"
+                                                                        s.Colors.Graue.Name = Drawing.Color.FromArgb(CInt(xmlrd.Value), s.Colors.Graue.Name.G, s.Colors.Graue.Name.B)
+                                                                    Case "Type"
+                                                                        s.Colors.Graue.Type = Drawing.Color.FromArgb(CInt(xmlrd.Value), s.Colors.Graue.Type.G, s.Colors.Graue.Type.B)
+                                                                    Case "Stats"
+                                                                        s.Colors.Graue.Stats = Drawing.Color.FromArgb(CInt(xmlrd.Value), s.Colors.Graue.Stats.G, s.Colors.Graue.Stats.B)
+                                                                    Case "Muli"
+                                                                        s.Colors.Graue.Muli = Drawing.Color.FromArgb(CInt(xmlrd.Value), s.Colors.Graue.Muli.G, s.Colors.Graue.Muli.B)
+                                                                End Select
+                                                            Case "G"
+                                                                Select Case KnotenTextAttribute
+                                                                    Case "Name"
+                                                                        s.Colors.Graue.Name = Drawing.Color.FromArgb(s.Colors.Graue.Name.R, CInt(xmlrd.Value), s.Colors.Graue.Name.B)
+                                                                    Case "Type"
+                                                                        s.Colors.Graue.Type = Drawing.Color.FromArgb(s.Colors.Graue.Type.R, CInt(xmlrd.Value), s.Colors.Graue.Type.B)
+                                                                    Case "Stats"
+                                                                        s.Colors.Graue.Stats = Drawing.Color.FromArgb(s.Colors.Graue.Stats.R, CInt(xmlrd.Value), s.Colors.Graue.Stats.B)
+                                                                    Case "Muli"
+                                                                        s.Colors.Graue.Muli = Drawing.Color.FromArgb(s.Colors.Graue.Muli.R, CInt(xmlrd.Value), s.Colors.Graue.Muli.B)
+                                                                End Select
+                                                            Case "B"
+                                                                Select Case KnotenTextAttribute
+                                                                    Case "Name"
+                                                                        s.Colors.Graue.Name = Drawing.Color.FromArgb(s.Colors.Graue.Name.R, s.Colors.Graue.Name.G, CInt(xmlrd.Value))
+                                                                    Case "Type"
+                                                                        s.Colors.Graue.Type = Drawing.Color.FromArgb(s.Colors.Graue.Type.R, s.Colors.Graue.Type.G, CInt(xmlrd.Value))
+                                                                    Case "Stats"
+                                                                        s.Colors.Graue.Stats = Drawing.Color.FromArgb(s.Colors.Graue.Stats.R, s.Colors.Graue.Stats.G, CInt(xmlrd.Value))
+                                                                    Case "Muli"
+                                                                        s.Colors.Graue.Muli = Drawing.Color.FromArgb(s.Colors.Graue.Muli.R, s.Colors.Graue.Muli.G, CInt(xmlrd.Value))
+                                                                End Select
+                                                        End Select
 
-                                                Case "Weisse"
-                                                    Select Case xmlrd.Name
-                                                        Case "R"
-                                                            Select Case KnotenTextAttribute
-                                                                Case "Name"
-                                                                    s.Colors.Weisse.Name = Drawing.Color.FromArgb(CInt(xmlrd.Value), s.Colors.Weisse.Name.G, s.Colors.Weisse.Name.B)
-                                                                Case "Type"
-                                                                    s.Colors.Weisse.Type = Drawing.Color.FromArgb(CInt(xmlrd.Value), s.Colors.Weisse.Type.G, s.Colors.Weisse.Type.B)
-                                                                Case "Stats"
-                                                                    s.Colors.Weisse.Stats = Drawing.Color.FromArgb(CInt(xmlrd.Value), s.Colors.Weisse.Stats.G, s.Colors.Weisse.Stats.B)
-                                                                Case "Muli"
-                                                                    s.Colors.Weisse.Muli = Drawing.Color.FromArgb(CInt(xmlrd.Value), s.Colors.Weisse.Muli.G, s.Colors.Weisse.Muli.B)
-                                                            End Select
-                                                        Case "G"
-                                                            Select Case KnotenTextAttribute
-                                                                Case "Name"
-                                                                    s.Colors.Weisse.Name = Drawing.Color.FromArgb(s.Colors.Weisse.Name.R, CInt(xmlrd.Value), s.Colors.Weisse.Name.B)
-                                                                Case "Type"
-                                                                    s.Colors.Weisse.Type = Drawing.Color.FromArgb(s.Colors.Weisse.Type.R, CInt(xmlrd.Value), s.Colors.Weisse.Type.B)
-                                                                Case "Stats"
-                                                                    s.Colors.Weisse.Stats = Drawing.Color.FromArgb(s.Colors.Weisse.Stats.R, CInt(xmlrd.Value), s.Colors.Weisse.Stats.B)
-                                                                Case "Muli"
-                                                                    s.Colors.Weisse.Muli = Drawing.Color.FromArgb(s.Colors.Weisse.Muli.R, CInt(xmlrd.Value), s.Colors.Weisse.Muli.B)
-                                                            End Select
-                                                        Case "B"
-                                                            Select Case KnotenTextAttribute
-                                                                Case "Name"
-                                                                    s.Colors.Weisse.Name = Drawing.Color.FromArgb(s.Colors.Weisse.Name.R, s.Colors.Weisse.Name.G, CInt(xmlrd.Value))
-                                                                Case "Type"
-                                                                    s.Colors.Weisse.Type = Drawing.Color.FromArgb(s.Colors.Weisse.Type.R, s.Colors.Weisse.Type.G, CInt(xmlrd.Value))
-                                                                Case "Stats"
-                                                                    s.Colors.Weisse.Stats = Drawing.Color.FromArgb(s.Colors.Weisse.Stats.R, s.Colors.Weisse.Stats.G, CInt(xmlrd.Value))
-                                                                Case "Muli"
-                                                                    s.Colors.Weisse.Muli = Drawing.Color.FromArgb(s.Colors.Weisse.Muli.R, s.Colors.Weisse.Muli.G, CInt(xmlrd.Value))
-                                                            End Select
-                                                    End Select
+                                                    Case "Weisse"
+                                                        Select Case xmlrd.Name
+                                                            Case "R"
+                                                                Select Case KnotenTextAttribute
+                                                                    Case "Name"
+                                                                        s.Colors.Weisse.Name = Drawing.Color.FromArgb(CInt(xmlrd.Value), s.Colors.Weisse.Name.G, s.Colors.Weisse.Name.B)
+                                                                    Case "Type"
+                                                                        s.Colors.Weisse.Type = Drawing.Color.FromArgb(CInt(xmlrd.Value), s.Colors.Weisse.Type.G, s.Colors.Weisse.Type.B)
+                                                                    Case "Stats"
+                                                                        s.Colors.Weisse.Stats = Drawing.Color.FromArgb(CInt(xmlrd.Value), s.Colors.Weisse.Stats.G, s.Colors.Weisse.Stats.B)
+                                                                    Case "Muli"
+                                                                        s.Colors.Weisse.Muli = Drawing.Color.FromArgb(CInt(xmlrd.Value), s.Colors.Weisse.Muli.G, s.Colors.Weisse.Muli.B)
+                                                                End Select
+                                                            Case "G"
+                                                                Select Case KnotenTextAttribute
+                                                                    Case "Name"
+                                                                        s.Colors.Weisse.Name = Drawing.Color.FromArgb(s.Colors.Weisse.Name.R, CInt(xmlrd.Value), s.Colors.Weisse.Name.B)
+                                                                    Case "Type"
+                                                                        s.Colors.Weisse.Type = Drawing.Color.FromArgb(s.Colors.Weisse.Type.R, CInt(xmlrd.Value), s.Colors.Weisse.Type.B)
+                                                                    Case "Stats"
+                                                                        s.Colors.Weisse.Stats = Drawing.Color.FromArgb(s.Colors.Weisse.Stats.R, CInt(xmlrd.Value), s.Colors.Weisse.Stats.B)
+                                                                    Case "Muli"
+                                                                        s.Colors.Weisse.Muli = Drawing.Color.FromArgb(s.Colors.Weisse.Muli.R, CInt(xmlrd.Value), s.Colors.Weisse.Muli.B)
+                                                                End Select
+                                                            Case "B"
+                                                                Select Case KnotenTextAttribute
+                                                                    Case "Name"
+                                                                        s.Colors.Weisse.Name = Drawing.Color.FromArgb(s.Colors.Weisse.Name.R, s.Colors.Weisse.Name.G, CInt(xmlrd.Value))
+                                                                    Case "Type"
+                                                                        s.Colors.Weisse.Type = Drawing.Color.FromArgb(s.Colors.Weisse.Type.R, s.Colors.Weisse.Type.G, CInt(xmlrd.Value))
+                                                                    Case "Stats"
+                                                                        s.Colors.Weisse.Stats = Drawing.Color.FromArgb(s.Colors.Weisse.Stats.R, s.Colors.Weisse.Stats.G, CInt(xmlrd.Value))
+                                                                    Case "Muli"
+                                                                        s.Colors.Weisse.Muli = Drawing.Color.FromArgb(s.Colors.Weisse.Muli.R, s.Colors.Weisse.Muli.G, CInt(xmlrd.Value))
+                                                                End Select
+                                                        End Select
 
-                                                Case "Crafted"
-                                                    Select Case xmlrd.Name
-                                                        Case "R"
-                                                            Select Case KnotenTextAttribute
-                                                                Case "Name"
-                                                                    s.Colors.Crafted.Name = Drawing.Color.FromArgb(CInt(xmlrd.Value), s.Colors.Crafted.Name.G, s.Colors.Crafted.Name.B)
-                                                                Case "Type"
-                                                                    s.Colors.Crafted.Type = Drawing.Color.FromArgb(CInt(xmlrd.Value), s.Colors.Crafted.Type.G, s.Colors.Crafted.Type.B)
-                                                                Case "Stats"
-                                                                    s.Colors.Crafted.Stats = Drawing.Color.FromArgb(CInt(xmlrd.Value), s.Colors.Crafted.Stats.G, s.Colors.Crafted.Stats.B)
-                                                                Case "Muli"
-                                                                    s.Colors.Crafted.Muli = Drawing.Color.FromArgb(CInt(xmlrd.Value), s.Colors.Crafted.Muli.G, s.Colors.Crafted.Muli.B)
-                                                            End Select
-                                                        Case "G"
-                                                            Select Case KnotenTextAttribute
-                                                                Case "Name"
-                                                                    s.Colors.Crafted.Name = Drawing.Color.FromArgb(s.Colors.Crafted.Name.R, CInt(xmlrd.Value), s.Colors.Crafted.Name.B)
-                                                                Case "Type"
-                                                                    s.Colors.Crafted.Type = Drawing.Color.FromArgb(s.Colors.Crafted.Type.R, CInt(xmlrd.Value), s.Colors.Crafted.Type.B)
-                                                                Case "Stats"
-                                                                    s.Colors.Crafted.Stats = Drawing.Color.FromArgb(s.Colors.Crafted.Stats.R, CInt(xmlrd.Value), s.Colors.Crafted.Stats.B)
-                                                                Case "Muli"
-                                                                    s.Colors.Crafted.Muli = Drawing.Color.FromArgb(s.Colors.Crafted.Muli.R, CInt(xmlrd.Value), s.Colors.Crafted.Muli.B)
-                                                            End Select
-                                                        Case "B"
-                                                            Select Case KnotenTextAttribute
-                                                                Case "Name"
-                                                                    s.Colors.Crafted.Name = Drawing.Color.FromArgb(s.Colors.Crafted.Name.R, s.Colors.Crafted.Name.G, CInt(xmlrd.Value))
-                                                                Case "Type"
-                                                                    s.Colors.Crafted.Type = Drawing.Color.FromArgb(s.Colors.Crafted.Type.R, s.Colors.Crafted.Type.G, CInt(xmlrd.Value))
-                                                                Case "Stats"
-                                                                    s.Colors.Crafted.Stats = Drawing.Color.FromArgb(s.Colors.Crafted.Stats.R, s.Colors.Crafted.Stats.G, CInt(xmlrd.Value))
-                                                                Case "Muli"
-                                                                    s.Colors.Crafted.Muli = Drawing.Color.FromArgb(s.Colors.Crafted.Muli.R, s.Colors.Crafted.Muli.G, CInt(xmlrd.Value))
-                                                            End Select
-                                                    End Select
+                                                    Case "Crafted"
+                                                        Select Case xmlrd.Name
+                                                            Case "R"
+                                                                Select Case KnotenTextAttribute
+                                                                    Case "Name"
+                                                                        s.Colors.Crafted.Name = Drawing.Color.FromArgb(CInt(xmlrd.Value), s.Colors.Crafted.Name.G, s.Colors.Crafted.Name.B)
+                                                                    Case "Type"
+                                                                        s.Colors.Crafted.Type = Drawing.Color.FromArgb(CInt(xmlrd.Value), s.Colors.Crafted.Type.G, s.Colors.Crafted.Type.B)
+                                                                    Case "Stats"
+                                                                        s.Colors.Crafted.Stats = Drawing.Color.FromArgb(CInt(xmlrd.Value), s.Colors.Crafted.Stats.G, s.Colors.Crafted.Stats.B)
+                                                                    Case "Muli"
+                                                                        s.Colors.Crafted.Muli = Drawing.Color.FromArgb(CInt(xmlrd.Value), s.Colors.Crafted.Muli.G, s.Colors.Crafted.Muli.B)
+                                                                End Select
+                                                            Case "G"
+                                                                Select Case KnotenTextAttribute
+                                                                    Case "Name"
+                                                                        s.Colors.Crafted.Name = Drawing.Color.FromArgb(s.Colors.Crafted.Name.R, CInt(xmlrd.Value), s.Colors.Crafted.Name.B)
+                                                                    Case "Type"
+                                                                        s.Colors.Crafted.Type = Drawing.Color.FromArgb(s.Colors.Crafted.Type.R, CInt(xmlrd.Value), s.Colors.Crafted.Type.B)
+                                                                    Case "Stats"
+                                                                        s.Colors.Crafted.Stats = Drawing.Color.FromArgb(s.Colors.Crafted.Stats.R, CInt(xmlrd.Value), s.Colors.Crafted.Stats.B)
+                                                                    Case "Muli"
+                                                                        s.Colors.Crafted.Muli = Drawing.Color.FromArgb(s.Colors.Crafted.Muli.R, CInt(xmlrd.Value), s.Colors.Crafted.Muli.B)
+                                                                End Select
+                                                            Case "B"
+                                                                Select Case KnotenTextAttribute
+                                                                    Case "Name"
+                                                                        s.Colors.Crafted.Name = Drawing.Color.FromArgb(s.Colors.Crafted.Name.R, s.Colors.Crafted.Name.G, CInt(xmlrd.Value))
+                                                                    Case "Type"
+                                                                        s.Colors.Crafted.Type = Drawing.Color.FromArgb(s.Colors.Crafted.Type.R, s.Colors.Crafted.Type.G, CInt(xmlrd.Value))
+                                                                    Case "Stats"
+                                                                        s.Colors.Crafted.Stats = Drawing.Color.FromArgb(s.Colors.Crafted.Stats.R, s.Colors.Crafted.Stats.G, CInt(xmlrd.Value))
+                                                                    Case "Muli"
+                                                                        s.Colors.Crafted.Muli = Drawing.Color.FromArgb(s.Colors.Crafted.Muli.R, s.Colors.Crafted.Muli.G, CInt(xmlrd.Value))
+                                                                End Select
+                                                        End Select
 
-                                                Case "Allgemein"
-                                                    Select Case xmlrd.Name
-                                                        Case "R"
-                                                            Select Case KnotenTextAttribute
-                                                                Case "Standard"
-                                                                    s.Colors.Allgemein.Standard = Drawing.Color.FromArgb(CInt(xmlrd.Value), s.Colors.Allgemein.Standard.G, s.Colors.Allgemein.Standard.B)
-                                                                Case "Separatoren"
-                                                                    s.Colors.Allgemein.Seperatoren = Drawing.Color.FromArgb(CInt(xmlrd.Value), s.Colors.Allgemein.Seperatoren.G, s.Colors.Allgemein.Seperatoren.B)
-                                                                Case "Comment"
-                                                                    s.Colors.Allgemein.Comment = Drawing.Color.FromArgb(CInt(xmlrd.Value), s.Colors.Allgemein.Comment.G, s.Colors.Allgemein.Comment.B)
-                                                            End Select
-                                                        Case "G"
-                                                            Select Case KnotenTextAttribute
-                                                                Case "Standard"
-                                                                    s.Colors.Allgemein.Standard = Drawing.Color.FromArgb(s.Colors.Allgemein.Standard.R, CInt(xmlrd.Value), s.Colors.Allgemein.Standard.B)
-                                                                Case "Separatoren"
-                                                                    s.Colors.Allgemein.Seperatoren = Drawing.Color.FromArgb(s.Colors.Allgemein.Seperatoren.R, CInt(xmlrd.Value), s.Colors.Allgemein.Seperatoren.B)
-                                                                Case "Comment"
-                                                                    s.Colors.Allgemein.Comment = Drawing.Color.FromArgb(s.Colors.Allgemein.Comment.R, CInt(xmlrd.Value), s.Colors.Allgemein.Comment.B)
-                                                            End Select
-                                                        Case "B"
-                                                            Select Case KnotenTextAttribute
-                                                                Case "Standard"
-                                                                    s.Colors.Allgemein.Standard = Drawing.Color.FromArgb(s.Colors.Allgemein.Standard.R, s.Colors.Allgemein.Standard.G, CInt(xmlrd.Value))
-                                                                Case "Separatoren"
-                                                                    s.Colors.Allgemein.Seperatoren = Drawing.Color.FromArgb(s.Colors.Allgemein.Seperatoren.R, s.Colors.Allgemein.Seperatoren.G, CInt(xmlrd.Value))
-                                                                Case "Comment"
-                                                                    s.Colors.Allgemein.Comment = Drawing.Color.FromArgb(s.Colors.Allgemein.Comment.R, s.Colors.Allgemein.Comment.G, CInt(xmlrd.Value))
-                                                            End Select
-                                                    End Select
-                                            End Select
-                                        Case "Layout"
-                                            Select Case KnotenTextGZ
-                                                ' Entering Layout clears KnotenTextGZ, so this
-                                                ' branch reads the Layout element's own flag
-                                                ' attributes. The category children set KnotenTextGZ
-                                                ' afterwards.
-                                                Case Nothing
-                                                    Select Case xmlrd.Name
-                                                        Case "LinkSetItems"
-                                                            ' CBool accepts the "True" and "False" text that
-                                                            ' SaveShopsToXML writes. Other non-numeric text
-                                                            ' throws InvalidCastException.
-                                                            s.Layout.LinkSetItems = CBool(xmlrd.Value)
-                                                        Case "LinkUniqueItems"
-                                                            s.Layout.LinkUniqueItems = CBool(xmlrd.Value)
-                                                        Case "SortItemsColor"
-                                                            s.Layout.SortItemsColor = CBool(xmlrd.Value)
-                                                        Case "SortItemsType"
-                                                            s.Layout.SortItemsType = CBool(xmlrd.Value)
-                                                        Case "Long2Short"
-                                                            s.Layout.Long2Short = CBool(xmlrd.Value)
-                                                        Case "NoVarStats"
-                                                            s.Layout.NoVarStats = CBool(xmlrd.Value)
-                                                        Case "LLPvP"
-                                                            s.Layout.LLPvP = CBool(xmlrd.Value)
-                                                        Case "Setnames"
-                                                            s.Layout.Setnames = CBool(xmlrd.Value)
-                                                        Case "SetNoGroupType"
-                                                            s.Layout.SetNoGroupType = CBool(xmlrd.Value)
-                                                    End Select
-                                                Case "Uniques"
-                                                    Select Case xmlrd.Name
-                                                        Case "StatsAlignment"
-                                                            Select Case xmlrd.Value
-                                                                ' The attribute value is a string compared with an
-                                                                ' integer, so it is converted to a number. Only 0
-                                                                ' and 1 are mapped. Any other number leaves the
-                                                                ' alignment unchanged, and a non-number throws
-                                                                ' InvalidCastException.
-                                                                Case 0
-                                                                    s.Layout.LayoutUniques.StatsAlignment = clsShop.clsShop_Layout.clsShop_Layout_ColorSpezific.enuShop_Layout_ColorSpezific_StatsAlignment.nebeneinander
-                                                                Case 1
-                                                                    s.Layout.LayoutUniques.StatsAlignment = clsShop.clsShop_Layout.clsShop_Layout_ColorSpezific.enuShop_Layout_ColorSpezific_StatsAlignment.uebereinander
-                                                            End Select
-                                                    End Select
-                                                Case "RWs"
-                                                    Select Case xmlrd.Name
-                                                        Case "StatsAlignment"
-                                                            Select Case xmlrd.Value
-                                                                Case 0
-                                                                    s.Layout.LayoutRWs.StatsAlignment = clsShop.clsShop_Layout.clsShop_Layout_ColorSpezific.enuShop_Layout_ColorSpezific_StatsAlignment.nebeneinander
-                                                                Case 1
-                                                                    s.Layout.LayoutRWs.StatsAlignment = clsShop.clsShop_Layout.clsShop_Layout_ColorSpezific.enuShop_Layout_ColorSpezific_StatsAlignment.uebereinander
-                                                            End Select
-                                                    End Select
-                                                Case "Sets"
-                                                    Select Case xmlrd.Name
-                                                        Case "StatsAlignment"
-                                                            Select Case xmlrd.Value
-                                                                Case 0
-                                                                    s.Layout.LayoutSets.StatsAlignment = clsShop.clsShop_Layout.clsShop_Layout_ColorSpezific.enuShop_Layout_ColorSpezific_StatsAlignment.nebeneinander
-                                                                Case 1
-                                                                    s.Layout.LayoutSets.StatsAlignment = clsShop.clsShop_Layout.clsShop_Layout_ColorSpezific.enuShop_Layout_ColorSpezific_StatsAlignment.uebereinander
-                                                            End Select
-                                                    End Select
-                                                Case "Rares"
-                                                    Select Case xmlrd.Name
-                                                        Case "StatsAlignment"
-                                                            Select Case xmlrd.Value
-                                                                Case 0
-                                                                    s.Layout.LayoutRares.StatsAlignment = clsShop.clsShop_Layout.clsShop_Layout_ColorSpezific.enuShop_Layout_ColorSpezific_StatsAlignment.nebeneinander
-                                                                Case 1
-                                                                    s.Layout.LayoutRares.StatsAlignment = clsShop.clsShop_Layout.clsShop_Layout_ColorSpezific.enuShop_Layout_ColorSpezific_StatsAlignment.uebereinander
-                                                            End Select
-                                                    End Select
-                                                Case "Magics"
-                                                    Select Case xmlrd.Name
-                                                        Case "StatsAlignment"
-                                                            Select Case xmlrd.Value
-                                                                Case 0
-                                                                    s.Layout.LayoutMagics.StatsAlignment = clsShop.clsShop_Layout.clsShop_Layout_ColorSpezific.enuShop_Layout_ColorSpezific_StatsAlignment.nebeneinander
-                                                                Case 1
-                                                                    s.Layout.LayoutMagics.StatsAlignment = clsShop.clsShop_Layout.clsShop_Layout_ColorSpezific.enuShop_Layout_ColorSpezific_StatsAlignment.uebereinander
-                                                            End Select
-                                                    End Select
-                                                Case "Graue"
-                                                    Select Case xmlrd.Name
-                                                        Case "StatsAlignment"
-                                                            Select Case xmlrd.Value
-                                                                Case 0
-                                                                    s.Layout.LayoutGraue.StatsAlignment = clsShop.clsShop_Layout.clsShop_Layout_ColorSpezific.enuShop_Layout_ColorSpezific_StatsAlignment.nebeneinander
-                                                                Case 1
-                                                                    s.Layout.LayoutGraue.StatsAlignment = clsShop.clsShop_Layout.clsShop_Layout_ColorSpezific.enuShop_Layout_ColorSpezific_StatsAlignment.uebereinander
-                                                            End Select
-                                                    End Select
-                                                Case "Weisse"
-                                                    Select Case xmlrd.Name
-                                                        Case "StatsAlignment"
-                                                            Select Case xmlrd.Value
-                                                                Case 0
-                                                                    s.Layout.LayoutWeisse.StatsAlignment = clsShop.clsShop_Layout.clsShop_Layout_ColorSpezific.enuShop_Layout_ColorSpezific_StatsAlignment.nebeneinander
-                                                                Case 1
-                                                                    s.Layout.LayoutWeisse.StatsAlignment = clsShop.clsShop_Layout.clsShop_Layout_ColorSpezific.enuShop_Layout_ColorSpezific_StatsAlignment.uebereinander
-                                                            End Select
-                                                    End Select
-                                                Case "Crafted"
-                                                    Select Case xmlrd.Name
-                                                        Case "StatsAlignment"
-                                                            Select Case xmlrd.Value
-                                                                Case 0
-                                                                    s.Layout.LayoutCrafted.StatsAlignment = clsShop.clsShop_Layout.clsShop_Layout_ColorSpezific.enuShop_Layout_ColorSpezific_StatsAlignment.nebeneinander
-                                                                Case 1
-                                                                    s.Layout.LayoutCrafted.StatsAlignment = clsShop.clsShop_Layout.clsShop_Layout_ColorSpezific.enuShop_Layout_ColorSpezific_StatsAlignment.uebereinander
-                                                            End Select
-                                                    End Select
-                                            End Select
-                                        Case "Items"
-                                            Select Case xmlrd.Name
-                                                Case "ID"
-                                                    For Each itm As clsItem In clsItem.Items
-                                                        ' Items are stored by ID only and resolved against
-                                                        ' clsItem.Items, so that list has to be filled
-                                                        ' before shops load. An ID with no match is dropped
-                                                        ' without notice. A match adds the first item with
-                                                        ' that ID, and an ID listed twice adds the item
-                                                        ' twice.
-                                                        If itm.ID = CDbl(xmlrd.Value) Then
-                                                            s.Items.Add(itm)
-                                                            Exit For
-                                                        End If
-                                                    Next
-                                            End Select
+                                                    Case "Allgemein"
+                                                        Select Case xmlrd.Name
+                                                            Case "R"
+                                                                Select Case KnotenTextAttribute
+                                                                    Case "Standard"
+                                                                        s.Colors.Allgemein.Standard = Drawing.Color.FromArgb(CInt(xmlrd.Value), s.Colors.Allgemein.Standard.G, s.Colors.Allgemein.Standard.B)
+                                                                    Case "Separatoren"
+                                                                        s.Colors.Allgemein.Seperatoren = Drawing.Color.FromArgb(CInt(xmlrd.Value), s.Colors.Allgemein.Seperatoren.G, s.Colors.Allgemein.Seperatoren.B)
+                                                                    Case "Comment"
+                                                                        s.Colors.Allgemein.Comment = Drawing.Color.FromArgb(CInt(xmlrd.Value), s.Colors.Allgemein.Comment.G, s.Colors.Allgemein.Comment.B)
+                                                                End Select
+                                                            Case "G"
+                                                                Select Case KnotenTextAttribute
+                                                                    Case "Standard"
+                                                                        s.Colors.Allgemein.Standard = Drawing.Color.FromArgb(s.Colors.Allgemein.Standard.R, CInt(xmlrd.Value), s.Colors.Allgemein.Standard.B)
+                                                                    Case "Separatoren"
+                                                                        s.Colors.Allgemein.Seperatoren = Drawing.Color.FromArgb(s.Colors.Allgemein.Seperatoren.R, CInt(xmlrd.Value), s.Colors.Allgemein.Seperatoren.B)
+                                                                    Case "Comment"
+                                                                        s.Colors.Allgemein.Comment = Drawing.Color.FromArgb(s.Colors.Allgemein.Comment.R, CInt(xmlrd.Value), s.Colors.Allgemein.Comment.B)
+                                                                End Select
+                                                            Case "B"
+                                                                Select Case KnotenTextAttribute
+                                                                    Case "Standard"
+                                                                        s.Colors.Allgemein.Standard = Drawing.Color.FromArgb(s.Colors.Allgemein.Standard.R, s.Colors.Allgemein.Standard.G, CInt(xmlrd.Value))
+                                                                    Case "Separatoren"
+                                                                        s.Colors.Allgemein.Seperatoren = Drawing.Color.FromArgb(s.Colors.Allgemein.Seperatoren.R, s.Colors.Allgemein.Seperatoren.G, CInt(xmlrd.Value))
+                                                                    Case "Comment"
+                                                                        s.Colors.Allgemein.Comment = Drawing.Color.FromArgb(s.Colors.Allgemein.Comment.R, s.Colors.Allgemein.Comment.G, CInt(xmlrd.Value))
+                                                                End Select
+                                                        End Select
+                                                End Select
+                                            Case "Layout"
+                                                Select Case KnotenTextGZ
+                                                    ' Entering Layout clears KnotenTextGZ, so this
+                                                    ' branch reads the Layout element's own flag
+                                                    ' attributes. The category children set KnotenTextGZ
+                                                    ' afterwards.
+                                                    Case Nothing
+                                                        Select Case xmlrd.Name
+                                                            Case "LinkSetItems"
+                                                                ' CBool accepts the "True" and "False" text that
+                                                                ' SaveShopsToXML writes. Other non-numeric text
+                                                                ' throws InvalidCastException.
+                                                                s.Layout.LinkSetItems = CBool(xmlrd.Value)
+                                                            Case "LinkUniqueItems"
+                                                                s.Layout.LinkUniqueItems = CBool(xmlrd.Value)
+                                                            Case "SortItemsColor"
+                                                                s.Layout.SortItemsColor = CBool(xmlrd.Value)
+                                                            Case "SortItemsType"
+                                                                s.Layout.SortItemsType = CBool(xmlrd.Value)
+                                                            Case "Long2Short"
+                                                                s.Layout.Long2Short = CBool(xmlrd.Value)
+                                                            Case "NoVarStats"
+                                                                s.Layout.NoVarStats = CBool(xmlrd.Value)
+                                                            Case "LLPvP"
+                                                                s.Layout.LLPvP = CBool(xmlrd.Value)
+                                                            Case "Setnames"
+                                                                s.Layout.Setnames = CBool(xmlrd.Value)
+                                                            Case "SetNoGroupType"
+                                                                s.Layout.SetNoGroupType = CBool(xmlrd.Value)
+                                                        End Select
+                                                    Case "Uniques"
+                                                        Select Case xmlrd.Name
+                                                            Case "StatsAlignment"
+                                                                Select Case xmlrd.Value
+                                                                    ' The attribute value is a string compared with an
+                                                                    ' integer, so it is converted to a number. Only 0
+                                                                    ' and 1 are mapped. Any other number leaves the
+                                                                    ' alignment unchanged, and a non-number throws
+                                                                    ' InvalidCastException.
+                                                                    Case 0
+                                                                        s.Layout.LayoutUniques.StatsAlignment = clsShop.clsShop_Layout.clsShop_Layout_ColorSpezific.enuShop_Layout_ColorSpezific_StatsAlignment.nebeneinander
+                                                                    Case 1
+                                                                        s.Layout.LayoutUniques.StatsAlignment = clsShop.clsShop_Layout.clsShop_Layout_ColorSpezific.enuShop_Layout_ColorSpezific_StatsAlignment.uebereinander
+                                                                End Select
+                                                        End Select
+                                                    Case "RWs"
+                                                        Select Case xmlrd.Name
+                                                            Case "StatsAlignment"
+                                                                Select Case xmlrd.Value
+                                                                    Case 0
+                                                                        s.Layout.LayoutRWs.StatsAlignment = clsShop.clsShop_Layout.clsShop_Layout_ColorSpezific.enuShop_Layout_ColorSpezific_StatsAlignment.nebeneinander
+                                                                    Case 1
+                                                                        s.Layout.LayoutRWs.StatsAlignment = clsShop.clsShop_Layout.clsShop_Layout_ColorSpezific.enuShop_Layout_ColorSpezific_StatsAlignment.uebereinander
+                                                                End Select
+                                                        End Select
+                                                    Case "Sets"
+                                                        Select Case xmlrd.Name
+                                                            Case "StatsAlignment"
+                                                                Select Case xmlrd.Value
+                                                                    Case 0
+                                                                        s.Layout.LayoutSets.StatsAlignment = clsShop.clsShop_Layout.clsShop_Layout_ColorSpezific.enuShop_Layout_ColorSpezific_StatsAlignment.nebeneinander
+                                                                    Case 1
+                                                                        s.Layout.LayoutSets.StatsAlignment = clsShop.clsShop_Layout.clsShop_Layout_ColorSpezific.enuShop_Layout_ColorSpezific_StatsAlignment.uebereinander
+                                                                End Select
+                                                        End Select
+                                                    Case "Rares"
+                                                        Select Case xmlrd.Name
+                                                            Case "StatsAlignment"
+                                                                Select Case xmlrd.Value
+                                                                    Case 0
+                                                                        s.Layout.LayoutRares.StatsAlignment = clsShop.clsShop_Layout.clsShop_Layout_ColorSpezific.enuShop_Layout_ColorSpezific_StatsAlignment.nebeneinander
+                                                                    Case 1
+                                                                        s.Layout.LayoutRares.StatsAlignment = clsShop.clsShop_Layout.clsShop_Layout_ColorSpezific.enuShop_Layout_ColorSpezific_StatsAlignment.uebereinander
+                                                                End Select
+                                                        End Select
+                                                    Case "Magics"
+                                                        Select Case xmlrd.Name
+                                                            Case "StatsAlignment"
+                                                                Select Case xmlrd.Value
+                                                                    Case 0
+                                                                        s.Layout.LayoutMagics.StatsAlignment = clsShop.clsShop_Layout.clsShop_Layout_ColorSpezific.enuShop_Layout_ColorSpezific_StatsAlignment.nebeneinander
+                                                                    Case 1
+                                                                        s.Layout.LayoutMagics.StatsAlignment = clsShop.clsShop_Layout.clsShop_Layout_ColorSpezific.enuShop_Layout_ColorSpezific_StatsAlignment.uebereinander
+                                                                End Select
+                                                        End Select
+                                                    Case "Graue"
+                                                        Select Case xmlrd.Name
+                                                            Case "StatsAlignment"
+                                                                Select Case xmlrd.Value
+                                                                    Case 0
+                                                                        s.Layout.LayoutGraue.StatsAlignment = clsShop.clsShop_Layout.clsShop_Layout_ColorSpezific.enuShop_Layout_ColorSpezific_StatsAlignment.nebeneinander
+                                                                    Case 1
+                                                                        s.Layout.LayoutGraue.StatsAlignment = clsShop.clsShop_Layout.clsShop_Layout_ColorSpezific.enuShop_Layout_ColorSpezific_StatsAlignment.uebereinander
+                                                                End Select
+                                                        End Select
+                                                    Case "Weisse"
+                                                        Select Case xmlrd.Name
+                                                            Case "StatsAlignment"
+                                                                Select Case xmlrd.Value
+                                                                    Case 0
+                                                                        s.Layout.LayoutWeisse.StatsAlignment = clsShop.clsShop_Layout.clsShop_Layout_ColorSpezific.enuShop_Layout_ColorSpezific_StatsAlignment.nebeneinander
+                                                                    Case 1
+                                                                        s.Layout.LayoutWeisse.StatsAlignment = clsShop.clsShop_Layout.clsShop_Layout_ColorSpezific.enuShop_Layout_ColorSpezific_StatsAlignment.uebereinander
+                                                                End Select
+                                                        End Select
+                                                    Case "Crafted"
+                                                        Select Case xmlrd.Name
+                                                            Case "StatsAlignment"
+                                                                Select Case xmlrd.Value
+                                                                    Case 0
+                                                                        s.Layout.LayoutCrafted.StatsAlignment = clsShop.clsShop_Layout.clsShop_Layout_ColorSpezific.enuShop_Layout_ColorSpezific_StatsAlignment.nebeneinander
+                                                                    Case 1
+                                                                        s.Layout.LayoutCrafted.StatsAlignment = clsShop.clsShop_Layout.clsShop_Layout_ColorSpezific.enuShop_Layout_ColorSpezific_StatsAlignment.uebereinander
+                                                                End Select
+                                                        End Select
+                                                End Select
+                                            Case "Items"
+                                                Select Case xmlrd.Name
+                                                    Case "ID"
+                                                        For Each itm As clsItem In clsItem.Items
+                                                            ' Items are stored by ID only and resolved against
+                                                            ' clsItem.Items, so that list has to be filled
+                                                            ' before shops load. An ID with no match is dropped
+                                                            ' without notice. A match adds the first item with
+                                                            ' that ID, and an ID listed twice adds the item
+                                                            ' twice.
+                                                            If itm.ID = CDbl(xmlrd.Value) Then
+                                                                s.Items.Add(itm)
+                                                                Exit For
+                                                            End If
+                                                        Next
+                                                End Select
+                                        End Select
+                                End Select
+                            Loop
+                        End If
+                    ' Only text under Shop, Layout, a category and its inner Layout is used; it
+                    ' becomes that category's layout text. An empty Layout element yields no Text
+                    ' node, so that layout keeps its default value. Indentation arrives as Whitespace
+                    ' nodes, not Text, and is ignored.
+                    Case XmlNodeType.Text
+                        If KnotenName = "Shop" Then
+                            Select Case KnotenTextRS
+                                Case "Layout"
+                                    Select Case KnotenTextGZ
+                                        Case "Uniques"
+                                            s.Layout.LayoutUniques.Layout = xmlrd.Value
+                                        Case "RWs"
+                                            s.Layout.LayoutRWs.Layout = xmlrd.Value
+                                        Case "Sets"
+                                            s.Layout.LayoutSets.Layout = xmlrd.Value
+                                        Case "Rares"
+                                            s.Layout.LayoutRares.Layout = xmlrd.Value
+                                        Case "Magics"
+                                            s.Layout.LayoutMagics.Layout = xmlrd.Value
+                                        Case "Graue"
+                                            s.Layout.LayoutGraue.Layout = xmlrd.Value
+                                        Case "Weisse"
+                                            s.Layout.LayoutWeisse.Layout = xmlrd.Value
+                                        Case "Crafted"
+                                            s.Layout.LayoutCrafted.Layout = xmlrd.Value
                                     End Select
                             End Select
-                        Loop
-                    End If
-                ' Only text under Shop, Layout, a category and its inner Layout is used; it
-                ' becomes that category's layout text. An empty Layout element yields no Text
-                ' node, so that layout keeps its default value. Indentation arrives as Whitespace
-                ' nodes, not Text, and is ignored.
-                Case XmlNodeType.Text
-                    If KnotenName = "Shop" Then
-                        Select Case KnotenTextRS
-                            Case "Layout"
-                                Select Case KnotenTextGZ
-                                    Case "Uniques"
-                                        s.Layout.LayoutUniques.Layout = xmlrd.Value
-                                    Case "RWs"
-                                        s.Layout.LayoutRWs.Layout = xmlrd.Value
-                                    Case "Sets"
-                                        s.Layout.LayoutSets.Layout = xmlrd.Value
-                                    Case "Rares"
-                                        s.Layout.LayoutRares.Layout = xmlrd.Value
-                                    Case "Magics"
-                                        s.Layout.LayoutMagics.Layout = xmlrd.Value
-                                    Case "Graue"
-                                        s.Layout.LayoutGraue.Layout = xmlrd.Value
-                                    Case "Weisse"
-                                        s.Layout.LayoutWeisse.Layout = xmlrd.Value
-                                    Case "Crafted"
-                                        s.Layout.LayoutCrafted.Layout = xmlrd.Value
-                                End Select
-                        End Select
-                    End If
-            End Select
-        Loop
-        ' Closing releases the file so SaveShopsToXML can rewrite it later.
-        xmlrd.Close()
+                        End If
+                End Select
+            Loop
+        Finally
+            ' Closing releases the file so SaveShopsToXML can rewrite it later.
+            xmlrd.Close()
+        End Try
     End Sub
 
     ''' <summary>

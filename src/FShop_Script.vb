@@ -28,6 +28,10 @@ Public Class FShop_Script
 
     Private WithEvents myCloseTimer As New Timer
 
+    ' Number of parts last reported. Every activation generates the script again, and closing the
+    ' message activates the window, so the same split is reported only once.
+    Private myGemeldeteTeile As Integer
+
     ''' <summary>
     ''' Also runs on every activation, so the text is rebuilt from the shop each time the window
     ''' gets focus and manual edits in the box are replaced.
@@ -577,15 +581,18 @@ Public Class FShop_Script
             myReader.XmlResolver = Nothing
 
             'Ganze Datei-Content in string einlesen
-            While myReader.Read
-                ' Every node's value is trimmed and appended, so entries must sit inside a node's
-                ' text. Line breaks inside that text are kept.
-                myText = myText & myReader.Value.Trim
-            End While
+            Try
+                While myReader.Read
+                    ' Every node's value is trimmed and appended, so entries must sit inside a
+                    ' node's text. Line breaks inside that text are kept.
+                    myText = myText & myReader.Value.Trim
+                End While
+            Finally
+                myReader.Close()
+            End Try
 
             'Aufteilen
             myTextArray = myText.Split(New Char() {CChar(vbCrLf)})
-            myReader.Close()
 
 
             ' CChar(vbCrLf) is only the carriage return, so lines are split on CR and the LF left
@@ -620,13 +627,16 @@ Public Class FShop_Script
                 myReader.XmlResolver = Nothing
 
                 'Ganze Datei-Content in string einlesen
-                While myReader.Read
-                    myText = myText & myReader.Value.Trim
-                End While
+                Try
+                    While myReader.Read
+                        myText = myText & myReader.Value.Trim
+                    End While
+                Finally
+                    myReader.Close()
+                End Try
 
                 'Aufteilen
                 myTextArray = myText.Split(New Char() {CChar(vbCrLf)})
-                myReader.Close()
 
                 For Each myReplace As String In myTextArray
                     If myReplace.Trim <> "" Then
@@ -652,10 +662,10 @@ Public Class FShop_Script
             Dim factor As Integer
 
             Dim NewLevel As New ArrayList
-            ' Number of breaks to insert is the length divided by the limit, rounded down. For
-            ' example, 150000 / 70000 gives 2 breaks and so 3 parts.
-            factor = CInt(Int(myScript.Length / fMax))
-            For i As Integer = 1 To factor
+            ' Breaks are inserted until the rest fits. Since each part ends at an item boundary,
+            ' there can be more breaks than the length divided by the limit: 139000 characters may
+            ' need 2 breaks and so 3 parts.
+            Do
                 ' Walks on tab by tab until a tab lies more than fMax past the previous break. The
                 ' break then goes just after the tab before it, so each part ends at an item
                 ' boundary and stays within the limit.
@@ -664,10 +674,11 @@ Public Class FShop_Script
                     pos = myScript.IndexOf(vbTab, posStart)
                 Loop Until pos > posLast + fMax OrElse pos = -1
                 ' No tab lies far enough on, so the rest fits and no further break is needed.
-                If pos = -1 Then Exit For
+                If pos = -1 Then Exit Do
                 NewLevel.Add(posStart)
                 posLast = posStart
-            Next
+            Loop
+            factor = NewLevel.Count
             ' Inserting from the last position backwards keeps the earlier recorded positions
             ' valid, since each insert shifts only the text behind it.
             NewLevel.Reverse()
@@ -678,7 +689,10 @@ Public Class FShop_Script
                 myScript = myScript.Insert(pos, vbNewLine & "[/SIZE]" & vbNewLine & "--------------------- Ab hier bitte neues Posting beginnen! ---------------------" & vbNewLine & "[size=4]" & vbNewLine)
             Next
 
-            MsgBox("Die eingestellte Grenze von " & fMax & " Zeichen wurde überschritten." & vbNewLine & "Das Skript wurde in " & factor + 1 & " Teile unterteilt.")
+            If factor + 1 <> myGemeldeteTeile Then
+                myGemeldeteTeile = factor + 1
+                MsgBox("Die eingestellte Grenze von " & fMax & " Zeichen wurde überschritten." & vbNewLine & "Das Skript wurde in " & factor + 1 & " Teile unterteilt.")
+            End If
         End If
 
         'Alle temp. Tabs entfernen

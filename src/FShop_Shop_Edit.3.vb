@@ -176,12 +176,17 @@ Partial Public Class FShop_Shop_Edit
 
     ''' <summary>
     ''' Save only updates the in-memory shop. SaveShopsToXML is called afterwards to write it out.
-    ''' Answering No discards the edits, and closing is never cancelled.
+    ''' Answering No discards the edits. Closing is cancelled only when Yes finds no name to save
+    ''' under, so the edits stay in the window.
     ''' </summary>
     Private Sub FShop_Shop_Edit_FormClosing(sender As Object, e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
         If Me.TabText.EndsWith("*") Then
             If MsgBox("Möchten Sie die Änderungen an diesem Shop speichern?", MsgBoxStyle.YesNo, "Achtung!") = MsgBoxResult.Yes Then
                 Save()
+                If TBName.Text = "" Then
+                    e.Cancel = True
+                    Exit Sub
+                End If
                 FShop.frmShop.SaveShopsToXML()
             End If
         End If
@@ -361,7 +366,9 @@ Partial Public Class FShop_Shop_Edit
     Private Sub PRightTop_Paint(sender As Object, e As System.Windows.Forms.PaintEventArgs) Handles PRightTop.Paint
         ' The bottom row is Height - 1, so the separator sits on the last visible pixel row of the
         ' panel.
-        e.Graphics.DrawLine(New Pen(Color.FromArgb(148, 168, 185)), 0, PRightTop.Height - 1, PRightTop.Width - 1, PRightTop.Height - 1)
+        Using myPen As New Pen(Color.FromArgb(148, 168, 185))
+            e.Graphics.DrawLine(myPen, 0, PRightTop.Height - 1, PRightTop.Width - 1, PRightTop.Height - 1)
+        End Using
     End Sub
 
     Private Sub TSB_Click(sender As Object, e As System.EventArgs) Handles TSBAllgemein.Click, TSBLayout.Click, TSBFarben.Click
@@ -401,7 +408,9 @@ Partial Public Class FShop_Shop_Edit
         Dim myPB As PictureBox = sender
         ' DrawRectangle covers width + 1 by height + 1 pixels. For a 20x20 box, passing 19x19
         ' keeps the right and bottom edges inside the control.
-        e.Graphics.DrawRectangle(New Pen(Color.FromArgb(123, 158, 189)), 0, 0, myPB.Width - 1, myPB.Height - 1)
+        Using myPen As New Pen(Color.FromArgb(123, 158, 189))
+            e.Graphics.DrawRectangle(myPen, 0, 0, myPB.Width - 1, myPB.Height - 1)
+        End Using
     End Sub
 
     ''' <summary>

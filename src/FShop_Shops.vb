@@ -200,6 +200,11 @@ Public Class FShop_Shops
                 frmShopProperties.Close()
             End If
 
+            Dim frmShopScript As DockContent = FShop.frmShop.GetForm(GetType(FShop_Script), Shop.ID)
+            If Not frmShopScript Is Nothing Then
+                frmShopScript.Close()
+            End If
+
             Dim frmVorhandeneItems As DockContent = FShop.frmShop.GetForm(GetType(FShop_VerfuegbareItems))
             If Not frmVorhandeneItems Is Nothing Then
                 CType(frmVorhandeneItems, FShop_VerfuegbareItems).LoadVerfuegbareItems()

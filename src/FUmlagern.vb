@@ -19,6 +19,7 @@ Public Class FUmlagern
     Public Shared Sub Umlagern(ByVal frmMain As FMain, ByVal Items As List(Of clsItem), ByVal Mulis As List(Of String))
         Dim FU As New FUmlagern(Items, Mulis)
         FU.ShowDialog()
+        FU.Dispose()
         frmMain.WriteItemsToXML()
         frmMain.LoadMuliItems()
         frmMain.LoadMulisToComboBox()

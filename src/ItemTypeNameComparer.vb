@@ -18,23 +18,26 @@ Public Class ItemTypeNameComparer
         Dim c As Integer
         a = x.GetCategory(myBaseItems)
         b = y.GetCategory(myBaseItems)
-        ' Runs when either item is grey or white, so a plain item compared with a magic one can
-        ' also get the ethereal tag. List.Contains needs the whole stat line to match exactly.
+        ' Runs when either item is grey or white. The ethereal and socket tags go only to a grey or
+        ' white item, whatever it is compared with, so the order stays the same in every pairing.
+        ' List.Contains needs the whole stat line to match exactly.
         If x.Color = "Grau" Or y.Color = "Grau" Or x.Color = "Weiss" Or y.Color = "Weiss" Then
-            If x.Stats.Contains("Ätherisch (Reparatur nicht möglich.)") Then
+            If (x.Color = "Grau" Or x.Color = "Weiss") And x.Stats.Contains("Ätherisch (Reparatur nicht möglich.)") Then
                 a &= " - Ätherisch"
             End If
-            If y.Stats.Contains("Ätherisch (Reparatur nicht möglich.)") Then
+            If (y.Color = "Grau" Or y.Color = "Weiss") And y.Stats.Contains("Ätherisch (Reparatur nicht möglich.)") Then
                 b &= " - Ätherisch"
             End If
             c = String.Compare(a, b)
             If c = 0 Then
                 c = String.Compare(Text.RegularExpressions.Regex.Replace(x.Name, "^gut.* ", ""), Text.RegularExpressions.Regex.Replace(y.Name, "^gut.* ", ""))
             End If
-            ' Socket tags are only added once category and name tie. An item without sockets sorts
-            ' before any socketed one, since its key is a prefix of theirs.
+            ' Socket tags are only added once category and name tie, and a magic or better item
+            ' gets none. An item without sockets sorts before any socketed one, since its key is a
+            ' prefix of theirs.
             If c = 0 Then
-                If x.Stats.Contains("Gesockelt (1)") Then
+                If Not (x.Color = "Grau" Or x.Color = "Weiss") Then
+                ElseIf x.Stats.Contains("Gesockelt (1)") Then
                     a &= " - Sockel: 1"
                 ElseIf x.Stats.Contains("Gesockelt (2)") Then
                     a &= " - Sockel: 2"
@@ -47,7 +50,8 @@ Public Class ItemTypeNameComparer
                 ElseIf x.Stats.Contains("Gesockelt (6)") Then
                     a &= " - Sockel: 6"
                 End If
-                If y.Stats.Contains("Gesockelt (1)") Then
+                If Not (y.Color = "Grau" Or y.Color = "Weiss") Then
+                ElseIf y.Stats.Contains("Gesockelt (1)") Then
                     b &= " - Sockel: 1"
                 ElseIf y.Stats.Contains("Gesockelt (2)") Then
                     b &= " - Sockel: 2"

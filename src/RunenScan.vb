@@ -95,6 +95,7 @@ Public Class RunenScan
 
                                 Dim CompareImage As Image = Image.FromFile(RunenPfad & System.IO.Path.DirectorySeparatorChar & FileT.Name)
                                 Dim CompareBitmap As New Bitmap(CompareImage, CompareImage.Size)
+                                CompareImage.Dispose()
 
                                 ' The sample window is pixels 5..20 across and 4..21 down (after
                                 ' the +1), which is 16 x 18 = 288 pixels. Every reference image
@@ -108,6 +109,7 @@ Public Class RunenScan
                                         Differenz(2, n, m) = Math.Abs(Val(ColorCap.G) - Val(ColorCom.G))
                                     Next
                                 Next
+                                CompareBitmap.Dispose()
 
                                 For Each l As Double In Differenz
                                     Differenzgesamt = Differenzgesamt + l
@@ -163,6 +165,7 @@ Public Class RunenScan
 
                                 Dim CompareImage As Image = Image.FromFile(RunenPfad & System.IO.Path.DirectorySeparatorChar & FileT.Name)
                                 Dim CompareBitmap As New Bitmap(CompareImage, CompareImage.Size)
+                                CompareImage.Dispose()
 
                                 For m As Integer = 3 To 20 'y
                                     For n As Integer = 4 To 19 'x
@@ -171,6 +174,7 @@ Public Class RunenScan
                                         Differenz(2, n, m) = Math.Abs(Val(ColorCap.G) - Val(ColorCom.G))
                                     Next
                                 Next
+                                CompareBitmap.Dispose()
 
                                 For Each l As Double In Differenz
                                     Differenzgesamt = Differenzgesamt + l
@@ -279,6 +283,7 @@ Public Class RunenScan
 
                                 Dim CompareImage As Image = Image.FromFile(PGMPfad & System.IO.Path.DirectorySeparatorChar & FileT.Name)
                                 Dim CompareBitmap As New Bitmap(CompareImage, CompareImage.Size)
+                                CompareImage.Dispose()
 
                                 For m As Integer = 3 To 20 'y
                                     For n As Integer = 4 To 19 'x
@@ -291,6 +296,7 @@ Public Class RunenScan
                                         Differenz(3, n, m) = Math.Abs(Val(ColorCap.B) - Val(ColorCom.B))
                                     Next
                                 Next
+                                CompareBitmap.Dispose()
 
                                 For Each l As Double In Differenz
                                     Differenzgesamt = Differenzgesamt + l
@@ -342,6 +348,7 @@ Public Class RunenScan
 
                                 Dim CompareImage As Image = Image.FromFile(PGMPfad & System.IO.Path.DirectorySeparatorChar & FileT.Name)
                                 Dim CompareBitmap As New Bitmap(CompareImage, CompareImage.Size)
+                                CompareImage.Dispose()
 
                                 For m As Integer = 3 To 20 'y
                                     For n As Integer = 4 To 19 'x
@@ -352,6 +359,7 @@ Public Class RunenScan
                                         Differenz(3, n, m) = Math.Abs(Val(ColorCap.B) - Val(ColorCom.B))
                                     Next
                                 Next
+                                CompareBitmap.Dispose()
 
                                 For Each l As Double In Differenz
                                     Differenzgesamt = Differenzgesamt + l
@@ -451,6 +459,7 @@ Public Class RunenScan
 
                         Dim CompareImage As Image = Image.FromFile(RunenPfad & System.IO.Path.DirectorySeparatorChar & FileT.Name)
                         Dim CompareBitmap As New Bitmap(CompareImage, CompareImage.Size)
+                        CompareImage.Dispose()
 
                         For y As Integer = 3 To 20 'y
                             For x1 As Integer = 4 To 19 'x
@@ -459,6 +468,7 @@ Public Class RunenScan
                                 Differenz(2, x1, y) = Math.Abs(Val(ColorCap.G) - Val(ColorCom.G))
                             Next
                         Next
+                        CompareBitmap.Dispose()
 
                         For Each a As Double In Differenz
                             Differenzgesamt = Differenzgesamt + a
@@ -548,6 +558,7 @@ Public Class RunenScan
 
                         Dim CompareImage As Image = Image.FromFile(PGMPfad & System.IO.Path.DirectorySeparatorChar & FileT.Name)
                         Dim CompareBitmap As New Bitmap(CompareImage, CompareImage.Size)
+                        CompareImage.Dispose()
 
                         For y As Integer = 3 To 20 'y
                             For x1 As Integer = 4 To 19 'x
@@ -558,6 +569,7 @@ Public Class RunenScan
                                 Differenz(3, x1, y) = Math.Abs(Val(ColorCap.B) - Val(ColorCom.B))
                             Next
                         Next
+                        CompareBitmap.Dispose()
 
                         For Each a As Double In Differenz
                             Differenzgesamt = Differenzgesamt + a

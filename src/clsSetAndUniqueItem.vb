@@ -71,6 +71,8 @@ Public Class clsSetAndUniqueItem
                     myGefundenerStat = mySetStat.Substring(mySetStat.IndexOf("["), mySetStat.LastIndexOf("]") - mySetStat.IndexOf("[") + 1)
                 ElseIf mySetStat.Contains("+3 zu Zauberinnenfertigkeit bis Level 24") Then
                     myFoundInBlock = True
+                    ' An empty range: a matching line counts as present and adds nothing.
+                    myGefundenerStat = "[]"
                 ElseIf mySetStat.Contains("Charakterstufe") Or mySetStat.Contains("Trittschaden") Then
 
                 Else

@@ -93,6 +93,13 @@ Public Class HauptfensterTest
                           Klicke(D, "OK")
                       End Sub)
             Assert.Equal({"Anzahl=7"}, Rune.Stats)
+            ' Eine Eingabe, die keine Zahl ist, lässt die Anzahl stehen.
+            MitDialog(Sub() F.TSMIAnzahlEingeben.PerformClick(),
+                      Sub(D)
+                          D.Controls.OfType(Of TextBox)().First().Text = "sieben"
+                          Klicke(D, "OK")
+                      End Sub)
+            Assert.Equal({"Anzahl=7"}, Rune.Stats)
 
             MitDialog(Sub() F.TSMIItemBearbeiten.PerformClick(),
                       Sub(D)
@@ -158,7 +165,7 @@ Public Class HauptfensterTest
     Public Sub OptionenUebernehmen()
         Dim F As FMain = Hauptfenster()
         Dim S As My.MySettings = My.MySettings.Default
-        Dim Vorher As Object() = {S.MuliXMLDatei, S.ShortCut, S.OptimiseScanUSR, S.OptimiseScanAffixes, S.FehlerFinden}
+        Dim Vorher As Object() = {S.MuliXMLDatei, S.ShortCut, S.OptimiseScanUSR, S.OptimiseScanAffixes, S.FehlerFinden, S.ScreenRes}
         Dim Andere As String = IO.Path.ChangeExtension(Itemdatei, ".andere.xml")
         IO.File.WriteAllText(Andere, "<Items><Item ID=""1"" Muli=""MuliX"" Color=""Weiss"" Name=""Tal-Rune"" Type=""Rune"" Comment="""" Status="""" Timestamp=""2026-01-01T10:00:00""><Stats /></Item></Items>")
         Try
@@ -172,6 +179,8 @@ Public Class HauptfensterTest
                           Optionen.CBOptimiseScanUSR.Checked = False
                           Optionen.CBOptimiseScanAffixes.Checked = False
                           Optionen.CBDebugMode.Checked = True
+                          ' Ein leeres Feld für die Skalierung lässt deren Wert stehen.
+                          Optionen.TB_ScreenRes.Text = ""
                           Optionen.BOk.PerformClick()
                       End Sub)
             ' Ein zweites OK liest die Datei erneut, ohne ein Item doppelt aufzunehmen.
@@ -182,7 +191,7 @@ Public Class HauptfensterTest
             Assert.Empty(Zeilen(F.DGVMuli_Items))
             Assert.True(F.FehlerFinden)
             S.Reload()
-            Assert.Equal(New Object() {Andere, CShort(Keys.F5), False, False, True}, {S.MuliXMLDatei, S.ShortCut, S.OptimiseScanUSR, S.OptimiseScanAffixes, S.FehlerFinden})
+            Assert.Equal(New Object() {Andere, CShort(Keys.F5), False, False, True, Vorher(5)}, {S.MuliXMLDatei, S.ShortCut, S.OptimiseScanUSR, S.OptimiseScanAffixes, S.FehlerFinden, S.ScreenRes})
         Finally
             S.MuliXMLDatei = Vorher(0)
             S.ShortCut = Vorher(1)
@@ -281,6 +290,12 @@ Public Class HauptfensterTest
             Aufrufen(My.Forms.FAdjustPic.TBRot, "OnScroll", EventArgs.Empty)
             Assert.NotNull(My.Forms.FAdjustPic.PBBlackWhite.Image)
             My.Forms.FAdjustPic.OK_Button.PerformClick()
+            Assert.Equal(1.1, F.Gamma)
+            ' Abbrechen nimmt den verschobenen Regler zurück.
+            F.BildanpassungToolStripMenuItem.PerformClick()
+            My.Forms.FAdjustPic.TBRot.Value = 90
+            Aufrufen(My.Forms.FAdjustPic.TBRot, "OnScroll", EventArgs.Empty)
+            My.Forms.FAdjustPic.Cancel_Button.PerformClick()
             Assert.Equal(1.1, F.Gamma)
 
             Aufrufen(F, "FMain_FormClosing", F, New FormClosingEventArgs(CloseReason.UserClosing, False))

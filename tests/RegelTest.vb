@@ -161,6 +161,10 @@ Public Class RegelTest
         Assert.Equal({"Weiss Schärpe", "Weiss Kettenhemd", "Weiss Kettenhemd Gesockelt (3)", "Weiss Kettenhemd Ätherisch (Reparatur nicht möglich.)"},
                      Sortiert(New ItemTypeNameComparer(Basis), {Item("Weiss", "Kettenhemd", "Kettenhemd", "Ätherisch (Reparatur nicht möglich.)"), Item("Weiss", "Kettenhemd", "Kettenhemd", "Gesockelt (3)"),
                                                                 Item("Weiss", "Schärpe", "Schärpe"), Item("Weiss", "Kettenhemd", "Kettenhemd")}))
+        ' Ätherisch und Sockel zählen nur bei grauen und weißen Items, auch neben magischen.
+        Assert.Equal({"Blau A Ätherisch (Reparatur nicht möglich.)", "Blau B Gesockelt (4)", "Weiss C", "Blau D Gesockelt (5)", "Weiss D Gesockelt (3)"},
+                     Sortiert(New ItemTypeNameComparer(Basis), {Item("Weiss", "C", "Kettenhemd"), Item("Blau", "B", "Kettenhemd", "Gesockelt (4)"), Item("Blau", "A", "Kettenhemd", "Ätherisch (Reparatur nicht möglich.)"),
+                                                                Item("Weiss", "D", "Kettenhemd", "Gesockelt (3)"), Item("Blau", "D", "Kettenhemd", "Gesockelt (5)")}))
         ' Farbe vor Kategorie vor Name.
         Assert.Equal({"Blau Ring W", "Blau Ring X", "Blau Panzer Y", "Gelb Ring Z"},
                      Sortiert(New ItemColorTypeNameComparer(Basis, False, False), {Item("Gelb", "Ring Z", "Ring"), Item("Blau", "Panzer Y", "Kettenhemd"),

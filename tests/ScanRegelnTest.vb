@@ -76,6 +76,23 @@ Public Class ScanRegelnTest
         Assert.Equal(Abstand, Hauptfenster().Levenshtein(s, t))
     End Sub
 
+    <Fact>
+    Public Sub RunenwortNameLaesstSetsUndUniquesUnveraendert()
+        Dim F As FMain = Hauptfenster()
+        Dim AlteFarbe As String = F.Itemfarbe
+        Dim Beschreibung = Function() F.SetAndUniqueItems.Select(Function(S) S.Name & "|" & S.Color & "|" & String.Join("|", S.Stats)).ToList()
+        Dim Vorher = Beschreibung()
+        Try
+            F.Itemfarbe = "Gold"
+            Dim Item As clsItem = Aufrufen(F, "OCR2Item", "Einsicht" & vbLf & "Hellebarde" & vbLf & "+35% Schnellere Zauberrate" & vbLf)
+
+            Assert.Equal({"RW", "Einsicht"}, {Item.Color, Item.Name})
+            Assert.Equal(Vorher, Beschreibung())
+        Finally
+            F.Itemfarbe = AlteFarbe
+        End Try
+    End Sub
+
     <Theory>
     <InlineData("El-Rune", "Rune")>
     <InlineData("Schlüssel des Terrors", "Schlüssel")>

@@ -101,6 +101,27 @@ Public Class ShopRegelTest
         Assert.All(Teile, Sub(T) Assert.InRange(T.Length, 1, 70000))
         Assert.All(Teile.Skip(1), Sub(T) Assert.StartsWith(vbNewLine & "[size=4]", T))
         Assert.DoesNotContain(vbTab, Text)
+
+        ' Im Fenster baut jede Aktivierung den Post neu; die Teilung wird trotzdem nur einmal gemeldet.
+        Assert.Equal(1, Antworten(DialogResult.OK, Sub()
+                                                       Dim P As New FShop_Script(Hauptfenster(), clsShop.Shops.Single())
+                                                       P.Show(FShop.frmShop.DPMain, WeifenLuo.WinFormsUI.Docking.DockState.Document)
+                                                       Dim Bis As Date = Now.AddSeconds(2)
+                                                       Do Until Now > Bis
+                                                           Pumpen()
+                                                       Loop
+                                                   End Sub))
+    End Sub
+
+    <Fact>
+    Public Sub FesterStatOhneSpanneBekommtKeineSpanne()
+        Dim Referenz As New clsSetAndUniqueItem
+        Referenz.Stats.AddRange({"+[50-75] zu Angriffswert", "+3 zu Zauberinnenfertigkeit bis Level 24"})
+        Dim Stueck = Item("Gold", "Probe", "Ring", "+60 zu Angriffswert", "+3 zu Zauberinnenfertigkeit bis Level 24")
+        Assert.Equal({"+60 zu Angriffswert [50-75]"}, clsSetAndUniqueItem.GetVariableStats(Stueck, Referenz, False))
+        Referenz.Stats.RemoveAt(0)
+        Assert.Empty(clsSetAndUniqueItem.GetVariableStats(Stueck, Referenz, False))
+        Assert.Equal({"--- Variabler Stat nicht gefunden!!! (+3 zu Zauberinnenfertigkeit bis Level 24) ---"}, clsSetAndUniqueItem.GetVariableStats(Item("Gold", "Probe", "Ring"), Referenz, False))
     End Sub
 
     <Fact>

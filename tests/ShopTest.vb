@@ -32,11 +32,16 @@ Module ShopUmgebung
         Next
     End Sub
 
-    ''' <summary>Führt Aktion aus und beantwortet dabei jede MsgBox (ein modales Formular) mit Antwort.</summary>
-    Public Sub Antworten(Antwort As DialogResult, Aktion As Action)
+    ''' <summary>
+    ''' Führt Aktion aus, beantwortet dabei jede MsgBox (ein modales Formular) mit Antwort und gibt
+    ''' zurück, wie viele es waren.
+    ''' </summary>
+    Public Function Antworten(Antwort As DialogResult, Aktion As Action) As Integer
+        Dim Beantwortet As New HashSet(Of Form)
         Dim Uhr As New Timer With {.Interval = 50}
         AddHandler Uhr.Tick, Sub()
                                  For Each F In Application.OpenForms.Cast(Of Form).Where(Function(O) O.Modal).ToList()
+                                     Beantwortet.Add(F)
                                      F.DialogResult = Antwort
                                  Next
                              End Sub
@@ -46,7 +51,8 @@ Module ShopUmgebung
         Finally
             Uhr.Dispose()
         End Try
-    End Sub
+        Return Beantwortet.Count
+    End Function
 
     ''' <summary>Lässt Items auf einer Liste fallen, wie es das Ziehen mit der Maus tut.</summary>
     Public Sub Fallenlassen(Ziel As Object, Handler As String, Von As clsDragDropItem.enuFromType, VonID As Integer, Item As clsItem)
@@ -127,6 +133,11 @@ Public Class ShopTest
         Assert.True(S.SpeichernToolStripMenuItem.Enabled)
         Aufrufen(S, "SpeichernToolStripMenuItem_Click", Nothing, EventArgs.Empty)
         Assert.Equal("Teststand", E.TabText)
+        ' Ohne Namen bleibt der Editor nach "Ja" beim Schließen offen, mit der Änderung.
+        E.TBName.Text = ""
+        Antworten(DialogResult.Yes, Sub() E.Close())
+        Assert.False(E.IsDisposed)
+        Assert.Equal({"", "Teststand"}, {E.TBName.Text, clsShop.Shops.Single().Name})
 
         ShopFensterSchliessen()
         S = ShopFenster()
