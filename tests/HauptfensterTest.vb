@@ -87,19 +87,15 @@ Public Class HauptfensterTest
             F.TSMIAnzahlDec.PerformClick()
             F.TSMIAnzahlDec.PerformClick()
             Assert.Equal({"Anzahl=2"}, Rune.Stats)
-            MitDialog(Sub() F.TSMIAnzahlEingeben.PerformClick(),
-                      Sub(D)
-                          D.Controls.OfType(Of TextBox)().First().Text = "7"
-                          Klicke(D, "OK")
-                      End Sub)
-            Assert.Equal({"Anzahl=7"}, Rune.Stats)
             ' Eine Eingabe, die keine Zahl ist, lässt die Anzahl stehen.
-            MitDialog(Sub() F.TSMIAnzahlEingeben.PerformClick(),
-                      Sub(D)
-                          D.Controls.OfType(Of TextBox)().First().Text = "sieben"
-                          Klicke(D, "OK")
-                      End Sub)
-            Assert.Equal({"Anzahl=7"}, Rune.Stats)
+            For Each Eingabe As String In {"7", "sieben"}
+                MitDialog(Sub() F.TSMIAnzahlEingeben.PerformClick(),
+                          Sub(D)
+                              D.Controls.OfType(Of TextBox)().First().Text = Eingabe
+                              Klicke(D, "OK")
+                          End Sub)
+                Assert.Equal({"Anzahl=7"}, Rune.Stats)
+            Next
 
             MitDialog(Sub() F.TSMIItemBearbeiten.PerformClick(),
                       Sub(D)
