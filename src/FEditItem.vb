@@ -37,15 +37,18 @@ Public Class FEditItem
         CBStatus.Text = myItem.Status
         For Each Stats As String In myItem.Stats
             DR = DT.NewRow
+            ' A stored quantity that is no whole number, as one typed into the stats grid, stays.
             If Funktion = "Increase" And Stats.StartsWith("Anzahl=") Then
-                Hilfswert = CInt(Stats.Replace("Anzahl=", ""))
-                Hilfswert += 1
-                Stats = "Anzahl=" & Hilfswert.ToString
+                If Integer.TryParse(Stats.Replace("Anzahl=", ""), Hilfswert) Then
+                    Hilfswert += 1
+                    Stats = "Anzahl=" & Hilfswert.ToString
+                End If
                 Anzahl = True
             ElseIf Funktion = "Decrease" And Stats.StartsWith("Anzahl=") Then
-                Hilfswert = CInt(Stats.Replace("Anzahl=", ""))
-                Hilfswert -= 1
-                Stats = "Anzahl=" & Hilfswert.ToString
+                If Integer.TryParse(Stats.Replace("Anzahl=", ""), Hilfswert) Then
+                    Hilfswert -= 1
+                    Stats = "Anzahl=" & Hilfswert.ToString
+                End If
                 Anzahl = True
             ElseIf Funktion = "Enter" And Stats.StartsWith("Anzahl=") Then
                 Dim Hilfstring As String = InputBox("Anzahl eingeben", "Anzahl")

@@ -96,6 +96,11 @@ Public Class HauptfensterTest
                           End Sub)
                 Assert.Equal({"Anzahl=7"}, Rune.Stats)
             Next
+            Rune.Stats(0) = "Anzahl=sieben"
+            F.TSMIAnzahlInc.PerformClick()
+            F.TSMIAnzahlDec.PerformClick()
+            Assert.Equal({"Anzahl=sieben"}, Rune.Stats)
+            Rune.Stats(0) = "Anzahl=7"
 
             MitDialog(Sub() F.TSMIItemBearbeiten.PerformClick(),
                       Sub(D)
