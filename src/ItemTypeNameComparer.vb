@@ -18,14 +18,16 @@ Public Class ItemTypeNameComparer
         Dim c As Integer
         a = x.GetCategory(myBaseItems)
         b = y.GetCategory(myBaseItems)
+        Dim xGrauOderWeiss As Boolean = x.Color = "Grau" Or x.Color = "Weiss"
+        Dim yGrauOderWeiss As Boolean = y.Color = "Grau" Or y.Color = "Weiss"
         ' Runs when either item is grey or white. The ethereal and socket tags go only to a grey or
         ' white item, whatever it is compared with, so the order stays the same in every pairing.
         ' List.Contains needs the whole stat line to match exactly.
-        If x.Color = "Grau" Or y.Color = "Grau" Or x.Color = "Weiss" Or y.Color = "Weiss" Then
-            If (x.Color = "Grau" Or x.Color = "Weiss") And x.Stats.Contains("Ätherisch (Reparatur nicht möglich.)") Then
+        If xGrauOderWeiss Or yGrauOderWeiss Then
+            If xGrauOderWeiss And x.Stats.Contains("Ätherisch (Reparatur nicht möglich.)") Then
                 a &= " - Ätherisch"
             End If
-            If (y.Color = "Grau" Or y.Color = "Weiss") And y.Stats.Contains("Ätherisch (Reparatur nicht möglich.)") Then
+            If yGrauOderWeiss And y.Stats.Contains("Ätherisch (Reparatur nicht möglich.)") Then
                 b &= " - Ätherisch"
             End If
             c = String.Compare(a, b)
@@ -36,7 +38,7 @@ Public Class ItemTypeNameComparer
             ' gets none. An item without sockets sorts before any socketed one, since its key is a
             ' prefix of theirs.
             If c = 0 Then
-                If Not (x.Color = "Grau" Or x.Color = "Weiss") Then
+                If Not xGrauOderWeiss Then
                 ElseIf x.Stats.Contains("Gesockelt (1)") Then
                     a &= " - Sockel: 1"
                 ElseIf x.Stats.Contains("Gesockelt (2)") Then
@@ -50,7 +52,7 @@ Public Class ItemTypeNameComparer
                 ElseIf x.Stats.Contains("Gesockelt (6)") Then
                     a &= " - Sockel: 6"
                 End If
-                If Not (y.Color = "Grau" Or y.Color = "Weiss") Then
+                If Not yGrauOderWeiss Then
                 ElseIf y.Stats.Contains("Gesockelt (1)") Then
                     b &= " - Sockel: 1"
                 ElseIf y.Stats.Contains("Gesockelt (2)") Then
