@@ -1,5 +1,3 @@
-Imports D2RItemReader.D2RItemBase
-
 Partial Class FMain
     Inherits System.Windows.Forms.Form
 

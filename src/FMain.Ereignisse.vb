@@ -496,7 +496,6 @@ Partial Public Class FMain
     ''' </summary>
     Private Sub TestseiteGenerierenToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles TestseiteGenerierenToolStripMenuItem.Click
         Dim CPBText As String = ""
-        Dim SetLst As New Dictionary(Of String, String)
         For Each SetoderUniqueItem As clsSetAndUniqueItem In SetAndUniqueItems
             CPBText &= SetoderUniqueItem.Name & vbNewLine
             For Each Zeile As String In SetoderUniqueItem.Stats

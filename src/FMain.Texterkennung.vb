@@ -393,7 +393,6 @@ Partial Public Class FMain
                     Using page = engine.Process(pix)
                         Dim text = page.GetText
                         result = result & text.ToString & vbNewLine
-                        Dim confi = result & page.GetMeanConfidence.ToString & vbNewLine
                     End Using
                 End Using
             End Using

@@ -1,7 +1,5 @@
 Imports System.Xml
 Imports System.Threading
-Imports D2RItemReader.ItemStats
-Imports TabStrip
 
 <Global.Microsoft.VisualBasic.CompilerServices.DesignerGenerated()> _
 Partial Public Class FMain

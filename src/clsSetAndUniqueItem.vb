@@ -25,7 +25,6 @@ Public Class clsSetAndUniqueItem
         Dim myRückgabe As New List(Of String)
         Dim myGefundenerStat As String = Nothing
         Dim myGefundenerStatToCompare As String = Nothing
-        Dim myFound As Boolean
         Dim myFoundInBlock As Boolean
         Dim myDidMatchedStatShowUp As Boolean
         Dim myMatch As String
