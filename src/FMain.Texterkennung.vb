@@ -391,8 +391,7 @@ Partial Public Class FMain
             Using engine = New TesseractEngine(datapath, "diablodeu", EngineMode.Default)
                 Using pix = PixConverter.ToPix(Screen)
                     Using page = engine.Process(pix)
-                        Dim text = page.GetText
-                        result = result & text.ToString & vbNewLine
+                        result = result & page.GetText & vbNewLine
                     End Using
                 End Using
             End Using
@@ -465,12 +464,10 @@ Partial Public Class FMain
 
     Private Sub SNIPToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles SNIPToolStripMenuItem.Click
 
-        Dim sn As Object
-        sn = SnippingTool.Snip()
-        ' The snip goes to the clipboard before conversion. DirectCast throws if the snip is not a
-        ' Bitmap.
+        Dim sn As Bitmap = SnippingTool.Snip()
+        ' The snip goes to the clipboard before conversion.
         Clipboard.SetDataObject(sn)
-        GetSchriftBWfast(DirectCast(sn, Bitmap)).Dispose()
+        GetSchriftBWfast(sn).Dispose()
 
     End Sub
 

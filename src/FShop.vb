@@ -111,7 +111,6 @@ Public Class FShop
             DateTimePicker.Enabled = False
         End If
 
-        Dim DeserializeDockContent As WeifenLuo.WinFormsUI.Docking.DeserializeDockContent
         Dim strPath As String
         ' This default layout path is kept only for mulis.xml. The naming rule is described in
         ' FShop_FormClosing.
@@ -129,8 +128,7 @@ Public Class FShop
         ' Without a saved layout, the items and shops panels open docked right and the search
         ' panel stays closed.
         If System.IO.File.Exists(strPath) Then
-            DeserializeDockContent = New WeifenLuo.WinFormsUI.Docking.DeserializeDockContent(AddressOf DeserializeContent)
-            Me.DPMain.LoadFromXml(strPath, DeserializeDockContent)
+            Me.DPMain.LoadFromXml(strPath, AddressOf DeserializeContent)
         Else
             ShowVerfuegbareItems(True)
             ShowShops(True)
@@ -166,7 +164,7 @@ Public Class FShop
         ' The state is set after the bounds, so restoring from maximised returns the window to the
         ' saved size and place.
         If My.Settings.ShopWindowState <> -1 Then
-            Me.WindowState = CType(CInt(My.Settings.ShopWindowState), FormWindowState)
+            Me.WindowState = CType(My.Settings.ShopWindowState, FormWindowState)
         End If
     End Sub
 
@@ -1394,7 +1392,7 @@ Public Class FShop
         ' The loop variable forces each MDI child to be a DockContent.
         For Each ctl As WeifenLuo.WinFormsUI.Docking.DockContent In Me.MdiChildren
             If ctl.GetType.Name = FormType.Name Then
-                Return CType(ctl, DockContent)
+                Return ctl
             End If
         Next
 
@@ -1417,7 +1415,7 @@ Public Class FShop
         Next
         For Each ctl As WeifenLuo.WinFormsUI.Docking.DockContent In Me.MdiChildren
             If ctl.GetType.Name = FormType.Name AndAlso CObj(ctl).Shop.ID = ShopID Then
-                Return CType(ctl, DockContent)
+                Return ctl
             End If
         Next
 

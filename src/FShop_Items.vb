@@ -15,7 +15,6 @@ Public Class FShop_Items
     Public Sub LoadItems()
 
         Dim myItem As clsItem
-        Dim tmpRow As DataGridViewRow
         DGVShopItems.Rows.Clear()
         ' Columns are created on the first load only; later calls reuse them.
         If DGVShopItems.Columns.Count = 0 Then
@@ -33,8 +32,7 @@ Public Class FShop_Items
         For Each myItem In myShop.Items
             DGVShopItems.Rows.Add(myItem.ID, myItem.Name, myItem.Color, myItem.Muli, myItem.Comment)
             ' The row just added is the last one, because sorting happens only after the loop.
-            tmpRow = DGVShopItems.Rows(DGVShopItems.Rows.Count - 1)
-            tmpRow.DefaultCellStyle.ForeColor = myItem.DrawingColor
+            DGVShopItems.Rows(DGVShopItems.Rows.Count - 1).DefaultCellStyle.ForeColor = myItem.DrawingColor
         Next myItem
         ' Re-applies the grid's current sort column and direction to the newly added rows.
         If Not IsNothing(DGVShopItems.SortedColumn) Then
@@ -182,10 +180,7 @@ Public Class FShop_Items
 
     End Sub
     Protected Overrides Function GetPersistString() As String
-        Dim PersistString As String
-
-        PersistString = Me.GetType().FullName & "_" & myShop.ID
-        Return PersistString
+        Return Me.GetType().FullName & "_" & myShop.ID
 
     End Function
 

@@ -759,7 +759,7 @@ Public Class FShop_Script
         Dim fByte As Byte
 
         'High-Nibble
-        fByte = CByte([Byte] >> 4)
+        fByte = [Byte] >> 4
 
         Select Case fByte
             Case 0 To 9
@@ -779,7 +779,7 @@ Public Class FShop_Script
         End Select
 
         'Low-Nibble
-        fByte = CByte([Byte] - (fByte << 4))
+        fByte = [Byte] - (fByte << 4)
 
         Select Case fByte
             Case 0 To 9

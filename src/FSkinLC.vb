@@ -32,13 +32,13 @@ Public Class FSkinLC
                             ByVal e As System.EventArgs) _
                             Handles Timer1.Tick
         ' If several keys are held, R or 1 wins over E or 2, which win over K or 3.
-        If CType(FMain.GetPressedKey(Keys.R), Integer) Or CType(FMain.GetPressedKey(Keys.D1), Integer) = True Then
+        If FMain.GetPressedKey(Keys.R) Or FMain.GetPressedKey(Keys.D1) Then
             FMain.Skin = "Runen"
             Me.Close()
-        ElseIf CType(FMain.GetPressedKey(Keys.E), Integer) Or CType(FMain.GetPressedKey(Keys.D2), Integer) Then
+        ElseIf FMain.GetPressedKey(Keys.E) Or FMain.GetPressedKey(Keys.D2) Then
             FMain.Skin = "Elfenbein"
             Me.Close()
-        ElseIf CType(FMain.GetPressedKey(Keys.K), Integer) Or CType(FMain.GetPressedKey(Keys.D3), Integer) Then
+        ElseIf FMain.GetPressedKey(Keys.K) Or FMain.GetPressedKey(Keys.D3) Then
             FMain.Skin = "Klotz"
             Me.Close()
         End If

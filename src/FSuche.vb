@@ -45,7 +45,7 @@ Public Class FSuche
     Private Sub TSBSearch_Click(sender As System.Object, e As System.EventArgs) Handles TSBSearch.Click
         ' Lowercased here because StringContainAllStrings compares case-sensitively against
         ' lowercased text.
-        Dim myWord As String = CType(TSTBSearch, System.Windows.Forms.ToolStripControlHost).Text.ToLower
+        Dim myWord As String = TSTBSearch.Text.ToLower
         Dim ToSearch As New List(Of String)
         Dim myValue As String
         ' A Nothing string compares equal to an empty one, so the loop ends once the input is used

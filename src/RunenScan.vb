@@ -14,9 +14,7 @@ Public Class RunenScan
     ''' current rows are read back in first, so repeated scans add to the counts already shown.
     ''' </summary>
     Private Sub RunenauslesenMain(Screenshot As Image)
-        Dim Bitmap As Image
-        Bitmap = Screenshot
-        Dim TempBitmap As New Bitmap(Bitmap, Bitmap.Size)
+        Dim TempBitmap As New Bitmap(Screenshot, Screenshot.Size)
 
         ' Only plane 2 (green) is written here. Planes 0, 1 and 3 and every index outside the
         ' sample window stay zero, so summing the whole array gives the green difference alone.
@@ -39,7 +37,6 @@ Public Class RunenScan
         Dim Grenzwert As Double = My.Settings.RunenGrenzwert
 
         Dim RunenZaehlung As New Dictionary(Of String, Integer)
-        Dim RunenErkannt As Integer = 0
         Dim RunenZaehler As Integer = 0
 
         Dim RunenPfad As String = Application.StartupPath & System.IO.Path.DirectorySeparatorChar & "Runen"
@@ -125,8 +122,7 @@ Public Class RunenScan
                                     If RunenZaehlung.ContainsKey(testvar) Then
                                         Dim Zaehlvar As Integer = RunenZaehlung.Item(testvar)
                                         RunenZaehlung.Remove(testvar)
-                                        RunenErkannt = Zaehlvar + 1
-                                        RunenZaehlung.Add(testvar, RunenErkannt)
+                                        RunenZaehlung.Add(testvar, Zaehlvar + 1)
                                     Else
                                         RunenZaehlung.Add(testvar, 1)
                                     End If
@@ -184,8 +180,7 @@ Public Class RunenScan
                                     If RunenZaehlung.ContainsKey(testvar) Then
                                         Dim Zaehlvar As Integer = RunenZaehlung.Item(testvar)
                                         RunenZaehlung.Remove(testvar)
-                                        RunenErkannt = Zaehlvar + 1
-                                        RunenZaehlung.Add(testvar, RunenErkannt)
+                                        RunenZaehlung.Add(testvar, Zaehlvar + 1)
                                     Else
                                         RunenZaehlung.Add(testvar, 1)
                                     End If
@@ -221,9 +216,7 @@ Public Class RunenScan
     ''' count.
     ''' </summary>
     Private Sub PGMsauslesenMain(Screenshot As Image)
-        Dim Bitmap As Image
-        Bitmap = Screenshot
-        Dim TempBitmap As New Bitmap(Bitmap, Bitmap.Size)
+        Dim TempBitmap As New Bitmap(Screenshot, Screenshot.Size)
 
         Dim Differenz(3, 24, 24) As Double
         Dim Differenzgesamt As Double = 0.0
@@ -243,7 +236,6 @@ Public Class RunenScan
         Dim Grenzwert As Double = My.Settings.PGMGrenzwert
 
         Dim RunenZaehlung As New Dictionary(Of String, Integer)
-        Dim RunenErkannt As Integer = 0
         Dim RunenZaehler As Integer = 0
 
         Dim DifferenzString As String = Nothing
@@ -315,8 +307,7 @@ Public Class RunenScan
                                     If RunenZaehlung.ContainsKey(testvar) Then
                                         Dim Zaehlvar As Integer = RunenZaehlung.Item(testvar)
                                         RunenZaehlung.Remove(testvar)
-                                        RunenErkannt = Zaehlvar + 1
-                                        RunenZaehlung.Add(testvar, RunenErkannt)
+                                        RunenZaehlung.Add(testvar, Zaehlvar + 1)
                                     Else
                                         RunenZaehlung.Add(testvar, 1)
                                     End If
@@ -372,8 +363,7 @@ Public Class RunenScan
                                     If RunenZaehlung.ContainsKey(testvar) Then
                                         Dim Zaehlvar As Integer = RunenZaehlung.Item(testvar)
                                         RunenZaehlung.Remove(testvar)
-                                        RunenErkannt = Zaehlvar + 1
-                                        RunenZaehlung.Add(testvar, RunenErkannt)
+                                        RunenZaehlung.Add(testvar, Zaehlvar + 1)
                                     Else
                                         RunenZaehlung.Add(testvar, 1)
                                     End If
@@ -408,9 +398,7 @@ Public Class RunenScan
     ''' and threshold as the main rune scan.
     ''' </summary>
     Private Sub RunenauslesenCube(Screenshot As Image)
-        Dim Bitmap As Image
-        Bitmap = Screenshot
-        Dim TempBitmap As New Bitmap(Bitmap, Bitmap.Size)
+        Dim TempBitmap As New Bitmap(Screenshot, Screenshot.Size)
 
         Dim Differenz(3, 24, 24) As Double
         Dim Differenzgesamt As Double = 0.0
@@ -428,7 +416,6 @@ Public Class RunenScan
         Dim Grenzwert As Double = My.Settings.RunenGrenzwert
 
         Dim RunenZaehlung As New Dictionary(Of String, Integer)
-        Dim RunenErkannt As Integer = 0
         Dim RunenZaehler As Integer = 0
 
         Dim RunenPfad As String = Application.StartupPath & System.IO.Path.DirectorySeparatorChar & "Runen"
@@ -478,8 +465,7 @@ Public Class RunenScan
                             If RunenZaehlung.ContainsKey(testvar) Then
                                 Dim Zaehlvar As Integer = RunenZaehlung.Item(testvar)
                                 RunenZaehlung.Remove(testvar)
-                                RunenErkannt = Zaehlvar + 1
-                                RunenZaehlung.Add(testvar, RunenErkannt)
+                                RunenZaehlung.Add(testvar, Zaehlvar + 1)
                             Else
                                 RunenZaehlung.Add(testvar, 1)
                             End If
@@ -510,9 +496,7 @@ Public Class RunenScan
     ''' compared against PGMGrenzwert.
     ''' </summary>
     Private Sub PGMsauslesenCube(Screenshot As Image)
-        Dim Bitmap As Image
-        Bitmap = Screenshot
-        Dim TempBitmap As New Bitmap(Bitmap, Bitmap.Size)
+        Dim TempBitmap As New Bitmap(Screenshot, Screenshot.Size)
 
         Dim Differenz(3, 24, 24) As Double
         Dim Differenzgesamt As Double = 0.0
@@ -528,7 +512,6 @@ Public Class RunenScan
         Grenzwert = My.Settings.PGMGrenzwert
 
         Dim RunenZaehlung As New Dictionary(Of String, Integer)
-        Dim RunenErkannt As Integer = 0
         Dim RunenZaehler As Integer = 0
 
         Dim PGMPfad As String = Application.StartupPath & System.IO.Path.DirectorySeparatorChar & "PGMs"
@@ -579,8 +562,7 @@ Public Class RunenScan
                             If RunenZaehlung.ContainsKey(testvar) Then
                                 Dim Zaehlvar As Integer = RunenZaehlung.Item(testvar)
                                 RunenZaehlung.Remove(testvar)
-                                RunenErkannt = Zaehlvar + 1
-                                RunenZaehlung.Add(testvar, RunenErkannt)
+                                RunenZaehlung.Add(testvar, Zaehlvar + 1)
                             Else
                                 RunenZaehlung.Add(testvar, 1)
                             End If
@@ -658,8 +640,7 @@ Public Class RunenScan
 #Region "Form Buttons"
     Private Sub MainScanButton_Click(sender As Object, e As EventArgs) Handles MainScanButton.Click
         LStatus.Text = "Status: Erstelle Screenshot"
-        Dim D2Windwocheck As Boolean = SetFocusWindowFromTitle("Diablo II")
-        If Not D2Windwocheck Then
+        If Not SetFocusWindowFromTitle("Diablo II") Then
             MsgBox("D2 Fenster nicht gefunden." & vbNewLine & "Bitte überprüfen, ob D2 gestartet wurde.")
             Exit Sub
         End If
@@ -688,8 +669,7 @@ Public Class RunenScan
 
     Private Sub CubeButton_Click(sender As Object, e As EventArgs) Handles CubeButton.Click
         LStatus.Text = "Status: Erstelle Screenshot"
-        Dim D2Windwocheck As Boolean = SetFocusWindowFromTitle("Diablo II")
-        If Not D2Windwocheck Then
+        If Not SetFocusWindowFromTitle("Diablo II") Then
             MsgBox("D2 Fenster nicht gefunden." & vbNewLine & "Bitte überprüfen, ob D2 gestartet wurde.")
             Exit Sub
         End If
