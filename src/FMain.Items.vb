@@ -486,7 +486,7 @@ Partial Public Class FMain
                             End If
                         Next
                         ''Wenn komplett unbekannt, suche in alle Affixe
-                        If ZahlMin > 10 And My.Settings.OptimiseScanAffixes Then
+                        If ZahlMin > maxLevZahl And My.Settings.OptimiseScanAffixes Then
                             ''Affixkontrolle
                             Console.WriteLine("Affixkontrolle 1:")
                             For Each A In Affixe
@@ -515,7 +515,7 @@ Partial Public Class FMain
                         ElseIf ZahlMin > 4 And Ergebnisitem.Color = "RW" Then
                             Ergebnisitem.Stats.Add(Row)
                             Console.WriteLine("RW: " & ZahlMin.ToString & " | " & Row)
-                        ElseIf ZahlMin > 10 Then
+                        ElseIf ZahlMin > maxLevZahl Then
                             Ergebnisitem.Stats.Add(Row)
                             Console.WriteLine("nicht erkannt: " & Row)
                         Else
@@ -593,7 +593,7 @@ Partial Public Class FMain
                                 If ZahlMin = 0 Then
                                     Ergebnisitem.Stats.Add(Name.Trim)
                                     Console.WriteLine("Affix: " & ZahlMin & " | " & Name.Trim)
-                                ElseIf ZahlMin > 10 Then
+                                ElseIf ZahlMin > maxLevZahl Then
                                     Ergebnisitem.Stats.Add(Row)
                                     Console.WriteLine("nicht erkannt: " & Row)
                                 Else
