@@ -17,7 +17,7 @@ Public Class FItemStats
         Dim myBrush As Brush = Brushes.White
         Dim myFont As New Font("Arial", 10, System.Drawing.FontStyle.Bold)
         Dim myFrmSize As New Size(0, 0)
-        Dim History As Short = 0
+        Dim PosY As Short = 0
 
         With e.Graphics
             myFrmSize.Width = .MeasureString(myItem.Name, myFont, 1024).Width
@@ -32,8 +32,8 @@ Public Class FItemStats
             Next
             'Item-Name
             myBrush = New SolidBrush(myItem.DrawingColor)
-            .DrawString(myItem.Name, myFont, myBrush, (myFrmSize.Width - .MeasureString(myItem.Name, myFont, 1024).Width) / 2, History)
-            History += 18
+            .DrawString(myItem.Name, myFont, myBrush, (myFrmSize.Width - .MeasureString(myItem.Name, myFont, 1024).Width) / 2, PosY)
+            PosY += 18
             'Item-Typ
             If myItem.Stats.Count > 0 AndAlso myItem.Stats(0).StartsWith("'") AndAlso myItem.Stats(0).EndsWith("'") Then
                 myBrush.Dispose()
@@ -45,8 +45,8 @@ Public Class FItemStats
             ' Same test as the measuring pass, so the drawn lines match the height. Without a
             ' matching rule above, the type keeps the name's colour.
             If Not myItem.Name.Contains(myItem.Type) Then
-                .DrawString(myItem.Type, myFont, myBrush, (myFrmSize.Width - .MeasureString(myItem.Type, myFont, 1024).Width) / 2, History)
-                History += 18
+                .DrawString(myItem.Type, myFont, myBrush, (myFrmSize.Width - .MeasureString(myItem.Type, myFont, 1024).Width) / 2, PosY)
+                PosY += 18
             End If
             'Item-Stats in Abhängigkeit von Kontext einfärben
             For Each Stat As String In myItem.Stats
@@ -61,8 +61,8 @@ Public Class FItemStats
                 Else
                     myBrush = New SolidBrush(clsItem.StringColorToDrawingColor("Blau"))
                 End If
-                .DrawString(Stat, myFont, myBrush, (myFrmSize.Width - .MeasureString(Stat, myFont, 1024).Width) / 2, History)
-                History += 18
+                .DrawString(Stat, myFont, myBrush, (myFrmSize.Width - .MeasureString(Stat, myFont, 1024).Width) / 2, PosY)
+                PosY += 18
             Next
             myBrush.Dispose()
         End With

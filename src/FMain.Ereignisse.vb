@@ -462,10 +462,10 @@ Partial Public Class FMain
         CPBText = CPBText.Replace(".", "")
         CPBText = CPBText.Replace(",", "")
         ' Parts can keep a leftover line-feed character, which Trim removes below.
-        Dim Bytes() As String = CPBText.Split(vbCr)
+        Dim Zeilen() As String = CPBText.Split(vbCr)
         CPBText = ""
 
-        For Each Wort As String In Bytes
+        For Each Wort As String In Zeilen
             Wort = Wort.Trim
             If Not Wort = "" Then
                 If Not (Wort.Contains("0") Or Wort.Contains("1") Or Wort.Contains("2") Or Wort.Contains("3") Or Wort.Contains("4") Or Wort.Contains("4") Or Wort.Contains("5") Or Wort.Contains("6") Or Wort.Contains("7") Or Wort.Contains("8") Or Wort.Contains("9")) Then

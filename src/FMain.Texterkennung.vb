@@ -361,10 +361,10 @@ Partial Public Class FMain
                 ' first, and all-zero counts give "". Images shorter than 31 rows leave Itemfarbe
                 ' unchanged.
                 If y = 30 Then
-                    For Each line In dic.Keys
-                        If dic(line) > max Then
-                            max = dic(line)
-                            maxstr = line
+                    For Each Farbname In dic.Keys
+                        If dic(Farbname) > max Then
+                            max = dic(Farbname)
+                            maxstr = Farbname
                         End If
                     Next
                     Itemfarbe = maxstr
@@ -482,13 +482,13 @@ Partial Public Class FMain
 
     Private Sub FastpixTestToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles FastpixTestToolStripMenuItem.Click
         Dim Org As Image = Image.FromFile(".\Screenshot003.png")
-        Dim Anwendung As New Bitmap(Org)
+        Dim Bild As New Bitmap(Org)
         Org.Dispose()
 
 
-        Using FP As New FastPix(Anwendung, False)
-            For y As Integer = 0 To Anwendung.Height - 1
-                For x As Integer = 0 To Anwendung.Width - 1
+        Using FP As New FastPix(Bild, False)
+            For y As Integer = 0 To Bild.Height - 1
+                For x As Integer = 0 To Bild.Width - 1
                     ' Colour.Orange is (255, 165, 0). At Gamma 1 every pixel passes the orange
                     ' test (R >= 200, G 130-170, B <= 10), so Itemfarbe should come out as
                     ' "Orange".
@@ -498,8 +498,8 @@ Partial Public Class FMain
             Next
         End Using
         MsgBox("Ende Fastpix")
-        GetSchriftBWfast(Anwendung).Dispose()
-        Anwendung.Dispose()
+        GetSchriftBWfast(Bild).Dispose()
+        Bild.Dispose()
         MsgBox("Ende Getpix")
 
     End Sub
@@ -518,16 +518,16 @@ Partial Public Class FMain
         For Each item As clsSetAndUniqueItem In SetAndUniqueItems
             Gesamtliste.Add(item.Name)
             ' Descriptions are cut at ")" so that each property becomes its own entry.
-            Dim We() As String = item.GetDesc(False).Split(")")
-            For Each entry In We
+            Dim Teile() As String = item.GetDesc(False).Split(")")
+            For Each entry In Teile
                 Gesamtliste.Add(entry)
             Next
         Next
 
         For Each item As clsRWItem In RWItems
             Gesamtliste.Add(item.Name)
-            Dim We() As String = item.GetDesc(False).Split(")")
-            For Each entry In We
+            Dim Teile() As String = item.GetDesc(False).Split(")")
+            For Each entry In Teile
                 Gesamtliste.Add(entry)
             Next
         Next

@@ -68,7 +68,7 @@ Partial Public Class FMain
         InitializeComponent()
     End Sub
 
-    Private Sub Form1_Load(sender As Object, e As EventArgs) Handles MyBase.Load
+    Private Sub FMain_Load(sender As Object, e As EventArgs) Handles MyBase.Load
 
         ' Devmodus starts False and is not read from settings here, so the developer menu stays
         ' hidden unless the field is changed before Load.

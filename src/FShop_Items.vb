@@ -63,7 +63,7 @@ Public Class FShop_Items
         LoadItems()
 
     End Sub
-    Private Sub FShop_Got_Focus(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Activated
+    Private Sub FShop_Items_Activated(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Activated
 
         ' The timestamp is compared as text; a shop matching this value leaves the date picker
         ' unchanged.

@@ -63,7 +63,7 @@ Public Class FShop_Script
 
         Dim _ShopStatsAlignment As clsShop.clsShop_Layout.clsShop_Layout_ColorSpezific.enuShop_Layout_ColorSpezific_StatsAlignment
 
-        Dim myMli As String = Nothing
+        Dim myStats As String = Nothing
         Dim myName As String = Nothing
         Dim myMuli As String = Nothing
         Dim myComment As String = Nothing
@@ -360,48 +360,48 @@ Public Class FShop_Script
                 If mySetAndUniqueItem Is Nothing Or myItem.Name = "Regenbogenfacette" Then
                     Select Case myItem.Name
                         Case "Regenbogenfacette"
-                            myMli = myItem.RainbowF(False)
+                            myStats = myItem.RainbowF(False)
 
                         Case "Standarte der Helden"
-                            myMli = ""
+                            myStats = ""
 
                         Case Else
-                            myMli = GetColorTagBeginFromColor(Color.Red)
-                            myMli &= "[B]"
-                            myMli &= "--- Unique oder Set wurde nicht gefunden, um Variable Stats zu ermitteln ---"
-                            myMli &= "[/B][/COLOR]"
-                            myMli &= myItem.StatsAsString(False, " ")
+                            myStats = GetColorTagBeginFromColor(Color.Red)
+                            myStats &= "[B]"
+                            myStats &= "--- Unique oder Set wurde nicht gefunden, um Variable Stats zu ermitteln ---"
+                            myStats &= "[/B][/COLOR]"
+                            myStats &= myItem.StatsAsString(False, " ")
                     End Select
 
                 Else
 
                     Dim Stats As List(Of String) = clsSetAndUniqueItem.GetVariableStats(myItem, mySetAndUniqueItem, myShop.Layout.NoVarStats)
-                    myMli = ""
+                    myStats = ""
                     For Each myStat As String In Stats
 
                         ' Stats with this prefix are shown bold red so missing variable stats
                         ' stand out.
                         If myStat.StartsWith("--- Variabler Stat nicht gefunden!!!") Then
 
-                            myMli &= GetColorTagBeginFromColor(Color.Red)
-                            myMli &= "[B]"
-                            myMli &= "(" & myStat & ") "
-                            myMli &= "[/B][/COLOR]"
+                            myStats &= GetColorTagBeginFromColor(Color.Red)
+                            myStats &= "[B]"
+                            myStats &= "(" & myStat & ") "
+                            myStats &= "[/B][/COLOR]"
 
                         Else
-                            myMli &= "(" & myStat & ") "
+                            myStats &= "(" & myStat & ") "
 
                         End If
 
                         ' In the stacked (uebereinander) alignment each stat gets its own line.
                         ' Trim then drops the trailing line break and space.
                         If _ShopStatsAlignment = clsShop.clsShop_Layout.clsShop_Layout_ColorSpezific.enuShop_Layout_ColorSpezific_StatsAlignment.uebereinander Then
-                            myMli &= vbNewLine
+                            myStats &= vbNewLine
                         End If
 
                     Next
 
-                    myMli = myMli.Trim
+                    myStats = myStats.Trim
 
                 End If
 
@@ -410,45 +410,45 @@ Public Class FShop_Script
                     Dim myRWItem As clsRWItem = GetRWItem(myItem)
 
                     If myRWItem Is Nothing Then
-                        myMli = GetColorTagBeginFromColor(Color.Red)
-                        myMli &= "[B]"
-                        myMli &= "--- Runenwort wurde nicht gefunden, um Variable Stats zu ermitteln ---"
-                        myMli &= "[/B][/COLOR]"
-                        myMli &= myItem.StatsAsString(False, " ")
+                        myStats = GetColorTagBeginFromColor(Color.Red)
+                        myStats &= "[B]"
+                        myStats &= "--- Runenwort wurde nicht gefunden, um Variable Stats zu ermitteln ---"
+                        myStats &= "[/B][/COLOR]"
+                        myStats &= myItem.StatsAsString(False, " ")
                     Else
 
                         Dim Stats As List(Of String) = clsRWItem.GetVariableStats(myItem, myRWItem, myShop.Layout.NoVarStats)
-                        myMli = ""
+                        myStats = ""
 
                         For Each myStat As String In Stats
                             If myStat.StartsWith("--- Variabler Stat nicht gefunden!!!") Then
 
-                                myMli &= GetColorTagBeginFromColor(Color.Red)
-                                myMli &= "[B]"
-                                myMli &= "(" & myStat & ") "
-                                myMli &= "[/B][/COLOR]"
+                                myStats &= GetColorTagBeginFromColor(Color.Red)
+                                myStats &= "[B]"
+                                myStats &= "(" & myStat & ") "
+                                myStats &= "[/B][/COLOR]"
 
                             Else
-                                myMli &= "(" & myStat & ") "
+                                myStats &= "(" & myStat & ") "
 
                             End If
 
                             If _ShopStatsAlignment = clsShop.clsShop_Layout.clsShop_Layout_ColorSpezific.enuShop_Layout_ColorSpezific_StatsAlignment.uebereinander Then
-                                myMli &= vbNewLine
+                                myStats &= vbNewLine
                             End If
 
                         Next
 
-                        myMli = myMli.Trim
+                        myStats = myStats.Trim
                     End If
                 Else
 
                     ' Other colours have no variable-stats lookup and use the item's own text,
                     ' with the first argument chosen by the alignment.
                     If _ShopStatsAlignment = clsShop.clsShop_Layout.clsShop_Layout_ColorSpezific.enuShop_Layout_ColorSpezific_StatsAlignment.uebereinander Then
-                        myMli = myItem.StatsAsString(True, myType)
+                        myStats = myItem.StatsAsString(True, myType)
                     Else
-                        myMli = myItem.StatsAsString(False, myType)
+                        myStats = myItem.StatsAsString(False, myType)
                     End If
 
                 End If
@@ -456,7 +456,7 @@ Public Class FShop_Script
 
             Select Case myItem.Color
                 Case "Gold"
-                    myMli = GetColorTagBeginFromColor(myShop.Colors.Uniques.Stats) & myMli & "[/COLOR]"
+                    myStats = GetColorTagBeginFromColor(myShop.Colors.Uniques.Stats) & myStats & "[/COLOR]"
                     If myShop.Layout.LinkUniqueItems Then
                         myName = "[UNIQUE]" & myItem.Name & "[/UNIQUE]"
                     Else
@@ -468,7 +468,7 @@ Public Class FShop_Script
                     myLayout = myShop.Layout.LayoutUniques.Layout
 
                 Case "RW"
-                    myMli = GetColorTagBeginFromColor(myShop.Colors.Uniques.Stats) & myMli & "[/COLOR]"
+                    myStats = GetColorTagBeginFromColor(myShop.Colors.Uniques.Stats) & myStats & "[/COLOR]"
                     myName = GetColorTagBeginFromColor(myShop.Colors.Uniques.Name) & myItem.Name & "[/COLOR]"
                     myMuli = GetColorTagBeginFromColor(myShop.Colors.Uniques.Muli) & myItem.Muli & "[/COLOR]"
                     myComment = GetColorTagBeginFromColor(myShop.Colors.Allgemein.Comment) & myItem.Comment & "[/COLOR]"
@@ -476,7 +476,7 @@ Public Class FShop_Script
                     myLayout = myShop.Layout.LayoutRWs.Layout
 
                 Case "Grün"
-                    myMli = GetColorTagBeginFromColor(myShop.Colors.Sets.Stats) & myMli & "[/COLOR]"
+                    myStats = GetColorTagBeginFromColor(myShop.Colors.Sets.Stats) & myStats & "[/COLOR]"
                     If myShop.Layout.LinkSetItems Then
                         myName = "[SET]" & myItem.Name & "[/SET]"
                     Else
@@ -488,7 +488,7 @@ Public Class FShop_Script
                     myLayout = myShop.Layout.LayoutSets.Layout
 
                 Case "Gelb"
-                    myMli = GetColorTagBeginFromColor(myShop.Colors.Rares.Stats) & myMli & "[/COLOR]"
+                    myStats = GetColorTagBeginFromColor(myShop.Colors.Rares.Stats) & myStats & "[/COLOR]"
                     myName = GetColorTagBeginFromColor(myShop.Colors.Rares.Name) & myItem.Name & "[/COLOR]"
                     myMuli = GetColorTagBeginFromColor(myShop.Colors.Rares.Muli) & myItem.Muli & "[/COLOR]"
                     myComment = GetColorTagBeginFromColor(myShop.Colors.Allgemein.Comment) & myItem.Comment & "[/COLOR]"
@@ -496,7 +496,7 @@ Public Class FShop_Script
                     myLayout = myShop.Layout.LayoutRares.Layout
 
                 Case "Blau"
-                    myMli = GetColorTagBeginFromColor(myShop.Colors.Magics.Stats) & myMli & "[/COLOR]"
+                    myStats = GetColorTagBeginFromColor(myShop.Colors.Magics.Stats) & myStats & "[/COLOR]"
                     myName = GetColorTagBeginFromColor(myShop.Colors.Magics.Name) & myItem.Name & "[/COLOR]"
                     myMuli = GetColorTagBeginFromColor(myShop.Colors.Magics.Muli) & myItem.Muli & "[/COLOR]"
                     myComment = GetColorTagBeginFromColor(myShop.Colors.Allgemein.Comment) & myItem.Comment & "[/COLOR]"
@@ -504,7 +504,7 @@ Public Class FShop_Script
                     myLayout = myShop.Layout.LayoutMagics.Layout
 
                 Case "Grau"
-                    myMli = GetColorTagBeginFromColor(myShop.Colors.Graue.Stats) & myMli & "[/COLOR]"
+                    myStats = GetColorTagBeginFromColor(myShop.Colors.Graue.Stats) & myStats & "[/COLOR]"
                     myName = GetColorTagBeginFromColor(myShop.Colors.Graue.Name) & myItem.Name & "[/COLOR]"
                     myMuli = GetColorTagBeginFromColor(myShop.Colors.Graue.Muli) & myItem.Muli & "[/COLOR]"
                     myComment = GetColorTagBeginFromColor(myShop.Colors.Allgemein.Comment) & myItem.Comment & "[/COLOR]"
@@ -512,7 +512,7 @@ Public Class FShop_Script
                     myLayout = myShop.Layout.LayoutGraue.Layout
 
                 Case "Weiss"
-                    myMli = GetColorTagBeginFromColor(myShop.Colors.Weisse.Stats) & myMli & "[/COLOR]"
+                    myStats = GetColorTagBeginFromColor(myShop.Colors.Weisse.Stats) & myStats & "[/COLOR]"
                     myName = GetColorTagBeginFromColor(myShop.Colors.Weisse.Name) & myItem.Name & "[/COLOR]"
                     myMuli = GetColorTagBeginFromColor(myShop.Colors.Weisse.Muli) & myItem.Muli & "[/COLOR]"
                     myComment = GetColorTagBeginFromColor(myShop.Colors.Allgemein.Comment) & myItem.Comment & "[/COLOR]"
@@ -520,7 +520,7 @@ Public Class FShop_Script
                     myLayout = myShop.Layout.LayoutWeisse.Layout
 
                 Case "Orange"
-                    myMli = GetColorTagBeginFromColor(myShop.Colors.Crafted.Stats) & myMli & "[/COLOR]"
+                    myStats = GetColorTagBeginFromColor(myShop.Colors.Crafted.Stats) & myStats & "[/COLOR]"
                     myName = GetColorTagBeginFromColor(myShop.Colors.Crafted.Name) & myItem.Name & "[/COLOR]"
                     myMuli = GetColorTagBeginFromColor(myShop.Colors.Crafted.Muli) & myItem.Muli & "[/COLOR]"
                     myComment = GetColorTagBeginFromColor(myShop.Colors.Allgemein.Comment) & myItem.Comment & "[/COLOR]"
@@ -536,7 +536,7 @@ Public Class FShop_Script
 
             myLayout = myLayout.Replace("[Name]", myName)
             myLayout = myLayout.Replace("[Typ]", myTypeColored)
-            myLayout = myLayout.Replace("[Stats]", myMli)
+            myLayout = myLayout.Replace("[Stats]", myStats)
             myLayout = myLayout.Replace("[Muli]", myMuli)
             myLayout = myLayout.Replace("[Comment]", myComment)
 
@@ -659,9 +659,9 @@ Public Class FShop_Script
             Dim posStart As Integer = 0
             Dim pos As Integer = 0
             Dim posLast As Integer = 0
-            Dim factor As Integer
+            Dim AnzahlTrennungen As Integer
 
-            Dim NewLevel As New ArrayList
+            Dim Trennstellen As New ArrayList
             ' Breaks are inserted until the rest fits. Since each part ends at an item boundary,
             ' there can be more breaks than the length divided by the limit: 139000 characters may
             ' need 2 breaks and so 3 parts.
@@ -675,23 +675,23 @@ Public Class FShop_Script
                 Loop Until pos > posLast + fMax OrElse pos = -1
                 ' No tab lies far enough on, so the rest fits and no further break is needed.
                 If pos = -1 Then Exit Do
-                NewLevel.Add(posStart)
+                Trennstellen.Add(posStart)
                 posLast = posStart
             Loop
-            factor = NewLevel.Count
+            AnzahlTrennungen = Trennstellen.Count
             ' Inserting from the last position backwards keeps the earlier recorded positions
             ' valid, since each insert shifts only the text behind it.
-            NewLevel.Reverse()
+            Trennstellen.Reverse()
 
-            For Each pos In NewLevel
+            For Each pos In Trennstellen
                 ' The open [size=4] is closed before each break and reopened after it, so every
                 ' part can be posted on its own.
                 myScript = myScript.Insert(pos, vbNewLine & "[/SIZE]" & vbNewLine & "--------------------- Ab hier bitte neues Posting beginnen! ---------------------" & vbNewLine & "[size=4]" & vbNewLine)
             Next
 
-            If factor + 1 <> myGemeldeteTeile Then
-                myGemeldeteTeile = factor + 1
-                MsgBox("Die eingestellte Grenze von " & fMax & " Zeichen wurde überschritten." & vbNewLine & "Das Skript wurde in " & factor + 1 & " Teile unterteilt.")
+            If AnzahlTrennungen + 1 <> myGemeldeteTeile Then
+                myGemeldeteTeile = AnzahlTrennungen + 1
+                MsgBox("Die eingestellte Grenze von " & fMax & " Zeichen wurde überschritten." & vbNewLine & "Das Skript wurde in " & AnzahlTrennungen + 1 & " Teile unterteilt.")
             End If
         End If
 

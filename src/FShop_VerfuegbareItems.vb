@@ -93,7 +93,7 @@ Public Class FShop_VerfuegbareItems
     End Sub
 
     Public Sub LoadVerfuegbareItems()
-        Dim Verfügbar, statusok As Boolean
+        Dim ImShop, statusok As Boolean
         statusok = True
 
         DGVVerfuegbareItems.Rows.Clear()
@@ -110,18 +110,18 @@ Public Class FShop_VerfuegbareItems
         End If
 
         For Each Item As clsItem In clsItem.Items
-            Verfügbar = False
+            ImShop = False
             ' An item that any shop already holds by ID is not listed.
             For Each Shop As clsShop In clsShop.Shops
                 For Each ShpItem As clsItem In Shop.Items
                     If ShpItem.ID = Item.ID Then
-                        Verfügbar = True
+                        ImShop = True
                         Exit For
                     End If
                 Next
-                If Verfügbar Then Exit For
+                If ImShop Then Exit For
             Next
-            If Verfügbar = False Then
+            If ImShop = False Then
                 For Each st As String In FMain.ItemStatus
                     ' An entry ending in "_1" hides items whose Status equals the entry without
                     ' "_1"; "Verkäuflich_1" also hides items with an empty Status. And binds

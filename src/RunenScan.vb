@@ -37,11 +37,11 @@ Public Class RunenScan
         Dim Grenzwert As Double = My.Settings.RunenGrenzwert
 
         Dim RunenZaehlung As New Dictionary(Of String, Integer)
-        Dim RunenZaehler As Integer = 0
+        Dim Treffer As Integer = 0
 
         Dim RunenPfad As String = Application.StartupPath & System.IO.Path.DirectorySeparatorChar & "Runen"
 
-        Dim testvar As String
+        Dim Itemname As String
 
         LStatus.Text = "Status: Runen scannen"
         Me.Refresh()
@@ -88,7 +88,7 @@ Public Class RunenScan
                             ' the item name that is shown and saved, so it must end in "-Rune" for
                             ' the save step to type it as a rune.
                             If FileT.Name.EndsWith(".bmp") = True Then
-                                testvar = FileT.Name.Replace(".bmp", "")
+                                Itemname = FileT.Name.Replace(".bmp", "")
 
                                 Dim CompareImage As Image = Image.FromFile(RunenPfad & System.IO.Path.DirectorySeparatorChar & FileT.Name)
                                 Dim CompareBitmap As New Bitmap(CompareImage, CompareImage.Size)
@@ -119,21 +119,21 @@ Public Class RunenScan
                                 If Math.Round(Differenzgesamt / 255, 4) < Grenzwert Then
                                     ' Removing and re-adding the key is how the count is
                                     ' incremented. The first hit of a name adds it with 1.
-                                    If RunenZaehlung.ContainsKey(testvar) Then
-                                        Dim Zaehlvar As Integer = RunenZaehlung.Item(testvar)
-                                        RunenZaehlung.Remove(testvar)
-                                        RunenZaehlung.Add(testvar, Zaehlvar + 1)
+                                    If RunenZaehlung.ContainsKey(Itemname) Then
+                                        Dim Zaehlvar As Integer = RunenZaehlung.Item(Itemname)
+                                        RunenZaehlung.Remove(Itemname)
+                                        RunenZaehlung.Add(Itemname, Zaehlvar + 1)
                                     Else
-                                        RunenZaehlung.Add(testvar, 1)
+                                        RunenZaehlung.Add(Itemname, 1)
                                     End If
-                                    RunenZaehler = 1
+                                    Treffer = 1
                                 End If
                             End If
                             ' After the first match in a cell, the remaining references are
                             ' skipped, so each cell is counted at most once. The flag is reset
                             ' here so the next cell starts clean.
-                            If RunenZaehler <> 0 Then
-                                RunenZaehler = 0
+                            If Treffer <> 0 Then
+                                Treffer = 0
                                 Exit For
                             End If
                         Next
@@ -157,7 +157,7 @@ Public Class RunenScan
                         For Each FileT In RunenDirectory
                             Differenzgesamt = 0
                             If FileT.Name.EndsWith(".bmp") = True Then
-                                testvar = FileT.Name.Replace(".bmp", "")
+                                Itemname = FileT.Name.Replace(".bmp", "")
 
                                 Dim CompareImage As Image = Image.FromFile(RunenPfad & System.IO.Path.DirectorySeparatorChar & FileT.Name)
                                 Dim CompareBitmap As New Bitmap(CompareImage, CompareImage.Size)
@@ -177,18 +177,18 @@ Public Class RunenScan
                                 Next
 
                                 If Math.Round(Differenzgesamt / 255, 4) < Grenzwert Then
-                                    If RunenZaehlung.ContainsKey(testvar) Then
-                                        Dim Zaehlvar As Integer = RunenZaehlung.Item(testvar)
-                                        RunenZaehlung.Remove(testvar)
-                                        RunenZaehlung.Add(testvar, Zaehlvar + 1)
+                                    If RunenZaehlung.ContainsKey(Itemname) Then
+                                        Dim Zaehlvar As Integer = RunenZaehlung.Item(Itemname)
+                                        RunenZaehlung.Remove(Itemname)
+                                        RunenZaehlung.Add(Itemname, Zaehlvar + 1)
                                     Else
-                                        RunenZaehlung.Add(testvar, 1)
+                                        RunenZaehlung.Add(Itemname, 1)
                                     End If
-                                    RunenZaehler = 1
+                                    Treffer = 1
                                 End If
                             End If
-                            If RunenZaehler <> 0 Then
-                                RunenZaehler = 0
+                            If Treffer <> 0 Then
+                                Treffer = 0
                                 Exit For
                             End If
                         Next
@@ -236,13 +236,13 @@ Public Class RunenScan
         Dim Grenzwert As Double = My.Settings.PGMGrenzwert
 
         Dim RunenZaehlung As New Dictionary(Of String, Integer)
-        Dim RunenZaehler As Integer = 0
+        Dim Treffer As Integer = 0
 
         Dim DifferenzString As String = Nothing
 
         Dim PGMPfad As String = Application.StartupPath & System.IO.Path.DirectorySeparatorChar & "PGMs"
 
-        Dim testvar As String
+        Dim Itemname As String
 
         LStatus.Text = "Status: PGMs scannen"
         Me.Refresh()
@@ -271,7 +271,7 @@ Public Class RunenScan
                         For Each FileT In RunenDirectory
                             Differenzgesamt = 0
                             If FileT.Name.EndsWith(".bmp") = True Then
-                                testvar = FileT.Name.Replace(".bmp", "")
+                                Itemname = FileT.Name.Replace(".bmp", "")
 
                                 Dim CompareImage As Image = Image.FromFile(PGMPfad & System.IO.Path.DirectorySeparatorChar & FileT.Name)
                                 Dim CompareBitmap As New Bitmap(CompareImage, CompareImage.Size)
@@ -301,21 +301,21 @@ Public Class RunenScan
                                 ' This adds one line per cell and reference in the form
                                 ' "row/column - score/name", with row and column counted from
                                 ' zero. It records every score, not only matches.
-                                DifferenzString = DifferenzString & CStr(y) & "/" & CStr(x) & " - " & CStr(DifferenzQuotient) & "/" & testvar & vbNewLine
+                                DifferenzString = DifferenzString & CStr(y) & "/" & CStr(x) & " - " & CStr(DifferenzQuotient) & "/" & Itemname & vbNewLine
 
                                 If DifferenzQuotient < Grenzwert Then
-                                    If RunenZaehlung.ContainsKey(testvar) Then
-                                        Dim Zaehlvar As Integer = RunenZaehlung.Item(testvar)
-                                        RunenZaehlung.Remove(testvar)
-                                        RunenZaehlung.Add(testvar, Zaehlvar + 1)
+                                    If RunenZaehlung.ContainsKey(Itemname) Then
+                                        Dim Zaehlvar As Integer = RunenZaehlung.Item(Itemname)
+                                        RunenZaehlung.Remove(Itemname)
+                                        RunenZaehlung.Add(Itemname, Zaehlvar + 1)
                                     Else
-                                        RunenZaehlung.Add(testvar, 1)
+                                        RunenZaehlung.Add(Itemname, 1)
                                     End If
-                                    RunenZaehler = 1
+                                    Treffer = 1
                                 End If
                             End If
-                            If RunenZaehler <> 0 Then
-                                RunenZaehler = 0
+                            If Treffer <> 0 Then
+                                Treffer = 0
                                 Exit For
                             End If
                         Next
@@ -335,7 +335,7 @@ Public Class RunenScan
                         For Each FileT In RunenDirectory
                             Differenzgesamt = 0
                             If FileT.Name.EndsWith(".bmp") = True Then
-                                testvar = FileT.Name.Replace(".bmp", "")
+                                Itemname = FileT.Name.Replace(".bmp", "")
 
                                 Dim CompareImage As Image = Image.FromFile(PGMPfad & System.IO.Path.DirectorySeparatorChar & FileT.Name)
                                 Dim CompareBitmap As New Bitmap(CompareImage, CompareImage.Size)
@@ -357,21 +357,21 @@ Public Class RunenScan
                                 Next
 
                                 DifferenzQuotient = Math.Round(Differenzgesamt / 765, 4)
-                                DifferenzString = DifferenzString & CStr(y) & "/" & CStr(x) & " - " & CStr(DifferenzQuotient) & "/" & testvar & vbNewLine
+                                DifferenzString = DifferenzString & CStr(y) & "/" & CStr(x) & " - " & CStr(DifferenzQuotient) & "/" & Itemname & vbNewLine
 
                                 If DifferenzQuotient < Grenzwert Then
-                                    If RunenZaehlung.ContainsKey(testvar) Then
-                                        Dim Zaehlvar As Integer = RunenZaehlung.Item(testvar)
-                                        RunenZaehlung.Remove(testvar)
-                                        RunenZaehlung.Add(testvar, Zaehlvar + 1)
+                                    If RunenZaehlung.ContainsKey(Itemname) Then
+                                        Dim Zaehlvar As Integer = RunenZaehlung.Item(Itemname)
+                                        RunenZaehlung.Remove(Itemname)
+                                        RunenZaehlung.Add(Itemname, Zaehlvar + 1)
                                     Else
-                                        RunenZaehlung.Add(testvar, 1)
+                                        RunenZaehlung.Add(Itemname, 1)
                                     End If
-                                    RunenZaehler = 1
+                                    Treffer = 1
                                 End If
                             End If
-                            If RunenZaehler <> 0 Then
-                                RunenZaehler = 0
+                            If Treffer <> 0 Then
+                                Treffer = 0
                                 Exit For
                             End If
                         Next
@@ -416,11 +416,11 @@ Public Class RunenScan
         Dim Grenzwert As Double = My.Settings.RunenGrenzwert
 
         Dim RunenZaehlung As New Dictionary(Of String, Integer)
-        Dim RunenZaehler As Integer = 0
+        Dim Treffer As Integer = 0
 
         Dim RunenPfad As String = Application.StartupPath & System.IO.Path.DirectorySeparatorChar & "Runen"
 
-        Dim testvar As String
+        Dim Itemname As String
 
         LStatus.Text = "Status: Runen scannen"
         Me.Refresh()
@@ -442,7 +442,7 @@ Public Class RunenScan
                 For Each FileT In RunenDirectory
                     Differenzgesamt = 0
                     If FileT.Name.EndsWith(".bmp") = True Then
-                        testvar = FileT.Name.Replace(".bmp", "")
+                        Itemname = FileT.Name.Replace(".bmp", "")
 
                         Dim CompareImage As Image = Image.FromFile(RunenPfad & System.IO.Path.DirectorySeparatorChar & FileT.Name)
                         Dim CompareBitmap As New Bitmap(CompareImage, CompareImage.Size)
@@ -462,18 +462,18 @@ Public Class RunenScan
                         Next
 
                         If Math.Round(Differenzgesamt / 255, 4) < Grenzwert Then
-                            If RunenZaehlung.ContainsKey(testvar) Then
-                                Dim Zaehlvar As Integer = RunenZaehlung.Item(testvar)
-                                RunenZaehlung.Remove(testvar)
-                                RunenZaehlung.Add(testvar, Zaehlvar + 1)
+                            If RunenZaehlung.ContainsKey(Itemname) Then
+                                Dim Zaehlvar As Integer = RunenZaehlung.Item(Itemname)
+                                RunenZaehlung.Remove(Itemname)
+                                RunenZaehlung.Add(Itemname, Zaehlvar + 1)
                             Else
-                                RunenZaehlung.Add(testvar, 1)
+                                RunenZaehlung.Add(Itemname, 1)
                             End If
-                            RunenZaehler = 1
+                            Treffer = 1
                         End If
                     End If
-                    If RunenZaehler <> 0 Then
-                        RunenZaehler = 0
+                    If Treffer <> 0 Then
+                        Treffer = 0
                         Exit For
                     End If
                 Next
@@ -512,11 +512,11 @@ Public Class RunenScan
         Grenzwert = My.Settings.PGMGrenzwert
 
         Dim RunenZaehlung As New Dictionary(Of String, Integer)
-        Dim RunenZaehler As Integer = 0
+        Dim Treffer As Integer = 0
 
         Dim PGMPfad As String = Application.StartupPath & System.IO.Path.DirectorySeparatorChar & "PGMs"
 
-        Dim testvar As String
+        Dim Itemname As String
 
         LStatus.Text = "Status: PGMs scannen"
         Me.Refresh()
@@ -537,7 +537,7 @@ Public Class RunenScan
                 For Each FileT In RunenDirectory
                     Differenzgesamt = 0
                     If FileT.Name.EndsWith(".bmp") = True Then
-                        testvar = FileT.Name.Replace(".bmp", "")
+                        Itemname = FileT.Name.Replace(".bmp", "")
 
                         Dim CompareImage As Image = Image.FromFile(PGMPfad & System.IO.Path.DirectorySeparatorChar & FileT.Name)
                         Dim CompareBitmap As New Bitmap(CompareImage, CompareImage.Size)
@@ -559,18 +559,18 @@ Public Class RunenScan
                         Next
 
                         If Math.Round(Differenzgesamt / 765, 4) < Grenzwert Then
-                            If RunenZaehlung.ContainsKey(testvar) Then
-                                Dim Zaehlvar As Integer = RunenZaehlung.Item(testvar)
-                                RunenZaehlung.Remove(testvar)
-                                RunenZaehlung.Add(testvar, Zaehlvar + 1)
+                            If RunenZaehlung.ContainsKey(Itemname) Then
+                                Dim Zaehlvar As Integer = RunenZaehlung.Item(Itemname)
+                                RunenZaehlung.Remove(Itemname)
+                                RunenZaehlung.Add(Itemname, Zaehlvar + 1)
                             Else
-                                RunenZaehlung.Add(testvar, 1)
+                                RunenZaehlung.Add(Itemname, 1)
                             End If
-                            RunenZaehler = 1
+                            Treffer = 1
                         End If
                     End If
-                    If RunenZaehler <> 0 Then
-                        RunenZaehler = 0
+                    If Treffer <> 0 Then
+                        Treffer = 0
                         Exit For
                     End If
                 Next
@@ -700,7 +700,7 @@ Public Class RunenScan
     Private Sub OKButton_Click(sender As Object, e As EventArgs) Handles OKButton.Click
         Dim NeuItem As clsItem
         NeuItem = Nothing
-        Dim searchvar As Boolean = True
+        Dim NichtsEntfernt As Boolean = True
 
         ' An empty selection is rejected because every saved item is keyed to the selected Muli.
         If FMain.CBMuli.Text = vbNullString Then
@@ -713,18 +713,18 @@ Public Class RunenScan
         ' nothing. This makes saving a replacement of the checked kinds for this Muli, not an
         ' addition.
         Do
-            searchvar = True
+            NichtsEntfernt = True
             For Each LItem As clsItem In clsItem.Items 'Alle Runen und PGM's des ausgewählten Muli löschen
                 ' Runes are recognised by the "-Rune" suffix and PGMs by the "perfekt" prefix.
                 ' Items of an unchecked kind, or items belonging to other Muli, are kept.
                 If (Me.CBRunen.Checked And LItem.Name.EndsWith("-Rune") And FMain.CBMuli.Text = LItem.Muli) Or (Me.CBPGM.Checked And LItem.Name.StartsWith("perfekt") And FMain.CBMuli.Text = LItem.Muli) Then
                     clsItem.Items.Remove(LItem)
-                    searchvar = False
+                    NichtsEntfernt = False
                     Exit For
                 End If
             Next
 
-        Loop Until searchvar
+        Loop Until NichtsEntfernt
 
         ' Names that match neither pattern are still saved, but with no Color or Type set.
         For Each myr As DataGridViewRow In DGVRunenCount.Rows
