@@ -58,8 +58,8 @@ Partial Public Class FMain
                     End If
                 Next
             Next
-            ' The item is saved to XML first and the grid is rebuilt afterwards, so the grid shows
-            ' the stored state.
+            ' The remaining items are written to XML first and the grid is rebuilt afterwards, so the
+            ' grid shows the stored state.
             WriteItemsToXML()
             LoadMuliItems()
         End If

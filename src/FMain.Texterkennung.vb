@@ -6,9 +6,6 @@ Imports Tesseract
 Partial Public Class FMain
     Inherits System.Windows.Forms.Form
 
-    'Wird vom Windows Form-Designer benötigt.
-
-
     ''' <summary>
     ''' LevZahlMin is passed by value, so the best distance so far only carries over if the caller
     ''' feeds result.ZahlMin back in for the next stat. An empty result.Text means "no better match

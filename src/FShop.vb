@@ -22,8 +22,8 @@ Public Class FShop
     ''' window uses.
     ''' </summary>
     Public Sub New(ByVal frmMain As FMain)
-        ' Dieser Aufruf ist für den Designer erforderlich.
         Me.fi = New System.IO.FileInfo(FMain.XMlFileName)
+        ' Dieser Aufruf ist für den Designer erforderlich.
         InitializeComponent()
 
         ' Fügen Sie Initialisierungen nach dem InitializeComponent()-Aufruf hinzu.
@@ -1238,11 +1238,9 @@ Public Class FShop
                                                         Select Case xmlrd.Name
                                                             Case "StatsAlignment"
                                                                 Select Case xmlrd.Value
-                                                                    ' The attribute value is a string compared with an
-                                                                    ' integer, so it is converted to a number. Only 0
-                                                                    ' and 1 are mapped. Any other number leaves the
-                                                                    ' alignment unchanged, and a non-number throws
-                                                                    ' InvalidCastException.
+                                                                    ' The Case values are compared as the text "0" and
+                                                                    ' "1". Any other value leaves the alignment
+                                                                    ' unchanged.
                                                                     Case 0
                                                                         s.Layout.LayoutUniques.StatsAlignment = clsShop.clsShop_Layout.clsShop_Layout_ColorSpezific.enuShop_Layout_ColorSpezific_StatsAlignment.nebeneinander
                                                                     Case 1

@@ -65,8 +65,8 @@ Public Class FShop_Items
     End Sub
     Private Sub FShop_Items_Activated(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Activated
 
-        ' The timestamp is compared as text; a shop matching this value leaves the date picker
-        ' unchanged.
+        ' The text is read as a date (Date.MinValue); a shop whose timestamp was never set leaves
+        ' the date picker unchanged.
         If myShop IsNot Nothing AndAlso myShop.Timestamp <> "01.01.0001 00:00:00" Then
             FShop.frmShop.DateTimePicker.Value = myShop.Timestamp
         End If

@@ -228,7 +228,7 @@ Public Class FShop_Script
                 For Each myStat As String In myItem.Stats
                     If myStat.Contains("Benötigte Stufe:") Then
                         ' Takes the number after the required-level label. Text that is not a
-                        ' whole number makes CInt throw.
+                        ' number makes CInt throw.
                         MinLevel = CInt(myStat.Replace("Benötigte Stufe:", "").Trim())
                         Exit For
                     End If

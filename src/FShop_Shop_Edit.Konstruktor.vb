@@ -14,16 +14,11 @@ Partial Public Class FShop_Shop_Edit
     Public Sub New(ByVal Shop As clsShop)
         InitializeComponent()
         myShop = Shop
-        ' DockStyle.Fill stretches each panel over its parent's whole client area and keeps it
-        ' resized with the parent.
         TLPAllgemein.Dock = DockStyle.Fill
         TLPFarben.Dock = DockStyle.Fill
         TLPLayout.Dock = DockStyle.Fill
     End Sub
 
-    ''' <summary>
-    ''' Read-only, so callers can tell which shop this window belongs to but cannot swap it out.
-    ''' </summary>
     Public ReadOnly Property Shop As clsShop
         Get
             Return myShop

@@ -35,11 +35,6 @@ Partial Public Class FShop_Shop_Edit
     Friend WithEvents TSB_Layout_Comment As ToolStripButton
     Friend WithEvents ToolStripSeparator4 As ToolStripSeparator
     Friend WithEvents CBNoVarStats As CheckBox
-    ''' <summary>
-    ''' Declaration order has no effect on the screen. This tab's position follows the order in
-    ''' which pages are added to the TabPages collection of TCLayout, not where the field is
-    ''' declared.
-    ''' </summary>
     Friend WithEvents TPRWs As TabPage
     Friend WithEvents TableLayoutPanel8 As TableLayoutPanel
     Friend WithEvents GBLayout_RWs_Stats_Ausrichtung As GroupBox
@@ -65,9 +60,5 @@ Partial Public Class FShop_Shop_Edit
     Friend WithEvents TB_InhaltE2 As TextBox
     Friend WithEvents TB_Kategorie As TextBox
 
-    ''' <summary>
-    ''' Dim at class level makes this field Private. It is Nothing until a shop is assigned, so any
-    ''' use before then raises a NullReferenceException.
-    ''' </summary>
     Dim myShop As clsShop
 End Class

@@ -1,8 +1,8 @@
 Public Class FShowPic
 
     ''' <summary>
-    ''' Beim Anzeigen wird das Fenster auf die Größe der Aufnahme gebracht (höchstens der
-    ''' Arbeitsbereich) und links neben das Hauptfenster gelegt, wie FMain es beim Verschieben tut.
+    ''' Beim Anzeigen wird das Fenster auf die Größe der Aufnahme gebracht (höchstens halb so breit
+    ''' und so hoch wie der Arbeitsbereich) und links neben das Hauptfenster gelegt, wie FMain es beim Verschieben tut.
     ''' </summary>
     Private Sub FShowPic_VisibleChanged(sender As Object, e As EventArgs) Handles Me.VisibleChanged
         If Not Visible Then Exit Sub

@@ -147,7 +147,7 @@ Public Class RunenScan
                 RunenzellenScany = VerschiebungyInv + TempBitmap.Size.Height - 600 - (TempBitmap.Size.Width - 800) / 2
                 Dim Reihen As Integer = 3
                 Dim Spalten As Integer = 9
-                ' This covers 4 rows by 10 columns. The capture must reach 533 + 9 * 29 + 20 = 794
+                ' This covers 4 rows by 10 columns. The capture must reach 533 + 9 * 29 + 20 = 814
                 ' px across at 1024 wide.
                 For y As Integer = 0 To Reihen 'y = Inventarreihe
                     For x As Integer = 0 To Spalten 'x = Inventarspalte
