@@ -144,9 +144,10 @@ Public Class FShop
 
         ' A saved location of 0,0 counts as nothing stored. The window then opens beside the main
         ' window, level with its top: on its right where the working area has room for it, else
-        ' on its left.
+        ' on the side with more room.
         If My.Settings.ShopLocation.X = 0 And My.Settings.ShopLocation.Y = 0 Then
-            If My.Computer.Screen.WorkingArea.Width - (myfrmMain.Left + myfrmMain.Width) >= Me.Width Then
+            Dim RaumRechts As Integer = My.Computer.Screen.WorkingArea.Width - (myfrmMain.Left + myfrmMain.Width)
+            If RaumRechts >= Me.Width OrElse RaumRechts > myfrmMain.Left Then
                 Me.Left = myfrmMain.Left + myfrmMain.Width
             Else
                 Me.Left = myfrmMain.Left - Me.Width
