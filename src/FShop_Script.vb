@@ -63,7 +63,7 @@ Public Class FShop_Script
 
         Dim _ShopStatsAlignment As clsShop.clsShop_Layout.clsShop_Layout_ColorSpezific.enuShop_Layout_ColorSpezific_StatsAlignment
 
-        Dim myStats As String = Nothing
+        Dim myStatsText As String = Nothing
         Dim myName As String = Nothing
         Dim myMuli As String = Nothing
         Dim myComment As String = Nothing
@@ -360,48 +360,48 @@ Public Class FShop_Script
                 If mySetAndUniqueItem Is Nothing Or myItem.Name = "Regenbogenfacette" Then
                     Select Case myItem.Name
                         Case "Regenbogenfacette"
-                            myStats = myItem.RainbowF(False)
+                            myStatsText = myItem.RainbowF(False)
 
                         Case "Standarte der Helden"
-                            myStats = ""
+                            myStatsText = ""
 
                         Case Else
-                            myStats = GetColorTagBeginFromColor(Color.Red)
-                            myStats &= "[B]"
-                            myStats &= "--- Unique oder Set wurde nicht gefunden, um Variable Stats zu ermitteln ---"
-                            myStats &= "[/B][/COLOR]"
-                            myStats &= myItem.StatsAsString(False, " ")
+                            myStatsText = GetColorTagBeginFromColor(Color.Red)
+                            myStatsText &= "[B]"
+                            myStatsText &= "--- Unique oder Set wurde nicht gefunden, um Variable Stats zu ermitteln ---"
+                            myStatsText &= "[/B][/COLOR]"
+                            myStatsText &= myItem.StatsAsString(False, " ")
                     End Select
 
                 Else
 
                     Dim Stats As List(Of String) = clsSetAndUniqueItem.GetVariableStats(myItem, mySetAndUniqueItem, myShop.Layout.NoVarStats)
-                    myStats = ""
+                    myStatsText = ""
                     For Each myStat As String In Stats
 
                         ' Stats with this prefix are shown bold red so missing variable stats
                         ' stand out.
                         If myStat.StartsWith("--- Variabler Stat nicht gefunden!!!") Then
 
-                            myStats &= GetColorTagBeginFromColor(Color.Red)
-                            myStats &= "[B]"
-                            myStats &= "(" & myStat & ") "
-                            myStats &= "[/B][/COLOR]"
+                            myStatsText &= GetColorTagBeginFromColor(Color.Red)
+                            myStatsText &= "[B]"
+                            myStatsText &= "(" & myStat & ") "
+                            myStatsText &= "[/B][/COLOR]"
 
                         Else
-                            myStats &= "(" & myStat & ") "
+                            myStatsText &= "(" & myStat & ") "
 
                         End If
 
                         ' In the stacked (uebereinander) alignment each stat gets its own line.
                         ' Trim then drops the trailing line break and space.
                         If _ShopStatsAlignment = clsShop.clsShop_Layout.clsShop_Layout_ColorSpezific.enuShop_Layout_ColorSpezific_StatsAlignment.uebereinander Then
-                            myStats &= vbNewLine
+                            myStatsText &= vbNewLine
                         End If
 
                     Next
 
-                    myStats = myStats.Trim
+                    myStatsText = myStatsText.Trim
 
                 End If
 
@@ -410,45 +410,45 @@ Public Class FShop_Script
                     Dim myRWItem As clsRWItem = GetRWItem(myItem)
 
                     If myRWItem Is Nothing Then
-                        myStats = GetColorTagBeginFromColor(Color.Red)
-                        myStats &= "[B]"
-                        myStats &= "--- Runenwort wurde nicht gefunden, um Variable Stats zu ermitteln ---"
-                        myStats &= "[/B][/COLOR]"
-                        myStats &= myItem.StatsAsString(False, " ")
+                        myStatsText = GetColorTagBeginFromColor(Color.Red)
+                        myStatsText &= "[B]"
+                        myStatsText &= "--- Runenwort wurde nicht gefunden, um Variable Stats zu ermitteln ---"
+                        myStatsText &= "[/B][/COLOR]"
+                        myStatsText &= myItem.StatsAsString(False, " ")
                     Else
 
                         Dim Stats As List(Of String) = clsRWItem.GetVariableStats(myItem, myRWItem, myShop.Layout.NoVarStats)
-                        myStats = ""
+                        myStatsText = ""
 
                         For Each myStat As String In Stats
                             If myStat.StartsWith("--- Variabler Stat nicht gefunden!!!") Then
 
-                                myStats &= GetColorTagBeginFromColor(Color.Red)
-                                myStats &= "[B]"
-                                myStats &= "(" & myStat & ") "
-                                myStats &= "[/B][/COLOR]"
+                                myStatsText &= GetColorTagBeginFromColor(Color.Red)
+                                myStatsText &= "[B]"
+                                myStatsText &= "(" & myStat & ") "
+                                myStatsText &= "[/B][/COLOR]"
 
                             Else
-                                myStats &= "(" & myStat & ") "
+                                myStatsText &= "(" & myStat & ") "
 
                             End If
 
                             If _ShopStatsAlignment = clsShop.clsShop_Layout.clsShop_Layout_ColorSpezific.enuShop_Layout_ColorSpezific_StatsAlignment.uebereinander Then
-                                myStats &= vbNewLine
+                                myStatsText &= vbNewLine
                             End If
 
                         Next
 
-                        myStats = myStats.Trim
+                        myStatsText = myStatsText.Trim
                     End If
                 Else
 
                     ' Other colours have no variable-stats lookup and use the item's own text,
                     ' with the first argument chosen by the alignment.
                     If _ShopStatsAlignment = clsShop.clsShop_Layout.clsShop_Layout_ColorSpezific.enuShop_Layout_ColorSpezific_StatsAlignment.uebereinander Then
-                        myStats = myItem.StatsAsString(True, myType)
+                        myStatsText = myItem.StatsAsString(True, myType)
                     Else
-                        myStats = myItem.StatsAsString(False, myType)
+                        myStatsText = myItem.StatsAsString(False, myType)
                     End If
 
                 End If
@@ -456,7 +456,7 @@ Public Class FShop_Script
 
             Select Case myItem.Color
                 Case "Gold"
-                    myStats = GetColorTagBeginFromColor(myShop.Colors.Uniques.Stats) & myStats & "[/COLOR]"
+                    myStatsText = GetColorTagBeginFromColor(myShop.Colors.Uniques.Stats) & myStatsText & "[/COLOR]"
                     If myShop.Layout.LinkUniqueItems Then
                         myName = "[UNIQUE]" & myItem.Name & "[/UNIQUE]"
                     Else
@@ -468,7 +468,7 @@ Public Class FShop_Script
                     myLayout = myShop.Layout.LayoutUniques.Layout
 
                 Case "RW"
-                    myStats = GetColorTagBeginFromColor(myShop.Colors.Uniques.Stats) & myStats & "[/COLOR]"
+                    myStatsText = GetColorTagBeginFromColor(myShop.Colors.Uniques.Stats) & myStatsText & "[/COLOR]"
                     myName = GetColorTagBeginFromColor(myShop.Colors.Uniques.Name) & myItem.Name & "[/COLOR]"
                     myMuli = GetColorTagBeginFromColor(myShop.Colors.Uniques.Muli) & myItem.Muli & "[/COLOR]"
                     myComment = GetColorTagBeginFromColor(myShop.Colors.Allgemein.Comment) & myItem.Comment & "[/COLOR]"
@@ -476,7 +476,7 @@ Public Class FShop_Script
                     myLayout = myShop.Layout.LayoutRWs.Layout
 
                 Case "Grün"
-                    myStats = GetColorTagBeginFromColor(myShop.Colors.Sets.Stats) & myStats & "[/COLOR]"
+                    myStatsText = GetColorTagBeginFromColor(myShop.Colors.Sets.Stats) & myStatsText & "[/COLOR]"
                     If myShop.Layout.LinkSetItems Then
                         myName = "[SET]" & myItem.Name & "[/SET]"
                     Else
@@ -488,7 +488,7 @@ Public Class FShop_Script
                     myLayout = myShop.Layout.LayoutSets.Layout
 
                 Case "Gelb"
-                    myStats = GetColorTagBeginFromColor(myShop.Colors.Rares.Stats) & myStats & "[/COLOR]"
+                    myStatsText = GetColorTagBeginFromColor(myShop.Colors.Rares.Stats) & myStatsText & "[/COLOR]"
                     myName = GetColorTagBeginFromColor(myShop.Colors.Rares.Name) & myItem.Name & "[/COLOR]"
                     myMuli = GetColorTagBeginFromColor(myShop.Colors.Rares.Muli) & myItem.Muli & "[/COLOR]"
                     myComment = GetColorTagBeginFromColor(myShop.Colors.Allgemein.Comment) & myItem.Comment & "[/COLOR]"
@@ -496,7 +496,7 @@ Public Class FShop_Script
                     myLayout = myShop.Layout.LayoutRares.Layout
 
                 Case "Blau"
-                    myStats = GetColorTagBeginFromColor(myShop.Colors.Magics.Stats) & myStats & "[/COLOR]"
+                    myStatsText = GetColorTagBeginFromColor(myShop.Colors.Magics.Stats) & myStatsText & "[/COLOR]"
                     myName = GetColorTagBeginFromColor(myShop.Colors.Magics.Name) & myItem.Name & "[/COLOR]"
                     myMuli = GetColorTagBeginFromColor(myShop.Colors.Magics.Muli) & myItem.Muli & "[/COLOR]"
                     myComment = GetColorTagBeginFromColor(myShop.Colors.Allgemein.Comment) & myItem.Comment & "[/COLOR]"
@@ -504,7 +504,7 @@ Public Class FShop_Script
                     myLayout = myShop.Layout.LayoutMagics.Layout
 
                 Case "Grau"
-                    myStats = GetColorTagBeginFromColor(myShop.Colors.Graue.Stats) & myStats & "[/COLOR]"
+                    myStatsText = GetColorTagBeginFromColor(myShop.Colors.Graue.Stats) & myStatsText & "[/COLOR]"
                     myName = GetColorTagBeginFromColor(myShop.Colors.Graue.Name) & myItem.Name & "[/COLOR]"
                     myMuli = GetColorTagBeginFromColor(myShop.Colors.Graue.Muli) & myItem.Muli & "[/COLOR]"
                     myComment = GetColorTagBeginFromColor(myShop.Colors.Allgemein.Comment) & myItem.Comment & "[/COLOR]"
@@ -512,7 +512,7 @@ Public Class FShop_Script
                     myLayout = myShop.Layout.LayoutGraue.Layout
 
                 Case "Weiss"
-                    myStats = GetColorTagBeginFromColor(myShop.Colors.Weisse.Stats) & myStats & "[/COLOR]"
+                    myStatsText = GetColorTagBeginFromColor(myShop.Colors.Weisse.Stats) & myStatsText & "[/COLOR]"
                     myName = GetColorTagBeginFromColor(myShop.Colors.Weisse.Name) & myItem.Name & "[/COLOR]"
                     myMuli = GetColorTagBeginFromColor(myShop.Colors.Weisse.Muli) & myItem.Muli & "[/COLOR]"
                     myComment = GetColorTagBeginFromColor(myShop.Colors.Allgemein.Comment) & myItem.Comment & "[/COLOR]"
@@ -520,7 +520,7 @@ Public Class FShop_Script
                     myLayout = myShop.Layout.LayoutWeisse.Layout
 
                 Case "Orange"
-                    myStats = GetColorTagBeginFromColor(myShop.Colors.Crafted.Stats) & myStats & "[/COLOR]"
+                    myStatsText = GetColorTagBeginFromColor(myShop.Colors.Crafted.Stats) & myStatsText & "[/COLOR]"
                     myName = GetColorTagBeginFromColor(myShop.Colors.Crafted.Name) & myItem.Name & "[/COLOR]"
                     myMuli = GetColorTagBeginFromColor(myShop.Colors.Crafted.Muli) & myItem.Muli & "[/COLOR]"
                     myComment = GetColorTagBeginFromColor(myShop.Colors.Allgemein.Comment) & myItem.Comment & "[/COLOR]"
@@ -536,7 +536,7 @@ Public Class FShop_Script
 
             myLayout = myLayout.Replace("[Name]", myName)
             myLayout = myLayout.Replace("[Typ]", myTypeColored)
-            myLayout = myLayout.Replace("[Stats]", myStats)
+            myLayout = myLayout.Replace("[Stats]", myStatsText)
             myLayout = myLayout.Replace("[Muli]", myMuli)
             myLayout = myLayout.Replace("[Comment]", myComment)
 
